@@ -1,0 +1,22 @@
+Imports System.Net.NetworkInformation
+
+Module DetectIPv6
+    Public Function detect() As Boolean
+        Try
+            Dim nic As NetworkInterface
+            ' Only the first adapter the system lists is checked; when the lookup fails, the error
+            ' is logged and False is returned.
+            nic = NetworkInterface.GetAllNetworkInterfaces()(0)
+            Dim ip As IPInterfaceProperties = nic.GetIPProperties()
+            nic.Supports(NetworkInterfaceComponent.IPv6)
+            If nic.Supports(NetworkInterfaceComponent.IPv6) = False Then
+                Ipv6_Error.ShowDialog()
+                Return False
+            Else
+                Return True
+            End If
+        Catch ex As Exception
+            WriteToErrorLog(ex)
+        End Try
+    End Function
+End Module

@@ -1,0 +1,23 @@
+Imports System.Net.NetworkInformation
+Module DetectIPv6
+    Public Function detect() As Boolean
+        Try
+            Dim properties As IPInterfaceProperties
+            ' Only the first adapter listed is checked. If there are none, the index throws, the
+            ' error is logged and False is returned.
+            Dim adapter As NetworkInterface = NetworkInterface.GetAllNetworkInterfaces()(0)
+
+            properties = adapter.GetIPProperties()
+
+            Dim ipv6Exists As Boolean = adapter.Supports(NetworkInterfaceComponent.IPv6)
+            If ipv6Exists = False Then
+                Ipv6_Error.ShowDialog()
+                Return False
+            Else
+                Return True
+            End If
+        Catch ex As Exception
+            WriteToErrorLog(ex)
+        End Try
+    End Function
+End Module
