@@ -1,0 +1,72 @@
+' Stand-in for Infragistics.Win.Misc: group box and label on the Windows Forms controls.
+Imports System.ComponentModel
+
+Namespace Infragistics.Win.Misc
+
+    Public Enum GroupBoxViewStyle
+        [Default] = 0
+        Office2007 = 1
+        Office2003 = 2
+        VisualStudio2005 = 3
+        XP = 4
+    End Enum
+
+    Public Enum GroupBoxCaptionAlignment
+        [Default] = 0
+        Near = 1
+        Center = 2
+        Far = 3
+    End Enum
+
+    Public Class UltraGroupBox
+        Inherits GroupBox
+        Implements ISupportInitialize
+
+        Public Property ViewStyle As GroupBoxViewStyle
+        Public Property CaptionAlignment As GroupBoxCaptionAlignment
+        Public Property Appearance As Infragistics.Win.Appearance
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+
+        ' The parts find these controls by the text of their accessible object.
+        Protected Overrides Function CreateAccessibilityInstance() As AccessibleObject
+            Return New Accessible(Me)
+        End Function
+        Private Class Accessible
+            Inherits ControlAccessibleObject
+            Public Sub New(ByVal owner As Control)
+                MyBase.New(owner)
+            End Sub
+        End Class
+    End Class
+
+    Public Class UltraLabel
+        Inherits Label
+
+        Private _appearance As Infragistics.Win.Appearance
+        Public Property Appearance As Infragistics.Win.Appearance
+            Get
+                Return _appearance
+            End Get
+            Set(ByVal value As Infragistics.Win.Appearance)
+                _appearance = value
+                If value IsNot Nothing AndAlso value.ForeColor <> Color.Empty Then Me.ForeColor = value.ForeColor
+            End Set
+        End Property
+        Public Property BorderStyleOuter As Infragistics.Win.UIElementBorderStyle
+    End Class
+
+End Namespace
+
+Namespace Infragistics.Win.Misc
+
+    Public Class UltraButton
+        Inherits Button
+        Public Property ButtonStyle As Infragistics.Win.UIElementButtonStyle
+        Public Property Appearance As Infragistics.Win.Appearance
+    End Class
+
+End Namespace

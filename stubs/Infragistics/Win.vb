@@ -1,0 +1,99 @@
+' Stand-in for Infragistics.Win (the shared appearance and enum types of the Infragistics
+' Windows Forms controls). Styling members only keep their value; see README.md, stubs/Infragistics.
+Imports System.ComponentModel
+
+Namespace Infragistics.Win
+
+    Public Enum DefaultableBoolean
+        [Default] = 0
+        [True] = 1
+        [False] = 2
+    End Enum
+
+    Public Enum ToolTipImage
+        [Default] = 0
+        None = 1
+        Info = 2
+        [Error] = 3
+        Warning = 4
+        Custom = 5
+    End Enum
+
+    Public Enum ToolTipDisplayStyle
+        [Default] = 0
+        Standard = 1
+        BalloonTip = 2
+        Office2007 = 3
+    End Enum
+
+    Public Enum UIElementBorderStyle
+        [Default] = 0
+        None = 1
+        Solid = 2
+        Inset = 3
+        Raised = 4
+        InsetSoft = 5
+        RaisedSoft = 6
+        Dotted = 7
+        Dashed = 8
+        Etched = 9
+        Rounded1 = 10
+        Rounded4 = 11
+        TwoColor = 12
+    End Enum
+
+    Public Enum Alpha
+        [Default] = 0
+        UseAlphaLevel = 1
+        Opaque = 2
+        Transparent = 3
+    End Enum
+
+    Public Enum EmbeddableElementDisplayStyle
+        [Default] = 0
+        Standard = 1
+        Office2007 = 2
+        Office2010 = 3
+        VisualStudio2005 = 4
+    End Enum
+
+    Public Enum UIElementButtonStyle
+        [Default] = 0
+        Button = 1
+        Button3D = 2
+        Borderless = 3
+        Flat = 4
+        Office2007RibbonButton = 5
+        Office2010Button = 6
+        WindowsVistaButton = 7
+        PopupBorderless = 8
+        ScenicRibbonButton = 9
+    End Enum
+
+    ''' <summary>Holds the styling values the designers set; nothing is drawn from it but the colours a control copies.</summary>
+    Public Class Appearance
+        Public Property BackColor As Color = Color.Empty
+        Public Property BackColor2 As Color = Color.Empty
+        Public Property ForeColor As Color = Color.Empty
+        Public Property BorderColor As Color = Color.Empty
+        Public Property BorderAlpha As Alpha
+        Public Property BackGradientStyle As Integer
+        Public Property TextHAlignAsString As String = ""
+        Public Property TextVAlignAsString As String = ""
+        Public Property Image As Object
+        Public Property FontData As New FontData
+        Public Sub New()
+        End Sub
+        Public Sub New(ByVal key As String)
+        End Sub
+    End Class
+
+    Public Class FontData
+        Public Property Bold As DefaultableBoolean
+        Public Property Italic As DefaultableBoolean
+        Public Property Name As String
+        Public Property SizeInPoints As Single
+        Public Property Underline As DefaultableBoolean
+    End Class
+
+End Namespace
