@@ -13,6 +13,7 @@ if [ -z "$DISPLAY" ]; then
   export DISPLAY=:99
   pgrep -f "Xvfb :99" >/dev/null || { Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 & sleep 1; }
 fi
+bash "$here/install/link.sh"
 cd "$here/bin"
 if [ $# -eq 0 ]; then
   exec mono GARLAVOApplicationLauncher.exe

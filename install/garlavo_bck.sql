@@ -1,0 +1,2 @@
+-- Schema of the suite's SQLite database (SettingsPath\SQLITE\garlaVo), run whole by
+-- mainModule.Create3dSNMP_DB at first run and on reset. Each part adds the tables it uses.
