@@ -3,7 +3,7 @@
 ''' tile; Splash starts that part's program from its own folder with the one argument that the
 ''' part's Verify.main compares: the MD5 of the date, "v1.0" and the part's assembly name.
 ''' </summary>
-Module Splash
+Public Module Splash
 
     ''' <summary>Each tile's ArgName (as 002 and 009 name them, in any case) and its program's assembly name.</summary>
     Public ReadOnly Programs As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase) From {
