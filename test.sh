@@ -1,6 +1,13 @@
 #!/usr/bin/env bash
 # Builds the suite and runs every test (set DISPLAY, MONO_IOMAP, LOCALAPPDATA and APPDATA first, as .ci/run does).
-set -euo pipefail
+set -uo pipefail
 cd "$(dirname "$0")"
-dotnet build Suite.sln -nologo -v q
-dotnet test Suite.sln --no-build -nologo
+dotnet build Suite.sln -nologo -v q || exit 1
+log=$(mktemp)
+dotnet test Suite.sln --no-build -nologo 2>&1 | tee "$log"
+rc=${PIPESTATUS[0]}
+# One closing line over all test projects.
+awk '/Failed: +[0-9]+, Passed: +[0-9]+/ { gsub(/,/, ""); for (i = 1; i <= NF; i++) { if ($i == "Failed:") f += $(i+1); if ($i == "Passed:") p += $(i+1) } }
+     END { printf "%d passed, %d failed\n", p, f }' "$log"
+rm -f "$log"
+exit $rc
