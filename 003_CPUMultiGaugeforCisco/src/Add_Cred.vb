@@ -79,10 +79,11 @@ Public Class Add_Cred
             cmbAuth.Enabled = RadioButton2.Checked
             cmbEncrypt.Enabled = RadioButton2.Checked
             txtEncryptPass.Enabled = RadioButton2.Checked
-            ' SelectionChangeCommitted fires only on a user choice, so setting index 0 here does
-            ' not run those handlers. The enable states below are set by hand to match.
-            cmbAuth.SelectedIndex = 0
-            cmbEncrypt.SelectedIndex = 0
+            ' A new set starts on index 0; an edited set keeps the choice the caller selected.
+            ' SelectionChangeCommitted fires only on a user choice, so these assignments do not
+            ' run those handlers. The enable states below are set by hand to match.
+            If cmbAuth.SelectedIndex = -1 Then cmbAuth.SelectedIndex = 0
+            If cmbEncrypt.SelectedIndex = -1 Then cmbEncrypt.SelectedIndex = 0
             If cmbAuth.SelectedIndex = 0 Then
                 cmbEncrypt.Enabled = False
             End If
@@ -212,7 +213,7 @@ Public Class Add_Cred
                     ' Ten values: name, type label, empty, username, auth type, encryption type,
                     ' auth password, encryption password, null, IP list. The combo items are
                     ' written as their ToString text, without SqlText.
-                    InsertData = """" & SqlText(txtCred.Text) & """,""SNMP v3 (Username/Password)"",""""" & ",""" & SqlText(txtUsername.Text) & """,""" & cmbAuth.SelectedItem.ToString & """,""" & cmbEncrypt.SelectedItem.ToString & """,""" & SqlText(txtAuthPass.Text) & """,""" & SqlText(txtEncryptPass.Text) & """,null,""" & SqlText(iplist.ToString) & """"
+                    InsertData = """" & SqlText(txtCred.Text) & """,""SNMP Version 3"",""""" & ",""" & SqlText(txtUsername.Text) & """,""" & cmbAuth.SelectedItem.ToString & """,""" & cmbEncrypt.SelectedItem.ToString & """,""" & SqlText(txtAuthPass.Text) & """,""" & SqlText(txtEncryptPass.Text) & """,null,""" & SqlText(iplist.ToString) & """"
                     addrecord(InsertData)
                 End If
                 ' Unlike the SNMP options, this one needs at least one associated IP and a

@@ -116,7 +116,7 @@ Public Class SNMPCredForm
         Dim IPS2 As Array = Split(IPS, ",")
         ' The stored Type text decides which page the dialog opens on. Any text other than the two
         ' matched here opens as a community string set.
-        If UltraGrid22.Rows(selectedrow).Cells("Type").Value = "SNMP v3 (Username/Password)" Then
+        If UltraGrid22.Rows(selectedrow).Cells("Type").Value = "SNMP Version 3" Then
             Dim frm As New Add_Cred(True)
             frm.RadioButton2.Checked = True
             frm.Text = "Edit SNMP Security (Credential Set) Entry"
@@ -206,7 +206,7 @@ Public Class SNMPCredForm
             editrecord("encryption key", tmp.txt_scripted_telnet_password.Text, UltraGrid22.Rows(t).Cells("Key").Value.ToString)
             editrecord("AssociatedIPAdress", tmpipaddress, UltraGrid22.Rows(t).Cells("Key").Value.ToString)
         Else
-            editrecord("Type", "SNMP v3 (Username/Password)", UltraGrid22.Rows(t).Cells("Key").Value.ToString)
+            editrecord("Type", "SNMP Version 3", UltraGrid22.Rows(t).Cells("Key").Value.ToString)
             editrecord("Credential", tmp.txtCred.Text, UltraGrid22.Rows(t).Cells("Key").Value.ToString)
             editrecord("Username", tmp.txtUsername.Text, UltraGrid22.Rows(t).Cells("Key").Value.ToString)
             ' Both combos must have a selection here, or SelectedItem.ToString throws.

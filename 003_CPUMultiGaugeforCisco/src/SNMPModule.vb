@@ -29,9 +29,8 @@ Module SNMPModule
                 Throw New ApplicationException("Unable to resolve Credential Information")
             End If
 
-            ' Only an address classified Invalid switches the manager to IPv6. Every other result
-            ' uses IPv4.
-            If detectIPversion(Ipadd) = AddressType.Invalid Then
+            ' An IPv6 address switches the manager to IPv6. Every other result uses IPv4.
+            If detectIPversion(Ipadd) = AddressType.IPv6 Then
                 SNMPManager.Config("UseIPv6=True")
             Else
                 SNMPManager.Config("UseIPv6=False")
@@ -117,7 +116,7 @@ Module SNMPModule
     ''' <summary>
     ''' The authentication protocol changes only for a non-empty key whose type is exactly "MD5" or
     ''' "SHA1". Any other type leaves the protocol as it was. Empty keys leave the manager's
-    ''' passwords untouched. No privacy protocol is chosen here.
+    ''' passwords untouched. "AES - 128 bit" chooses AES privacy, any other type DES.
     ''' </summary>
     Public Sub snmpcont(ByVal SNMPManager As Snmpmgr, ByVal CredRowIndex As Integer)
         ' add the parsing in to determine if md5 or sha1
@@ -133,7 +132,7 @@ Module SNMPModule
         If SNMPCredForm.UltraGrid22.Rows(CredRowIndex).Cells("Encryption key").Value <> "" Then
             SNMPManager.EncryptionPassword = SNMPCredForm.UltraGrid22.Rows(CredRowIndex).Cells("Encryption key").Value
         End If
-
+        SNMPManager.EncryptionAlgorithm = If(SNMPCredForm.UltraGrid22.Rows(CredRowIndex).Cells("Encryption type").Value.ToString = "AES - 128 bit", SnmpmgrEncryptionAlgorithms.encraAES, SnmpmgrEncryptionAlgorithms.encraDES)
     End Sub
 
     ''' <summary>

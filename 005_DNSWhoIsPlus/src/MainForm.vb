@@ -72,16 +72,20 @@ Public Class MainForm
                     Application.DoEvents()
                     If MessageBox.Show("The hostname you entered appears to be an IP Address. Would you like to perform a revers DNS Lookup?", "Invalid Hostname", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                         btnHostLkUp_Click(sender, e)
+                    Else
+                        txtHostname.Text = txtIpv4Address.Text
                     End If
                     Application.DoEvents()
                 Case mainModule.AddressType.IPv6
-                    optsetipv.CheckedIndex = 0
+                    optsetipv.CheckedIndex = 1
                     txtIpv4Address.Text = txtHostname.Text
                     Application.DoEvents()
                     txtHostname.Text = ""
                     Application.DoEvents()
                     If MessageBox.Show("The hostname you entered appears to be an IP Address. Would you like to perform a revers DNS Lookup?", "Invalid Hostname", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                         btnHostLkUp_Click(sender, e)
+                    Else
+                        txtHostname.Text = txtIpv4Address.Text
                     End If
                     Application.DoEvents()
             End Select
@@ -106,17 +110,16 @@ Public Class MainForm
     End Sub
 
     ''' <summary>
-    ''' Output is dropped whenever Working is False, including calls made outside a query. Working
-    ''' is checked again after marshalling because Stop may clear it while the Invoke is queued.
-    ''' Me.Invoke blocks the worker until the UI thread has appended the text.
+    ''' The query thread's output is dropped once Working is False (the Stop click); output from the
+    ''' UI thread (reverse DNS) is always appended. Me.Invoke blocks the worker until the UI thread
+    ''' has appended the text.
     ''' </summary>
     Public Sub appendtxt(ByVal text As String)
-        If Working = False Then Exit Sub
         If Me.txtdisplayinfo.InvokeRequired Then
+            If Working = False Then Exit Sub
             Dim d As New appendtxtCaller(AddressOf appendtxt)
             Me.Invoke(d, New Object() {text})
         Else
-            If Working = False Then Exit Sub
             Me.txtdisplayinfo.AppendText(text)
         End If
     End Sub
@@ -880,11 +883,11 @@ Public Class MainForm
         End Try
     End Sub
 
-    Private Sub Ipinfo1_OnRequestComplete(ByVal sender As Object, ByVal e As nsoftware.IPWorks.IpinfoRequestCompleteEventArgs)
+    Private Sub Ipinfo1_OnRequestComplete(ByVal sender As Object, ByVal e As nsoftware.IPWorks.IpinfoRequestCompleteEventArgs) Handles Ipinfo1.OnRequestComplete
         Try
             Dim HostName As String = Ipinfo1.HostName
             Dim Hostap() As String = Split(HostName, ".")
-            Dim hn As String = "www." & Hostap(1) & "." & Hostap(2)
+            Dim hn As String = "www." & Hostap(Hostap.Length - 2) & "." & Hostap(Hostap.Length - 1)
             txtHostname.Text = hn
             UpdateListbox()
             HostCheck(hn)
@@ -901,7 +904,7 @@ Public Class MainForm
         End Try
     End Sub
 
-    Private Sub Ipinfo2_OnRequestComplete(ByVal sender As Object, ByVal e As nsoftware.IPWorks.IpinfoRequestCompleteEventArgs)
+    Private Sub Ipinfo2_OnRequestComplete(ByVal sender As Object, ByVal e As nsoftware.IPWorks.IpinfoRequestCompleteEventArgs) Handles Ipinfo2.OnRequestComplete
         Try
             txtIpv4Address.Text = Ipinfo2.HostAddress
             IPv6Add()
@@ -994,7 +997,7 @@ Public Class MainForm
     Private Sub PrintTool()
         Try
             PrintDialog1.Document = document
-            PrintDialog1.ShowDialog()
+            If PrintDialog1.ShowDialog() = DialogResult.OK Then document.Print()
         Catch ex As Exception
             Errors.WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
         End Try

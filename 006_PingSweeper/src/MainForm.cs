@@ -117,9 +117,9 @@ namespace PingSweeper
             try
             {
                 System.Windows.Forms.Application.DoEvents();
-                // Rows arriving after a stop are ignored. The IPv6 paths clear Pinging in
-                // UltraButton1_Click, so their calls to this method also return early.
-                if (Pinging == false) { return; }
+                // Rows arriving after a stop are ignored: an IPv4 sweep runs while Pinging is
+                // true, an IPv6 sweep while Ipv6runnin is true.
+                if (Pinging == false && Ipv6runnin == false) { return; }
                 if (UltraGrid1.InvokeRequired)
                 {
 
@@ -148,8 +148,8 @@ namespace PingSweeper
 
         public delegate void setultragridrowvaluecallback(int rowindex, string cellkey, string value);
         /// <summary>
-        /// Like addtoultragridrow, this marshals to the UI thread and does nothing once Pinging is
-        /// false. A rowindex past the current rows throws and is logged.
+        /// Like addtoultragridrow, this marshals to the UI thread and does nothing once no sweep
+        /// runs. A rowindex past the current rows throws and is logged.
         /// </summary>
         public void setultragridrowvalue(int rowindex, string cellkey, string value)
         {
@@ -157,7 +157,7 @@ namespace PingSweeper
             try
             {
                 System.Windows.Forms.Application.DoEvents();
-                if (Pinging == false) { return; }
+                if (Pinging == false && Ipv6runnin == false) { return; }
                 if (UltraGrid1.InvokeRequired)
                 {
                     System.Windows.Forms.Application.DoEvents();
@@ -536,13 +536,12 @@ namespace PingSweeper
                 }
                 
                 //Work out the total number of addresses and set the label showing non-responding addresses.
-                totaladdress = (int)(zzendip - zzstartip );
+                totaladdress = (int)(zzendip - zzstartip + 1);
                 setStatusBar(totaladdress.ToString() + " Total Addresses.");
-                // When start equals end, the difference is 0, so the label and zzInactiveIpCount
-                // are left as they were reset in Start_Scan_Click.
+                // A reversed range has no addresses, so the label and zzInactiveIpCount are left
+                // as they were reset in Start_Scan_Click.
                 if (totaladdress > 0)
                 {
-                    totaladdress = totaladdress + 1;
                     zzInactiveIpCount = totaladdress;
                     lblSatus.Text = "Active IP Addresses: 0       Inactive IP Addresses: " + totaladdress.ToString();
                 }
@@ -589,7 +588,8 @@ namespace PingSweeper
                 //the response of the dns before we finish this part.
                 if (UltraOptionSet1.CheckedIndex == 1)
                 {
-                    Timer1.Enabled = true;
+                    // A Forms timer ticks on the thread that enables it: the UI thread.
+                    this.BeginInvoke(new MethodInvoker(() => Timer1.Enabled = true));
                 }
                 else
                 {
@@ -639,7 +639,7 @@ namespace PingSweeper
                     // range of N addresses costs about N squared comparisons in total.
                     for (i = 1; i <= InactiveIpCount; i++)
                     {
-                        if (InactiveIps[i,0].ToString() == tempip.ToString()) { InactiveIps[i,1] = "True"; }
+                        if (InactiveIps[i,0].ToString() == tempip.ToString() && reply.Status == System.Net.NetworkInformation.IPStatus.Success) { InactiveIps[i,1] = "True"; }
                     }
                 }
                 else if (UltraOptionSet1.CheckedIndex == 2)
@@ -647,7 +647,7 @@ namespace PingSweeper
                     //checking to see if any of the entries exist in the data grid:
                     for (int i = 0; i <= UltraGrid1.Rows.Count - 1; i++)
                     {
-                        if (Convert.ToString(UltraGrid1.Rows[i].Cells["IP Address"].Value) == ipadd.ToString()) { setultragridrowvalue(i, "Response Time", reply.RoundtripTime.ToString() + " msec"); }
+                        if (Convert.ToString(UltraGrid1.Rows[i].Cells["IP Address"].Value) == ipadd.ToString() && reply.Status == System.Net.NetworkInformation.IPStatus.Success) { setultragridrowvalue(i, "Response Time", reply.RoundtripTime.ToString() + " msec"); }
                     }
 
                 }
@@ -680,12 +680,14 @@ namespace PingSweeper
                 else
                 {
                     //else we keep going with the counting
-                    finishedAddresses  = finishedAddresses + 1;
+                    Interlocked.Increment(ref finishedAddresses);
                 }
 
             }
             catch (Exception e)
             {
+                // A failed send counts too, or the wait in Ping_Range would never end.
+                Interlocked.Increment(ref finishedAddresses);
                 Errors.WriteToErrorLog(e, false); 
             }
         }
@@ -698,8 +700,8 @@ namespace PingSweeper
                 //function t update the stat label at the bottom of the screen with the number of active and inactive ip addresses
                 System.Windows.Forms.Application.DoEvents();
                 if (Pinging == false) { return; }
-                zzActiveIpcount = zzActiveIpcount + 1;
-                zzInactiveIpCount = zzInactiveIpCount - 1;
+                Interlocked.Increment(ref zzActiveIpcount);
+                Interlocked.Decrement(ref zzInactiveIpCount);
                 lblSatus.Text = "Active IP Addresses: " + zzActiveIpcount.ToString() + "      Inactive IP Addresses: " + zzInactiveIpCount.ToString();
             }
             catch (Exception e)
@@ -755,7 +757,7 @@ namespace PingSweeper
             }
 
             //finally, add one to the count of the pinging. (Or subtract from total count - same thing)
-            finishedAddresses = finishedAddresses + 1;
+            Interlocked.Increment(ref finishedAddresses);
         }
         #endregion
 
@@ -896,9 +898,12 @@ namespace PingSweeper
                     if (Convert.ToString(UltraGrid1.Rows[zzrow].Cells["IP Address"].Value) == IpAdd)
                     {
                         //try not to try and update if the hostname is the same as ip
+                        // The name comes on the UI thread (InvokeThrough), often after the sweep
+                        // has ended, so the cell is set here rather than through
+                        // setultragridrowvalue, which drops values once no sweep runs.
                         if (HostName != IpAdd)
                         {
-                            setultragridrowvalue(zzrow, "Host Name", HostName);
+                            UltraGrid1.Rows[zzrow].Cells["Host Name"].Value = HostName;
                         }
                     }
                 }
@@ -1146,9 +1151,7 @@ namespace PingSweeper
 
                 }
 
-                // This runs right after the threads are started. The inactive list is checked
-                // before replies have come in, and only the wait loop inside waits for the
-                // threads.
+                // FinishIpv6 waits for every IPv6Pinger before it lists the inactive addresses.
                 this.FinishIpv6();
             }
             catch (Exception ex)
@@ -1162,21 +1165,24 @@ namespace PingSweeper
         private void IPv6Pinger(string Ipadd)
         {
             //function to send the pings 
-            PingReply reply;
-            Ping pinger;
+            nsoftware.IPWorks.Ping pinger;
+            string replyAddress;
             try
             {
-                pinger = new Ping();
-                // Send runs on each worker thread and may throw for an unresolvable address. The
-                // catch logs it, and finally still lowers the count.
-                reply = pinger.Send(Ipadd);
+                // Mono's System.Net.NetworkInformation.Ping sends no ICMPv6 (as root it opens an
+                // IPv4 raw socket), so each worker thread pings through its own IPWorks ping
+                // component, which throws when no reply comes. The catch logs it, and finally
+                // still lowers the count.
+                pinger = new nsoftware.IPWorks.Ping();
+                pinger.PingHost(Ipadd);
+                replyAddress = pinger.ResponseSource;
 
-                if (reply.Status == IPStatus.Success)
+                if (replyAddress != "")
                 {
                     if (this.optsIpv6.CheckedIndex == 0)
                     {
                         //send to the datagrid
-                        this.addtoultragridrow(reply.Address.ToString(), "", reply.RoundtripTime.ToString() + " msec", "");
+                        this.addtoultragridrow(replyAddress, "", pinger.ResponseTime.ToString() + " msec", "");
                     }
                     else if (this.optsIpv6.CheckedIndex == 1)
                     {
@@ -1186,7 +1192,7 @@ namespace PingSweeper
                             // The reply address is compared with the stored text, so an entry
                             // written differently from the reply's form (for example with a scope
                             // or in another letter case) stays "False".
-                            if ((InactiveIps[i,0]) == reply.Address.ToString()) { InactiveIps[i,1] = "True"; }
+                            if ((InactiveIps[i,0]) == replyAddress) { InactiveIps[i,1] = "True"; }
                         }
 
 
@@ -1196,9 +1202,9 @@ namespace PingSweeper
                         //we search the datagrid for the entry and update the pertanent info
                         for (int i = 0; i <= UltraGrid1.Rows.Count - 1; i++)
                         {
-                            if (Convert.ToString(UltraGrid1.Rows[i].Cells["IP Address"].Value) == reply.Address.ToString())
+                            if (Convert.ToString(UltraGrid1.Rows[i].Cells["IP Address"].Value) == replyAddress)
                             {
-                                UltraGrid1.Rows[i].Cells["Response Time"].Value = reply.RoundtripTime.ToString() + " msec";
+                                UltraGrid1.Rows[i].Cells["Response Time"].Value = pinger.ResponseTime.ToString() + " msec";
                             }
                         }
                     }
@@ -1212,7 +1218,7 @@ namespace PingSweeper
             }
             finally
             {
-                Ipv6threadCount = Ipv6threadCount - 1;
+                Interlocked.Decrement(ref Ipv6threadCount);
             }
         }
 
@@ -1243,9 +1249,8 @@ namespace PingSweeper
                 {
                     try
                     {
-                        // The key "MAC Address" differs in case from the designer column "Mac
-                        // Address". Failures are swallowed here.
-                        UltraGrid1.Rows[i].Cells["MAC Address"].Value = ModuleIpv6ToMac.getMACViaIPv6(ipadd);
+                        // Failures are swallowed here.
+                        UltraGrid1.Rows[i].Cells["Mac Address"].Value = ModuleIpv6ToMac.getMACViaIPv6(ipadd);
                     }
 
                     catch (Exception)
@@ -1264,7 +1269,13 @@ namespace PingSweeper
             int i;
             try
             {
-
+                //stay here until the remaining threads return false:
+                do
+                {
+                    // This spins on DoEvents until every IPv6Pinger has finished. It runs on the
+                    // worker thread that ipv6Ping was started on.
+                    System.Windows.Forms.Application.DoEvents();
+                } while (Ipv6threadCount != 0);
 
                 for (i = 1; i <= InactiveIpCount; i++)
                 {
@@ -1277,14 +1288,6 @@ namespace PingSweeper
                     }
 
                 }
-
-                //stay here until the remaining threads return false:
-                do
-                {
-                    // This spins on DoEvents until every IPv6Pinger has finished. It runs on the
-                    // worker thread that ipv6Ping was started on.
-                    System.Windows.Forms.Application.DoEvents();
-                } while (Ipv6threadCount != 0);
 
                 //reset the pinging variable:
                 Ipv6runnin = false;
@@ -1347,10 +1350,9 @@ namespace PingSweeper
                         {
                             SaveFileDialog sfd = new SaveFileDialog();
                             sfd.AddExtension = true;
-                            // DefaultExt is set to a filter-style string rather than a bare
-                            // extension. The file is written as comma-separated lines from
-                            // BufGrid.
-                            sfd.DefaultExt = "CSV|*.csv";
+                            // The file is written as comma-separated lines from BufGrid.
+                            sfd.Filter = "CSV|*.csv";
+                            sfd.DefaultExt = "csv";
                             sfd.Title = "Save File..";
 
                             if (sfd.ShowDialog() == DialogResult.OK)

@@ -532,7 +532,7 @@ Public Class Window1
         Try
             ' Shell throws when the program cannot be started. The window is minimized only after
             ' a successful start, and a failure shows nothing.
-            Shell(path, AppWinStyle.NormalFocus)
+            Microsoft.VisualBasic.Shell(path, AppWinStyle.NormalFocus)
             Me.WindowState = WindowState.Minimized
         Catch ex As Exception
         End Try

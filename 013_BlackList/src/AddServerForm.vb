@@ -233,7 +233,7 @@ Public Class AddServerForm
                             sqlDoCommand(sqlcmd1, Trim(lblservername.Text.ToString), EditingTmpBlackList(i, 7))
                             EditingTmpBlackList(i, 3) = Trim(lblservername.Text.ToString)
                         Next
-                        If Settings.UltraGrid1.Rows(Edit_Index).Cells("Server Name").Value = Trim(lblservername.Text.ToString) Then
+                        If Settings.UltraGrid1.Rows(Edit_Index).Cells("Server Name").Value <> Trim(lblservername.Text.ToString) Then
                             Settings.UltraGrid1.Rows(Edit_Index).Cells("Server Name").Value = Trim(lblservername.Text.ToString)
                         End If
                     End If
@@ -349,7 +349,7 @@ Public Class AddServerForm
                             sqlDoCommand(sqlcmd1, Trim(lblservername.Text.ToString), EditingTmpBlackList(i, 7))
                             EditingTmpBlackList(i, 3) = Trim(lblservername.Text.ToString)
                         Next
-                        If Settings.UltraGrid2.Rows(Edit_Index).Cells("Server Name").Value = Trim(lblservername.Text.ToString) Then
+                        If Settings.UltraGrid2.Rows(Edit_Index).Cells("Server Name").Value <> Trim(lblservername.Text.ToString) Then
                             Settings.UltraGrid2.Rows(Edit_Index).Cells("Server Name").Value = Trim(lblservername.Text.ToString)
                         End If
                     End If

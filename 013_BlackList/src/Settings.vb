@@ -278,9 +278,10 @@ skipentryipv6:
     End Sub
 
     ''' <summary>
-    ''' Writes columns 0..6 of one blacklist2 entry as a new dnsblfile row and saves it through the
-    ''' table adapter; columns 7 and 8 are not written. firstadd also appends a grid row. On Error
-    ''' Resume Next passes over any failing step, including the Update, without logging it.
+    ''' Adds columns 0..6 of one blacklist2 entry, which AddServerForm.addrecord has already
+    ''' inserted into dnsblfile, as a row of the loaded table; columns 7 and 8 are not written.
+    ''' firstadd also appends a grid row. On Error Resume Next passes over any failing step without
+    ''' logging it.
     ''' </summary>
     Public Sub addblackserverlistv4(ByVal tempindex As Integer, ByVal firstadd As Boolean)
         On Error Resume Next
@@ -292,8 +293,8 @@ skipentryipv6:
         If firstadd = True Then
             Dim trow As Infragistics.Win.UltraWinGrid.UltraGridRow
             trow = Me.UltraGrid1.DisplayLayout.Bands(0).AddNew()
-            trow.Cells("Server name").Value = blacklist2(mainForm.indexes(tempindex), 3)
-            trow.Cells("Server URL").Value = blacklist2(mainForm.indexes(tempindex), 2)
+            trow.Cells("Server name").Value = blacklist2(tempindex, 3)
+            trow.Cells("Server URL").Value = blacklist2(tempindex, 2)
             trow.Cells("Active").Value = tActive
         End If
 
@@ -303,7 +304,6 @@ skipentryipv6:
         Next
 
         mainForm.DNSBLFileDataSet.dnsblfile.Rows.Add(drNewV6)
-        mainForm.DnsblfileTableAdapter.Adapter.Update(mainForm.DNSBLFileDataSet.dnsblfile)
 
     End Sub
 
@@ -320,8 +320,8 @@ skipentryipv6:
         If firstadd = True Then
             Dim trow As Infragistics.Win.UltraWinGrid.UltraGridRow
             trow = Me.UltraGrid2.DisplayLayout.Bands(0).AddNew()
-            trow.Cells("Server name").Value = blacklist6(mainForm.indexes(tempindex), 3)
-            trow.Cells("Server URL").Value = blacklist6(mainForm.indexes(tempindex), 2)
+            trow.Cells("Server name").Value = blacklist6(tempindex, 3)
+            trow.Cells("Server URL").Value = blacklist6(tempindex, 2)
             trow.Cells("Active").Value = tActive
         End If
 
@@ -332,7 +332,6 @@ skipentryipv6:
         Next
 
         mainForm.DNSblFileIPV6DataSet.dnsblfileIPV6.Rows.Add(drNewV6)
-        mainForm.DnsblfileIPV6TableAdapter.Adapter.Update(mainForm.DNSblFileIPV6DataSet.dnsblfileIPV6)
 
     End Sub
 
@@ -553,11 +552,11 @@ skipentryipv6:
     End Structure
 
     ''' <summary>
-    ''' Sets Enabled, stored as the text "True" or "False", on every dnsblfile row whose Server
-    ''' matches. A server with no match changes zero rows without error. Only the IPv4 table is
-    ''' targeted.
+    ''' Sets Enabled, stored as the text "True" or "False", on every row of the table (the IPv4
+    ''' table dnsblfile unless another is named) whose Server matches. A server with no match
+    ''' changes zero rows without error.
     ''' </summary>
-    Public Sub editrecord(ByVal tmpeidt As sqleditinfo)
+    Public Sub editrecord(ByVal tmpeidt As sqleditinfo, Optional ByVal tablename As String = "dnsblfile")
         Try
             Dim info As sqleditinfo = tmpeidt
             Dim sqltext As String
@@ -570,8 +569,6 @@ skipentryipv6:
             sqlconn.Open()
 
             Dim sqlc As SQLiteCommand = sqlconn.CreateCommand()
-
-            Dim tablename As String = "dnsblfile"
 
             sqltext = "UPDATE " & tablename & " SET Enabled = @enabled WHERE Server = @server"
 

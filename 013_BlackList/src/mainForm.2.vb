@@ -61,7 +61,7 @@ Partial Public Class mainForm
 
     Delegate Sub setbtnquerytextIpv6call(ByVal text As String)
     Private Sub setbtnquerytextIpv6(ByVal text As String)
-        If btnQuery.InvokeRequired Then
+        If btnQueryIPV6.InvokeRequired Then
             'Implement invocation
             Dim d As New setbtnquerytextIpv6call(AddressOf setbtnquerytextIpv6)
             Me.Invoke(d, New Object() {text})

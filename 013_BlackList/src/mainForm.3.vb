@@ -270,7 +270,7 @@ Partial Public Class mainForm
             Application.DoEvents()
             Dim found As Boolean = False
             Dim desc As String = ""
-            Dim rowindex As Integer
+            Dim rowindex As Integer = -1
             Dim l As Integer = Len(DNS_IP_Reverse) + 2
             Dim sitename As String = Mid(lookupaddress, l)
 
@@ -278,8 +278,8 @@ Partial Public Class mainForm
             If quering = False Then
                 Return
             End If
-            ' The scan doesn't stop at a match, so the last matching row wins. With no match,
-            ' rowindex stays 0 and nothing is written because found stays False.
+            ' The scan doesn't stop at a match, so the last matching row wins. With no match
+            ' nothing is written.
             For m = 0 To UltraGrid_IPV4.Rows.Count - 1
                 Application.DoEvents()
                 Dim site = UltraGrid_IPV4.Rows(m).Cells("Black List Server").Text
@@ -291,6 +291,9 @@ Partial Public Class mainForm
 
                 Application.DoEvents()
             Next
+            If found = False Then
+                Return
+            End If
 
             Dim cv As String = ""
             cv = UltraGrid_IPV4.Rows(rowindex).Cells("Black Listed").Text
@@ -316,8 +319,8 @@ Partial Public Class mainForm
                     End If
                     Application.DoEvents()
                     UltraGrid_IPV4.Rows(rowindex).Cells("Black Listed").Value = "YES"
-                    ' A description is written only when the answer had no value. Otherwise the
-                    ' return value is shown instead.
+                    ' An answer with no value shows {null}; otherwise the return value and the
+                    ' description of that code.
                     If output = "" Then
                         UltraGrid_IPV4.Rows(rowindex).Cells("Return Value").Value = "{null}"
                         If desc = "" Then
@@ -327,6 +330,7 @@ Partial Public Class mainForm
                         End If
                     Else
                         UltraGrid_IPV4.Rows(rowindex).Cells("Return Value").Value = output
+                        UltraGrid_IPV4.Rows(rowindex).Cells("Description").Value = desc
                     End If
                     UltraGrid_IPV4.Rows(rowindex).Cells("Status").Value = "Done"
                     UltraGrid_IPV4.Rows(rowindex).Cells("Printer").Value = "Done"

@@ -63,7 +63,7 @@ Module mainModule
                 End If
 
                 ' A missing style file throws here and leaves the form unstyled.
-                Infragistics.Win.AppStyling.StyleManager.Load(path + "\styles\" + style)
+                Infragistics.Win.AppStyling.StyleManager.Load(path + "\Styles\" + style)
 
                 'Background Color
 

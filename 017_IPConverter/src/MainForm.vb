@@ -271,7 +271,8 @@ Public Class MainForm
             Dim testresults As AddressType
             testresults = detectIPversion(txtIPaddress.Text)
 
-            If testresults = AddressType.Host Then
+            ' Hex digits and the "0x" prefix are letters, which detectIPversion reports as Host.
+            If testresults = AddressType.Host And Not UCase(txtIPaddress.Text).Contains("0X") Then
                 'this routine detects formatting ':::' or '.....'
                 'not enough parts, hence an invalid address
                 MessageBox.Show("The IP Address you entered appears to be invalid. Please verify the IP Address and try again.", "Invalid IP Address", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -337,13 +338,11 @@ Public Class MainForm
                     ElseIf txtIPaddress.Text.ToString.Contains("2002:") Then
                         '2002:hhhh:hhhh:0000:0000:...  becomes hhhh:hhhh
                         lblStatus.Text = "IPv4 Address Detected in IPv6 Address"
-                        ' Contains matches "2002:" anywhere in the text. Parts 1 and 2 are joined
-                        ' without padding, so both groups must be written with all four digits:
-                        ' "2002:c000:020a::" gives "c000020a", while "2002:c000:20a::" gives a
-                        ' different number.
+                        ' Contains matches "2002:" anywhere in the text. Parts 1 and 2 are padded
+                        ' to four digits and joined: "2002:c000:20a::" gives "c000020a".
                         iparr = Strings.Split(txtIPaddress.Text, ":", -1, CompareMethod.Binary)
                         'e.g. 193.0.10.210 becomes "c100"& ":" &"0ad2"
-                        strmid = iparr(1).ToString & iparr(2).ToString
+                        strmid = iparr(1).ToString.PadLeft(4, "0"c) & iparr(2).ToString.PadLeft(4, "0"c)
                         y1 = hextoint(strmid)
                         'create a long ipv4 for display purposes
                         xsub = LongToIP(y1)
@@ -352,10 +351,10 @@ Public Class MainForm
                     ElseIf UCase(txtIPaddress.Text.ToString).ToString.Contains(":FFFF:") Then
                         'handle ::ffff:827e:0868<<suffix hextets
                         lblStatus.Text = "IPv4 Address Detected in IPv6 Address"
-                        ' The text after ":FFFF:" holds the two trailing groups, e.g. "827E:0868";
-                        ' removing the colon joins them, so again each group needs four digits.
+                        ' The text after ":FFFF:" holds the two trailing groups, e.g. "827E:868";
+                        ' each group is padded to four digits and the two are joined.
                         iparr = Strings.Split(UCase(txtIPaddress.Text), ":FFFF:", -1, CompareMethod.Binary)
-                        tempHex = Replace(iparr(1).ToString, ":", "")
+                        tempHex = String.Join("", Array.ConvertAll(Split(iparr(1).ToString, ":"), Function(g) g.PadLeft(4, "0"c)))
                         y2 = hextoint(tempHex)
                         'create a long ipv4 for display purposes
                         xsub = LongToIP(y2)
@@ -372,7 +371,7 @@ Public Class MainForm
 
                         If iparr.Length = 4 Then
 
-                            strToLng = iparr(2).ToString & iparr(3).ToString
+                            strToLng = iparr(2).ToString.PadLeft(4, "0"c) & iparr(3).ToString.PadLeft(4, "0"c)
                             y2 = hextoint(strToLng)
                             'create a long ipv4 for display purposes
                             xsub = LongToIP(y2)
@@ -412,12 +411,11 @@ Public Class MainForm
                     lblStatus.Text = "Hexadecimal IPv4 Address Detected"
                     Dim strvalue, newstr, ipstring As String
 
-                    ' CompareMethod.Text removes "0x" in either case. The four parts are joined
-                    ' without padding, so each byte must be given as two digits:
-                    ' "0xC0.0x00.0x02.0x0A" joins to "C000020A".
+                    ' CompareMethod.Text removes "0x" in either case. Each byte is padded to two
+                    ' digits and the four are joined: "0xC0.0x0.0x02.0xA" joins to "C000020A".
                     strvalue = Replace(txtIPaddress.Text.ToString, "0X", "", 1, -1, CompareMethod.Text)
                     Dim ipv4array As System.Array = Split(strvalue, ".")
-                    newstr = ipv4array(0).ToString & ipv4array(1).ToString & ipv4array(2).ToString & ipv4array(3).ToString
+                    newstr = ipv4array(0).ToString.PadLeft(2, "0"c) & ipv4array(1).ToString.PadLeft(2, "0"c) & ipv4array(2).ToString.PadLeft(2, "0"c) & ipv4array(3).ToString.PadLeft(2, "0"c)
 
                     ipstring = LongToIP(hextoint(newstr))
                     IpToInteger(ipstring.ToString)
@@ -638,7 +636,8 @@ Public Class MainForm
                 Return (New System.Net.IPAddress(ipAddr)).ToString
 
             Catch ex As Exception
-                Return ex.Message
+                ' No address: IpToInteger then shows its error box.
+                Return ""
             End Try
 
         Catch ex As Exception
@@ -795,12 +794,12 @@ Public Class MainForm
     Private Sub document_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles document.PrintPage
         Try
 
-            ' Windows paths ignore case, so this is the same folder as "\Print\" used below.
+            ' The same folder, in the same case, as the file below.
             If Not System.IO.Directory.Exists(Application.UserAppDataPath & "\print\") Then
                 System.IO.Directory.CreateDirectory(Application.UserAppDataPath & "\print\")
             End If
 
-            Dim fs As New FileStream(Application.UserAppDataPath & "\Print\Current.txt", FileMode.OpenOrCreate, FileAccess.ReadWrite)
+            Dim fs As New FileStream(Application.UserAppDataPath & "\print\Current.txt", FileMode.OpenOrCreate, FileAccess.ReadWrite)
             Dim sw As New StreamWriter(fs)
 
             Dim copyText As String
@@ -867,7 +866,11 @@ Public Class MainForm
 
             If Ipv6enabled = 0 Then
 
-                detect()
+                ' Once IPv6 is found, the answer is saved and the check is not run again.
+                If detect() Then
+                    My.Settings.Ipv6Installed = 1
+                    My.Settings.Save()
+                End If
 
             End If
 

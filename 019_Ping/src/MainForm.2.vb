@@ -29,8 +29,7 @@ Partial Public Class MainForm
 
 	Private Sub Form1_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
 		Try
-			' TTL is not copied here because it is kept in My.Settings directly. Timeout and hosts
-			' are not written here.
+			' Timeout and hosts are not written here.
 			My.Settings.dont_fragment = zzdontfragment
 			My.Settings.failure_play = zzplayfailure
 			My.Settings.success_play = zzplaysuccess
@@ -483,8 +482,7 @@ Partial Public Class MainForm
 		'check valid IP version
 
 		Try
-			' newping sets zzipv6 to False each time, so this check compares against the value
-			' left from the last ping.
+			zzipv6 = (zzIPVersion = 6)
 			If detectIPversion(ipadd) = AddressType.IPv6 Then
 				If zzipv6 = False Then
 					output_text("IPv4 selected but IPv6 Address detected : Changed to IPv6")
@@ -623,10 +621,121 @@ Partial Public Class MainForm
 			lm.Value = ypos
 			ttlText.Text = ypos
 			My.Settings.ttl = ypos
+			zzttl = ypos
 
 		Catch ex As Exception
 			Errors.WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
 		End Try
+	End Sub
+
+	' Ping starts pinging the host in the combo box; while pinging, the same button stops.
+	Private Sub btnPing_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPing.Click
+		If is_pinging Then
+			is_pinging = False
+			btnPing.Text = "Ping"
+			cboHOST.Enabled = True
+			set_status("Stopped")
+		Else
+			btnPing.Text = "Stop"
+			cboHOST.Enabled = False
+			zzPingClicked()
+		End If
+	End Sub
+
+	' Timeout, packet size and frequency: a gauge click (mapped as ttlGuage_MouseDown maps it), the
+	' scroll bar or the text sets the value; the other controls of that dashboard follow.
+	Private Sub dashGauge_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles tiGauge.MouseDown, psGuage.MouseDown, Gaugepktfreq.MouseDown
+		Try
+			Dim gauge As UltraGauge = sender
+			Dim na As NumericAxis = CType(gauge.Gauges(0), LinearGauge).Scales(4).Axis
+			Dim UNITSHIFT As Integer = Int(gauge.Width * 0.11)
+			set_dashvalue(sender, Int((e.X - UNITSHIFT) * (na.EndValue / (gauge.Width - (UNITSHIFT * 2)))))
+		Catch ex As Exception
+			Errors.WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
+		End Try
+	End Sub
+
+	Private Sub dashScroll_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tiScroll.ValueChanged, psScroll.ValueChanged, pfScroll.ValueChanged
+		If zzFormLoaded Then set_dashvalue(sender, sender.Value)
+	End Sub
+
+	Private Sub dashText_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tiText.ValueChanged, psText.ValueChanged, pfText.ValueChanged
+		If zzFormLoaded AndAlso IsNumeric(sender.Text) Then set_dashvalue(sender, CInt(sender.Text))
+	End Sub
+
+	Private Sub set_dashvalue(ByVal source As Object, ByVal value As Integer)
+		Dim gauge As UltraGauge = tiGauge, scroll As UltraScrollBar = tiScroll, text As Infragistics.Win.UltraWinEditors.UltraTextEditor = tiText
+		If source Is psGuage OrElse source Is psScroll OrElse source Is psText Then gauge = psGuage : scroll = psScroll : text = psText
+		If source Is Gaugepktfreq OrElse source Is pfScroll OrElse source Is pfText Then gauge = Gaugepktfreq : scroll = pfScroll : text = pfText
+		Dim lscale As LinearGaugeScale = CType(gauge.Gauges(0), LinearGauge).Scales(4)
+		If value < 1 Then value = 1
+		If value > lscale.Axis.EndValue Then value = lscale.Axis.EndValue
+		If gauge Is tiGauge Then zzTimeOut = value
+		If gauge Is psGuage Then zzpacketsize = value
+		If gauge Is Gaugepktfreq Then
+			zzpacketfreq = value
+			Timer1.Interval = zzpacketfreq * 1000
+		End If
+		lscale.Markers(0).Value = value
+		If scroll.Value <> value Then scroll.Value = value
+		If text.Text <> CStr(value) Then text.Text = value
+	End Sub
+
+	' The options take effect from the next ping; the time stamp settings are read by newping.
+	Private Sub Options_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkRandomData.CheckedChanged, chkSndSuccess.CheckedChanged, chkSNDFailure.CheckedChanged, chkDF.CheckedChanged, chkInputtime.CheckedChanged, radIPVersion.ValueChanged, lbltimeformat.ValueChanged
+		If Not zzFormLoaded Then Exit Sub
+		zzRandomData = chkRandomData.Checked
+		zzplaysuccess = chkSndSuccess.Checked
+		zzplayfailure = chkSNDFailure.Checked
+		zzdontfragment = chkDF.Checked
+		zzIPVersion = radIPVersion.Value
+		My.Settings.inputtime = chkInputtime.Checked
+		My.Settings.timestring = lbltimeformat.Text
+	End Sub
+
+	Private Sub UltraToolbarsManager1_ToolClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs) Handles UltraToolbarsManager1.ToolClick
+		Try
+			Select Case e.Tool.Key
+				Case "Export"
+					Dim dlg As New SaveFileDialog With {.Filter = "Text Files (*.txt)|*.txt", .FileName = "PingPlus.txt"}
+					If dlg.ShowDialog() = Windows.Forms.DialogResult.OK Then RichTextBox1.SaveFile(dlg.FileName, RichTextBoxStreamType.PlainText)
+				Case "Print"
+					document = New System.Drawing.Printing.PrintDocument
+					UltraPrintPreviewDialog1.Document = document
+					UltraPrintPreviewDialog1.ShowDialog()
+				Case "Save Settings"
+					Form1_Disposed(Me, EventArgs.Empty)
+					My.Settings.Save()
+				Case "Exit"
+					Me.Close()
+				Case "Copy"
+					If RichTextBox1.Text <> "" Then Clipboard.SetText(RichTextBox1.Text)
+				Case "Ping Plus Log"
+					RichLogger.Visible = Not RichLogger.Visible
+					RichLogger.BringToFront()
+				Case "About"
+					About.ShowDialog()
+				Case "Contents"
+					LoadHelpFile()
+				Case "Submit Feedback"
+					SubmitFeedback()
+			End Select
+		Catch ex As Exception
+			Errors.WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
+		End Try
+	End Sub
+
+	' Prints the ping output, a page at a time.
+	Private printline As Integer
+	Private Sub document_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles document.PrintPage
+		Dim y As Single = e.MarginBounds.Top
+		Do While printline < RichTextBox1.Lines.Length AndAlso y + RichTextBox1.Font.Height <= e.MarginBounds.Bottom
+			e.Graphics.DrawString(RichTextBox1.Lines(printline), RichTextBox1.Font, Brushes.Black, e.MarginBounds.Left, y)
+			y += RichTextBox1.Font.Height
+			printline += 1
+		Loop
+		e.HasMorePages = printline < RichTextBox1.Lines.Length
+		If Not e.HasMorePages Then printline = 0
 	End Sub
 
 End Class

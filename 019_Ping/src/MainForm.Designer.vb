@@ -6,6 +6,7 @@ Imports Infragistics.Win.UltraWinEditors
 Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinToolbars
 Imports Infragistics.Win.Printing
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class MainForm
   Inherits System.Windows.Forms.Form
 

@@ -118,4 +118,8 @@ Partial Public Class MainForm
     ''' </summary>
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
 
+    ' The ping threads hand their text and status to the UI thread through these.
+    Delegate Sub Outputcaller(ByVal text As String)
+    Delegate Sub set_statusCaller(ByVal text As String)
+
 End Class

@@ -193,8 +193,7 @@ Partial Public Class MainForm
         Dim p As New System.Net.NetworkInformation.Ping
         hostweb = LCase(hostname)
         If hostweb.Contains("www.") Then
-            hostnamesplit2 = Split(hostweb, ".")
-            hostnamesplit = (hostnamesplit2(1) + ".") + hostnamesplit2(2)
+            hostnamesplit = Mid(hostweb, InStr(hostweb, "www.") + 4)
         Else
             hostnamesplit = hostweb
         End If
@@ -358,9 +357,9 @@ Partial Public Class MainForm
         ElseIf (hostnamesplit.Contains(".tm")) Then
             HostCheckout = hostnamesplit
         Else
-            ' A name with none of the listed endings gets ".com" added, so "localhost" is looked
-            ' up as "localhost.com".
-            hostnamesplit = hostnamesplit + ".com"
+            ' A single name with no ending at all gets ".com" added, so "garlavo" is looked up as
+            ' "garlavo.com"; a dotted name with another ending is kept as typed.
+            If Not hostnamesplit.Contains(".") Then hostnamesplit = hostnamesplit + ".com"
             HostCheckout = hostnamesplit
         End If
     End Sub

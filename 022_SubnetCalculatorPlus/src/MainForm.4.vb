@@ -496,7 +496,7 @@ Partial Public Class MainForm
                     Exit Sub
                 End If
 
-                stringarray(0) = LongToIP(c + (c - Lowadd) * SubIPLong)
+                stringarray(0) = LongToIP(c)
 
                 stringarray(1) = SubCalc.SubnetMASk
                 stringarray(2) = "Generated Using The IP Address " & SubCalc.IPAddress & " and the Subnet Mask " & SubCalc.SubnetMASk

@@ -77,7 +77,7 @@ Partial Public Class MainForm
                         'and saves that in hostbits
 
                         .SubnetMASk = cmbClassfulSubnetMask.Text                            ' in zzipadd class module subnetmask is the text value that is inside of the combo box assinged
-                        .cur_wildcard = LongToIP(&H1FFFFFFFFL - SubnetMaskLong4)            'subtracts the subnet mask from &H1FFFFFFFF
+                        .cur_wildcard = LongToIP(&HFFFFFFFFL - SubnetMaskLong4)             'subtracts the subnet mask from &HFFFFFFFF
 
 
                         Try                                                                 'This try catch block is getting the netmask and assigns it to NetworkBits, to determine what class an address belongs to     
@@ -320,7 +320,7 @@ Partial Public Class MainForm
             'and saves that in hostbits
 
             zzIPADD.SubnetMASk = cmbClassfulSubnetMask.Text                            ' in zzipadd class module subnetmask is the text value that is inside of the combo box assinged
-            zzIPADD.cur_wildcard = LongToIP(&H1FFFFFFFFL - Subnet_mask_for_classful_long)             'subtracts the subnet mask from &H1FFFFFFFF
+            zzIPADD.cur_wildcard = LongToIP(&HFFFFFFFFL - Subnet_mask_for_classful_long)              'subtracts the subnet mask from &HFFFFFFFF
 
 
             ' zzIPADD.netmask is read in the next statement, so this call has to stay ahead of it.
@@ -504,6 +504,7 @@ Partial Public Class MainForm
     ''' them in the grid.
     ''' </summary>
     Private Sub btnSubnetIpv6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubnetIpv6.Click
+      Try
         ' Old rows are removed before new ones are added, so runs do not accumulate.
         dsIpv6.Rows.Clear()
 
@@ -581,6 +582,10 @@ Partial Public Class MainForm
             crow.Cells("Subnetted Address Prefix").Value = iTemp.ToString
 
         Next i
+      Catch ex As Exception
+        ' A prefix, length or bit count that does not convert is logged, and nothing is listed.
+        WriteToErrorLog(ex.Message & " - Code 990 ", ex.StackTrace, ex.Source, True)
+      End Try
 
     End Sub
 
@@ -630,9 +635,12 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub txtIPv6Prefixlength_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtIPv6Prefixlength.ValueChanged
-        Dim prefixlen As Integer
-        prefixlen = CInt(Me.txtIPv6Prefixlength.Text)
-        updateipv6labels()
+        Try
+            Dim prefixlen As Integer
+            prefixlen = CInt(Me.txtIPv6Prefixlength.Text)
+            updateipv6labels()
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub txtIPv6SubnetBits_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtIPv6SubnetBits.ValueChanged

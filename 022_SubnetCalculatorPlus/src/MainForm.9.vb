@@ -660,8 +660,6 @@ Partial Public Class MainForm
     End Sub
 
     Public Delegate Sub AddClassfulRowcallback(ByVal subnetmask As String, ByVal ipadd As String)
-    Public Delegate Sub SetTextCallback(ByVal text As String)
-    Public Delegate Sub SetbtnTextCallback(ByVal text As String, ByVal btn As System.Windows.Forms.Control)
 
     Public Structure SubnetCalc
         Public IPAddress As String

@@ -3,23 +3,27 @@ Option Strict Off
 Imports System.IO
 
 Module Errors
-    Public Sub WriteToErrorLog(ByVal msg As String, ByVal stkTrace As String, ByVal title As String)
+    ' The shared mainModule logs with an exception or a notify flag; this log never notifies.
+    Public Sub WriteToErrorLog(ByVal ex As Exception, Optional ByVal NotifyUser As Boolean = False)
+        WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source)
+    End Sub
+    Public Sub WriteToErrorLog(ByVal msg As String, ByVal stkTrace As String, ByVal title As String, Optional ByVal NotifyUser As Boolean = False)
         ' Any failure while logging is discarded, so this never raises to the caller.
         Try
-            Main_AppPath()
+            UserAppData.Main_AppPath()
             Dim fs As FileStream
             Dim s As StreamWriter
 
-            If Not Directory.Exists(SettingsPath & "\LogFiles\Errors\TFTPServer\") Then
-                Directory.CreateDirectory(SettingsPath & "\LogFiles\Errors\TFTPServer\")
+            If Not Directory.Exists(UserAppData.SettingsPath & "\LogFiles\Errors\TFTPServer\") Then
+                Directory.CreateDirectory(UserAppData.SettingsPath & "\LogFiles\Errors\TFTPServer\")
             End If
 
-            fs = New FileStream(SettingsPath & "\LogFiles\Errors\TFTPServer\errlog.txt", FileMode.OpenOrCreate, FileAccess.ReadWrite)
+            fs = New FileStream(UserAppData.SettingsPath & "\LogFiles\Errors\TFTPServer\errlog.txt", FileMode.OpenOrCreate, FileAccess.ReadWrite)
             s = New StreamWriter(fs)
             s.Close()
             fs.Close()
 
-            fs = New FileStream(SettingsPath & "\LogFiles\Errors\TFTPServer\errlog.txt", FileMode.Append, FileAccess.Write)
+            fs = New FileStream(UserAppData.SettingsPath & "\LogFiles\Errors\TFTPServer\errlog.txt", FileMode.Append, FileAccess.Write)
             s = New StreamWriter(fs)
             s.Write("Title: " & title & vbNewLine)
             s.Write("Message: " & msg & vbNewLine)

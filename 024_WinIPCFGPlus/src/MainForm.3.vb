@@ -106,7 +106,7 @@ Partial Public Class MainForm
             txtDNSSuffix.Text = ""
             txtPhysicalAdd.Text = ""
             cmbDefaultgateway.Items.Clear()
-            chkBIOS.CheckState = CheckState.Unchecked
+            chkTCPIP.CheckState = CheckState.Unchecked
             txtDHCPserver.Text = ""
 
             ' Indexing GetAllNetworkInterfaces by combo position relies on it returning adapters
@@ -142,7 +142,12 @@ Partial Public Class MainForm
                 If finter.Supports(NetworkInterfaceComponent.IPv6) Then
                     Dim IPV6int As IPv6InterfaceProperties = IPprops.GetIPv6Properties
                     If IPV6int IsNot Nothing Then
-                        lblMTU6.Text = IPV6int.Mtu
+                        ' Mono has no IPv6 MTU (NotImplementedException): the box stays empty
+                        ' and the rest of the tab is still filled.
+                        Try
+                            lblMTU6.Text = IPV6int.Mtu
+                        Catch ex As NotImplementedException
+                        End Try
                     End If
                 End If
             End If
@@ -168,9 +173,9 @@ Partial Public Class MainForm
             txtDNSSuffix.Text = finter.GetIPProperties().DnsSuffix
 
             If NetworkInterface.GetAllNetworkInterfaces()(cmbNICv6.SelectedIndex).GetIPProperties().IsDnsEnabled = True Then
-                chkBIOS.CheckState = CheckState.Checked
+                chkTCPIP.CheckState = CheckState.Checked
             Else
-                chkBIOS.CheckState = CheckState.Unchecked
+                chkTCPIP.CheckState = CheckState.Unchecked
             End If
 
             Dim val2 As Integer = finter.GetIPProperties().DhcpServerAddresses.Count

@@ -44,7 +44,7 @@ Partial Public Class MainForm
             C = C + UltraLabel12.Text & " - " & lblLObtained.Text & vbCrLf
             C = C + UltraLabel13.Text & " - " & lblLExpires.Text & vbCrLf
             C = C + UltraLabel19.Text & " - " & lblHost.Text & vbCrLf
-            C = C + UltraLabel20.Text & " - " & cmbDNS.Items.ToString & vbCrLf
+            C = C + UltraLabel20.Text & " - " & String.Join(" ", cmbDNS.Items) & vbCrLf
             C = C + UltraLabel21.Text & " - " & lblNode.Text & vbCrLf
             C = C + UltraLabel22.Text & " - " & lblScopeID.Text & vbCrLf
             C = C + UltraLabel24.Text & " - " & chkRouting.CheckedValue.ToString.ToString & vbCrLf
@@ -153,7 +153,7 @@ Partial Public Class MainForm
             C = C + UltraLabel12.Text & " - " & lblLObtained.Text & vbCrLf
             C = C + UltraLabel13.Text & " - " & lblLExpires.Text & vbCrLf
             C = C + UltraLabel19.Text & " - " & lblHost.Text & vbCrLf
-            C = C + UltraLabel20.Text & " - " & cmbDNS.Items.ToString & vbCrLf
+            C = C + UltraLabel20.Text & " - " & String.Join(" ", cmbDNS.Items) & vbCrLf
             C = C + UltraLabel21.Text & " - " & lblNode.Text & vbCrLf
             C = C + UltraLabel22.Text & " - " & lblScopeID.Text & vbCrLf
             C = C + UltraLabel24.Text & " - " & chkRouting.CheckedValue.ToString & vbCrLf

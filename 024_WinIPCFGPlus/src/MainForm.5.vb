@@ -99,7 +99,7 @@ Partial Public Class MainForm
                     strWriteToTextFile = strWriteToTextFile & UltraLabel12.Text & " - " & lblLObtained.Text & vbCrLf
                     strWriteToTextFile = strWriteToTextFile & UltraLabel13.Text & " - " & lblLExpires.Text & vbCrLf
                     strWriteToTextFile = strWriteToTextFile & UltraLabel19.Text & " - " & lblHost.Text & vbCrLf
-                    strWriteToTextFile = strWriteToTextFile & UltraLabel20.Text & " - " & cmbDNS.Items.ToString & vbCrLf
+                    strWriteToTextFile = strWriteToTextFile & UltraLabel20.Text & " - " & String.Join(" ", cmbDNS.Items) & vbCrLf
                     ' The line order matches the HTML, CSV and combined exports. When adding or
                     ' removing a field, keep all six IPv4 listings in step.
                     strWriteToTextFile = strWriteToTextFile & UltraLabel21.Text & " - " & lblNode.Text & vbCrLf
@@ -158,7 +158,7 @@ Partial Public Class MainForm
                     strWriteToTextFile = strWriteToTextFile & UltraLabel12.Text & " - " & lblLObtained.Text & vbCrLf & "<br>"
                     strWriteToTextFile = strWriteToTextFile & UltraLabel13.Text & " - " & lblLExpires.Text & vbCrLf & "<br>"
                     strWriteToTextFile = strWriteToTextFile & UltraLabel19.Text & " - " & lblHost.Text & vbCrLf & "<br>"
-                    strWriteToTextFile = strWriteToTextFile & UltraLabel20.Text & " - " & cmbDNS.Items.ToString & vbCrLf & "<br>"
+                    strWriteToTextFile = strWriteToTextFile & UltraLabel20.Text & " - " & String.Join(" ", cmbDNS.Items) & vbCrLf & "<br>"
                     strWriteToTextFile = strWriteToTextFile & UltraLabel21.Text & " - " & lblNode.Text & vbCrLf & "<br>"
                     strWriteToTextFile = strWriteToTextFile & UltraLabel22.Text & " - " & lblScopeID.Text & vbCrLf & "<br>"
                     strWriteToTextFile = strWriteToTextFile & UltraLabel24.Text & " - " & chkRouting.CheckedValue.ToString & vbCrLf & "<br>"
@@ -207,7 +207,7 @@ Partial Public Class MainForm
                     strWriteToTextFile = strWriteToTextFile & UltraLabel12.Text & " , " & lblLObtained.Text & vbCrLf
                     strWriteToTextFile = strWriteToTextFile & UltraLabel13.Text & " , " & lblLExpires.Text & vbCrLf
                     strWriteToTextFile = strWriteToTextFile & UltraLabel19.Text & " , " & lblHost.Text & vbCrLf
-                    strWriteToTextFile = strWriteToTextFile & UltraLabel20.Text & " , " & cmbDNS.Items.ToString & vbCrLf
+                    strWriteToTextFile = strWriteToTextFile & UltraLabel20.Text & " , " & String.Join(" ", cmbDNS.Items) & vbCrLf
                     strWriteToTextFile = strWriteToTextFile & UltraLabel21.Text & " , " & lblNode.Text & vbCrLf
                     strWriteToTextFile = strWriteToTextFile & UltraLabel22.Text & " , " & lblScopeID.Text & vbCrLf
                     strWriteToTextFile = strWriteToTextFile & UltraLabel24.Text & " , " & chkRouting.CheckedValue.ToString & vbCrLf
@@ -358,7 +358,7 @@ Partial Public Class MainForm
                     strWriteToTextFile = strWriteToTextFile & UltraLabel12.Text & " - " & lblLObtained.Text & vbCrLf
                     strWriteToTextFile = strWriteToTextFile & UltraLabel13.Text & " - " & lblLExpires.Text & vbCrLf
                     strWriteToTextFile = strWriteToTextFile & UltraLabel19.Text & " - " & lblHost.Text & vbCrLf
-                    strWriteToTextFile = strWriteToTextFile & UltraLabel20.Text & " - " & cmbDNS.Items.ToString & vbCrLf
+                    strWriteToTextFile = strWriteToTextFile & UltraLabel20.Text & " - " & String.Join(" ", cmbDNS.Items) & vbCrLf
                     strWriteToTextFile = strWriteToTextFile & UltraLabel21.Text & " - " & lblNode.Text & vbCrLf
                     strWriteToTextFile = strWriteToTextFile & UltraLabel22.Text & " - " & lblScopeID.Text & vbCrLf
                     strWriteToTextFile = strWriteToTextFile & UltraLabel24.Text & " - " & chkRouting.CheckedValue.ToString & vbCrLf
@@ -417,7 +417,7 @@ Partial Public Class MainForm
                     strWriteToTextFile = strWriteToTextFile & UltraLabel12.Text & " - " & lblLObtained.Text & vbCrLf & "<br>"
                     strWriteToTextFile = strWriteToTextFile & UltraLabel13.Text & " - " & lblLExpires.Text & vbCrLf & "<br>"
                     strWriteToTextFile = strWriteToTextFile & UltraLabel19.Text & " - " & lblHost.Text & vbCrLf & "<br>"
-                    strWriteToTextFile = strWriteToTextFile & UltraLabel20.Text & " - " & cmbDNS.Items.ToString & vbCrLf & "<br>"
+                    strWriteToTextFile = strWriteToTextFile & UltraLabel20.Text & " - " & String.Join(" ", cmbDNS.Items) & vbCrLf & "<br>"
                     strWriteToTextFile = strWriteToTextFile & UltraLabel21.Text & " - " & lblNode.Text & vbCrLf & "<br>"
                     strWriteToTextFile = strWriteToTextFile & UltraLabel22.Text & " - " & lblScopeID.Text & vbCrLf & "<br>"
                     strWriteToTextFile = strWriteToTextFile & UltraLabel24.Text & " - " & chkRouting.CheckedValue.ToString & vbCrLf & "<br>"
@@ -476,7 +476,7 @@ Partial Public Class MainForm
                     strWriteToTextFile = strWriteToTextFile & UltraLabel12.Text & " , " & lblLObtained.Text & vbCrLf
                     strWriteToTextFile = strWriteToTextFile & UltraLabel13.Text & " , " & lblLExpires.Text & vbCrLf
                     strWriteToTextFile = strWriteToTextFile & UltraLabel19.Text & " , " & lblHost.Text & vbCrLf
-                    strWriteToTextFile = strWriteToTextFile & UltraLabel20.Text & " , " & cmbDNS.Items.ToString & vbCrLf
+                    strWriteToTextFile = strWriteToTextFile & UltraLabel20.Text & " , " & String.Join(" ", cmbDNS.Items) & vbCrLf
                     strWriteToTextFile = strWriteToTextFile & UltraLabel21.Text & " , " & lblNode.Text & vbCrLf
                     strWriteToTextFile = strWriteToTextFile & UltraLabel22.Text & " , " & lblScopeID.Text & vbCrLf
                     strWriteToTextFile = strWriteToTextFile & UltraLabel24.Text & " , " & chkRouting.CheckedValue.ToString & vbCrLf

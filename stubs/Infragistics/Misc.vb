@@ -9,11 +9,24 @@ Namespace Infragistics.Win.Misc
         Office2003 = 2
         VisualStudio2005 = 3
         XP = 4
+        Office2003Compatible = 5
+        OfficeXP = 6
+    End Enum
+
+    Public Enum GroupBoxBorderStyle
+        [Default] = 0
+        Rectangular3D = 1
+        RectangularInset = 2
+        RectangularSolid = 3
+        Rounded = 4
+        None = 5
+        FlatNoneCaptionCenterParentStyle = 6
     End Enum
 
     Public Enum GroupBoxCaptionAlignment
         [Default] = 0
         Near = 1
+        Left = 1
         Center = 2
         Far = 3
     End Enum
@@ -24,6 +37,7 @@ Namespace Infragistics.Win.Misc
 
         Public Property ViewStyle As GroupBoxViewStyle
         Public Property CaptionAlignment As GroupBoxCaptionAlignment
+        Public Property BorderStyle As GroupBoxBorderStyle
         Public Property Appearance As Infragistics.Win.Appearance
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -57,6 +71,10 @@ Namespace Infragistics.Win.Misc
             End Set
         End Property
         Public Property BorderStyleOuter As Infragistics.Win.UIElementBorderStyle
+        Public Property UseHotTracking As Infragistics.Win.DefaultableBoolean
+        Public Property HotTrackAppearance As Infragistics.Win.Appearance
+        Public Property BorderStyleInner As Infragistics.Win.UIElementBorderStyle
+        Public Property UseAppStyling As Boolean = True
     End Class
 
 End Namespace
@@ -67,6 +85,7 @@ Namespace Infragistics.Win.Misc
         Inherits Button
         Public Property ButtonStyle As Infragistics.Win.UIElementButtonStyle
         Public Property Appearance As Infragistics.Win.Appearance
+        Public Property ImageTransparentColor As Color
     End Class
 
 End Namespace

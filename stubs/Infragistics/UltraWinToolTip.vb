@@ -21,6 +21,16 @@ Namespace Infragistics.Win.UltraWinToolTip
             End Set
         End Property
 
+        ''' <summary>A formatted text: shown as the tool tip with its tags left out.</summary>
+        Public Property ToolTipTextFormatted As String
+            Get
+                Return _text
+            End Get
+            Set(ByVal value As String)
+                ToolTipText = System.Text.RegularExpressions.Regex.Replace(If(value, ""), "<[^>]+>", "")
+            End Set
+        End Property
+
         Public Sub New()
         End Sub
         Public Sub New(ByVal text As String, ByVal image As Infragistics.Win.ToolTipImage, ByVal title As String, ByVal enabled As Infragistics.Win.DefaultableBoolean)

@@ -13,6 +13,20 @@ Namespace Infragistics.Win.UltraWinToolbars
         Floating = 4
     End Enum
 
+    Public Enum MenuAnimationStyle
+        [Default] = 0
+        None = 1
+        Random = 2
+        Unfold = 3
+        Slide = 4
+        Fade = 5
+    End Enum
+
+    Public Class ToolbarSettings
+        Public Property Appearance As Infragistics.Win.Appearance
+        Public Property BorderStyleDocked As Infragistics.Win.UIElementBorderStyle
+    End Class
+
     Public Enum ToolbarStyle
         [Default] = 0
         Office2000 = 1
@@ -21,6 +35,13 @@ Namespace Infragistics.Win.UltraWinToolbars
         VisualStudio2005 = 4
         WindowsXP = 5
         Office2007 = 6
+    End Enum
+
+    Public Enum ToolTipDisplayStyle
+        [Default] = 0
+        Microsoft = 1
+        None = 2
+        Office2007 = 3
     End Enum
 
     Public Enum ToolDisplayStyle
@@ -135,6 +156,13 @@ Namespace Infragistics.Win.UltraWinToolbars
             End Get
         End Property
 
+        ''' <summary>The same props as SharedProps (the designers set captions through it).</summary>
+        Public ReadOnly Property SharedPropsInternal As SharedProps
+            Get
+                Return SharedProps
+            End Get
+        End Property
+
         Public ReadOnly Property ToolbarsManager As UltraToolbarsManager
             Get
                 Return Manager
@@ -174,6 +202,12 @@ Namespace Infragistics.Win.UltraWinToolbars
         Public Sub New(ByVal key As String)
             MyBase.New(key)
         End Sub
+        ''' <summary>A state button in an option set: checking it unchecks the others of the set.</summary>
+        Public Sub New(ByVal key As String, ByVal optionSetKey As String)
+            MyBase.New(key)
+            Me.OptionSetKey = optionSetKey
+        End Sub
+        Public Property OptionSetKey As String
         Public Property Checked As Boolean
             Get
                 Return DirectCast(Root, StateButtonTool)._checked
@@ -181,6 +215,11 @@ Namespace Infragistics.Win.UltraWinToolbars
             Set(ByVal value As Boolean)
                 Dim r As StateButtonTool = DirectCast(Root, StateButtonTool)
                 r._checked = value
+                If value AndAlso Not String.IsNullOrEmpty(r.OptionSetKey) AndAlso Manager IsNot Nothing Then
+                    For Each other In Manager.Tools.OfType(Of StateButtonTool)()
+                        If other IsNot r AndAlso other.OptionSetKey = r.OptionSetKey AndAlso other.Checked Then other.Checked = False
+                    Next
+                End If
                 For Each item As ToolStripItem In r.Items
                     Dim mi As ToolStripMenuItem = TryCast(item, ToolStripMenuItem)
                     If mi IsNot Nothing Then mi.Checked = value
@@ -211,12 +250,31 @@ Namespace Infragistics.Win.UltraWinToolbars
         Public Property DockedRow As Integer
         Public Property DockedPosition As DockedPosition = DockedPosition.Top
         Public Property Visible As Boolean = True
+        Public Property FloatingLocation As Point
+        Public Property FloatingSize As Size
+        Public ReadOnly Property Settings As New ToolbarSettings
         Public ReadOnly Property NonInheritedTools As New KeyedList(Of ToolBase)(Function(t) t.Key)
         Public ReadOnly Property Tools As KeyedList(Of ToolBase)
             Get
                 Return NonInheritedTools
             End Get
         End Property
+    End Class
+
+    Public Enum StateButtonMenuDisplayStyle
+        [Default] = 0
+        DisplayCheckmark = 1
+        DisplayToolImage = 2
+        AsPushButton = 3
+    End Enum
+
+    ''' <summary>A set of state buttons of which one is checked at a time (StateButtonTool.OptionSetKey).</summary>
+    Public Class OptionSet
+        Public Sub New(ByVal key As String)
+            Me.Key = key
+        End Sub
+        Public ReadOnly Property Key As String
+        Public Property AllowAllUp As Boolean = True
     End Class
 
     Public Class ToolClickEventArgs
@@ -243,6 +301,7 @@ Namespace Infragistics.Win.UltraWinToolbars
 
         Public ReadOnly Property Tools As New KeyedList(Of ToolBase)(Function(t) t.Key)
         Public ReadOnly Property Toolbars As New KeyedList(Of UltraToolbar)(Function(t) t.Key)
+        Public ReadOnly Property OptionSets As New KeyedList(Of OptionSet)(Function(o) o.Key)
         Public Property DockWithinContainer As Control
         Public Property DockWithinContainerBaseType As Type
         Public Property DesignerFlags As Integer
@@ -252,8 +311,10 @@ Namespace Infragistics.Win.UltraWinToolbars
         Public Property Style As ToolbarStyle
         Public Property ImageListSmall As ImageList
         Public Property ImageListLarge As ImageList
-        Public Property MenuAnimationStyle As Integer
+        Public Property MenuAnimationStyle As MenuAnimationStyle
         Public Property RuntimeCustomizationOptions As Integer
+        Public Property AlwaysShowMenusExpanded As Infragistics.Win.DefaultableBoolean
+        Public Property ToolTipDisplayStyle As ToolTipDisplayStyle
 
         Friend ReadOnly DockAreas As New List(Of UltraToolbarsDockArea)
         Private _built As Boolean
@@ -273,11 +334,32 @@ Namespace Infragistics.Win.UltraWinToolbars
             RaiseEvent ToolClick(Me, New ToolClickEventArgs(t))
         End Sub
 
+        Private ReadOnly _contextMenus As New Dictionary(Of Control, String)
+
+        ''' <summary>Gives the control the popup menu tool of this key as its context menu.</summary>
+        Public Sub SetContextMenuUltra(ByVal control As Control, ByVal popupMenuKey As String)
+            _contextMenus(control) = popupMenuKey
+            If _built Then BuildContextMenu(control, popupMenuKey)
+        End Sub
+
+        Private Sub BuildContextMenu(ByVal control As Control, ByVal popupMenuKey As String)
+            Dim popup As PopupMenuTool = TryCast(Tools.Find(popupMenuKey), PopupMenuTool)
+            If popup Is Nothing Then Exit Sub
+            Dim menu As New ContextMenuStrip
+            For Each child As ToolBase In popup.Tools
+                menu.Items.Add(MakeItem(child, False))
+            Next
+            control.ContextMenuStrip = menu
+        End Sub
+
         Private Sub Build()
             If _built OrElse DockWithinContainer Is Nothing Then Exit Sub
             _built = True
             For Each t As ToolBase In Tools
                 t.Manager = Me
+            Next
+            For Each pair In _contextMenus
+                BuildContextMenu(pair.Key, pair.Value)
             Next
             For Each bar As UltraToolbar In Toolbars
                 Dim strip As ToolStrip

@@ -40,6 +40,7 @@ Namespace Infragistics.Win
         Rounded1 = 10
         Rounded4 = 11
         TwoColor = 12
+        Rounded3 = 13
     End Enum
 
     Public Enum Alpha
@@ -68,19 +69,106 @@ Namespace Infragistics.Win
         WindowsVistaButton = 7
         PopupBorderless = 8
         ScenicRibbonButton = 9
+        Office2007Button = 10
+        WindowsXPCommandButton = 10
+        WindowsXPToolbarButton = 11
+        FlatBorderless = 12
+        OfficeXPButton = 13
+        WindowsXPButton = 14
+    End Enum
+
+    Public Enum GradientStyle
+        [Default] = 0
+        None = 1
+        Vertical = 2
+        Horizontal = 3
+        BackwardDiagonal = 4
+        ForwardDiagonal = 5
+        Elliptical = 6
+        Rectangular = 7
+        Circular = 8
+        VerticalBump = 9
+        HorizontalBump = 10
+        GlassTop37 = 11
+        GlassTop50 = 12
+    End Enum
+
+    Public Enum GradientAlignment
+        [Default] = 0
+        Element = 1
+        Client = 2
+        Container = 3
+        Form = 4
+    End Enum
+
+    Public Enum TextTrimming
+        [Default] = 0
+        None = 1
+        Character = 2
+        Word = 3
+        EllipsisCharacter = 4
+        EllipsisWord = 5
+        EllipsisPath = 6
+    End Enum
+
+    Public Enum HeaderStyle
+        [Default] = 0
+        Standard = 1
+        XPThemed = 2
+        WindowsXPCommand = 3
+        WindowsVista = 4
+    End Enum
+
+    Public Enum DropDownListAlignment
+        [Default] = 0
+        Left = 1
+        Right = 2
+        Center = 3
+    End Enum
+
+    Public Enum AutoCompleteMode
+        [Default] = 0
+        None = 1
+        Append = 2
+        Suggest = 3
+        SuggestAppend = 4
     End Enum
 
     ''' <summary>Holds the styling values the designers set; nothing is drawn from it but the colours a control copies.</summary>
+    Public Enum HAlign
+        [Default] = 0
+        Left = 1
+        Center = 2
+        Right = 3
+    End Enum
+
+    Public Enum VAlign
+        [Default] = 0
+        Top = 1
+        Middle = 2
+        Bottom = 3
+    End Enum
+
     Public Class Appearance
         Public Property BackColor As Color = Color.Empty
         Public Property BackColor2 As Color = Color.Empty
         Public Property ForeColor As Color = Color.Empty
         Public Property BorderColor As Color = Color.Empty
         Public Property BorderAlpha As Alpha
-        Public Property BackGradientStyle As Integer
+        Public Property BackGradientStyle As GradientStyle
+        Public Property BackGradientAlignment As GradientAlignment
+        Public Property BackColorAlpha As Alpha
+        Public Property BorderColor2 As Color = Color.Empty
+        Public Property BorderColor3DBase As Color = Color.Empty
+        Public Property AlphaLevel As Short
+        Public Property TextTrimming As TextTrimming
         Public Property TextHAlignAsString As String = ""
         Public Property TextVAlignAsString As String = ""
+        Public Property BackColorDisabled As Color = Color.Empty
+        Public Property ImageHAlign As HAlign
+        Public Property ImageVAlign As VAlign
         Public Property Image As Object
+        Public Property Cursor As Cursor
         Public Property FontData As New FontData
         Public Sub New()
         End Sub
@@ -94,6 +182,8 @@ Namespace Infragistics.Win
         Public Property Name As String
         Public Property SizeInPoints As Single
         Public Property Underline As DefaultableBoolean
+        Public Property BoldAsString As String
+        Public Property UnderlineAsString As String
     End Class
 
 End Namespace

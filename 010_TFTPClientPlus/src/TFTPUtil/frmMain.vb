@@ -170,7 +170,7 @@ Public Class frmMain
 
     Private Sub tsbAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            Dim form As New AboutForm
+            Dim form As New About
             form.ShowDialog(Me)
         Catch ex As System.Exception
             WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
@@ -416,7 +416,7 @@ Public Class frmMain
                 Case "Exit"
                     End
                 Case "About"
-                    Dim form As New AboutForm
+                    Dim form As New About
                     form.ShowDialog(Me)
                 Case "Settings"
                     ShowOptionsForm(sender, e)

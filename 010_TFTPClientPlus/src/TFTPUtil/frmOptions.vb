@@ -250,9 +250,8 @@ Public Class frmOptions
 
             Next
 
-            ' This is set for every logging method, after the selection above has already changed
-            ' the label and the controls' visibility.
-            Me.txtChangeMethod.Text = "TFTPClient"
+            ' The saved target of the logging method (log name, connection string, path or email settings).
+            Me.txtChangeMethod.Text = server.LoggingMethod(1)
 
             ' This default is kept when the key could not be opened or has no TFTPClientPath
             ' value.

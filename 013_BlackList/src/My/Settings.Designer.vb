@@ -109,6 +109,19 @@ Namespace My
                 Me("showprint") = value
             End Set
         End Property
+
+        ' The DNS server the blacklist and host name queries are sent to: the suite's stand-in on this machine.
+        ' A blank stored value (Mono writes blanks for settings not read before a save) gives the default.
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("127.0.0.1")> _
+        Public Property DNSServer() As String
+            Get
+                Dim value As String = CType(Me("DNSServer"), String)
+                Return If(String.IsNullOrWhiteSpace(value), CStr(Me.Properties("DNSServer").DefaultValue), value)
+            End Get
+            Set(ByVal value As String)
+                Me("DNSServer") = value
+            End Set
+        End Property
     End Class
 End Namespace
 

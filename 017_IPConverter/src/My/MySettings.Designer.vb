@@ -68,4 +68,16 @@ Namespace My
             End Set
         End Property
     End Class
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>  _
+    Friend Module MySettingsProperty
+        
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
+        Friend ReadOnly Property Settings() As Global.IP_Converter.My.MySettings
+            Get
+                Return Global.IP_Converter.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace

@@ -259,7 +259,7 @@ Friend Class frmMain
     End Sub
     Private Sub About_Click()
         Try
-            Dim aboutform As New AboutForm
+            Dim aboutform As New About
             aboutform.ShowDialog(Me)
         Catch ex As Exception
             WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source)
@@ -344,6 +344,20 @@ Friend Class frmMain
                 Me.tsmiStartStop.Text = "Start TFTP Server"
                 UpdateTitle("TFTP Server Plus - Not Running")
             End If
+        Catch ex As Exception
+            WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source)
+            lbLog.Items.Add("Error Log Location - " & UserAppData.AppPath & "\Errors\" & My.Application.ToString & "\")
+        End Try
+    End Sub
+
+    Private Sub StartTFTPServer()
+        Try
+            TFTPServerThread = New Thread(AddressOf tftp.StartListener)
+            TFTPServerThread.IsBackground = True
+            TFTPServerThread.Name = "TFTP Server Thread"
+            TFTPServerThread.Start()
+            SpinWait.SpinUntil(Function() tftp.IsListening OrElse Not TFTPServerThread.IsAlive, 2000)
+            tmrEvents.Start()
         Catch ex As Exception
             WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source)
             lbLog.Items.Add("Error Log Location - " & UserAppData.AppPath & "\Errors\" & My.Application.ToString & "\")
@@ -459,7 +473,7 @@ Friend Class frmMain
                 IPChanged = False
                 If optionsform.cboInterface.SelectedItem IsNot Nothing Then
                     selectedIP = optionsform.cboInterface.SelectedItem.ToString
-                    If selectedIP = "any" Then
+                    If selectedIP.ToLower = "any" Then
                         selectedIP = "0.0.0.0"
                     End If
                     If tftp.ListenerIPAddresses(0).ToString = selectedIP AndAlso tftp.ListenerPortNumber.ToString = optionsform.txtport.Text Then
@@ -763,7 +777,7 @@ breakhere:
         End Try
     End Sub
 
-    Private Sub File_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter
+    Private Sub File_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter, lvEvents.DragEnter, lbLog.DragEnter
         Try
             If e.Data.GetDataPresent((DataFormats.FileDrop).ToString(), False) Then
                 e.Effect = DragDropEffects.All
@@ -776,7 +790,7 @@ breakhere:
         End Try
     End Sub
 
-    Private Sub File_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop
+    Private Sub File_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop, lvEvents.DragDrop, lbLog.DragDrop
         Dim droppedFile As String
         Dim index As Integer
         Dim result As DialogResult
@@ -786,7 +800,7 @@ breakhere:
                 Dim s As String
                 For Each s In CType(e.Data.GetData((DataFormats.FileDrop).ToString(), False), String())
                     droppedFile = s
-                    index = droppedFile.LastIndexOf("\")
+                    index = droppedFile.LastIndexOfAny({"\"c, "/"c})
                     If System.IO.File.Exists(tftp.Path + droppedFile.Substring(index)) Then
                         result = MessageBox.Show(Me, "The file " + droppedFile.Substring(index + 1) + " already exists, replace?", "Replace?", MessageBoxButtons.YesNo)
                         If result = Windows.Forms.DialogResult.Yes Then
@@ -1316,7 +1330,7 @@ breakhere:
         Client_Click()
     End Sub
 
-    Private Sub SettingsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SettingsToolStripMenuItem.Click
+    Private Sub SettingsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SettingsToolStripMenuItem.Click, optionsToolStripMenuItem.Click
         ShowOptionsForm()
     End Sub
 

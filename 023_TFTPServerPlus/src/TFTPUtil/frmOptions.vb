@@ -54,7 +54,7 @@ Public Class frmOptions
 
         Try
             'Set the directory dailog path
-            txtPath.Text = Application.CommonAppDataPath
+            txtPath.Text = server.Path
 
             Dim x As Integer
             For x = 0 To cboLoggingLevel.Items.Count - 1

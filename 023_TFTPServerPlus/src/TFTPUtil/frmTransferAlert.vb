@@ -19,7 +19,19 @@ Friend Class frmTransferAlert
     Const FormOpacity As Double = 0.8
     Dim CurrOpacity As Double
 
-    Private Sub frmTransferAlert_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub New(ByVal process As TFTPServ.TFTPServerProcess, ByVal fade As Boolean, ByVal closeOnFinish As Boolean, ByVal transparent As Boolean)
+        InitializeComponent()
+        Me.Process = process
+        TransferState = process.CurrState.TransferState
+        StayVisible = Not fade
+        Me.CloseOnFinish = closeOnFinish
+        TransparentAlert = transparent
+        CurrOpacity = FormOpacity
+        If Not transparent Then Opacity = 1
+        If process.CurrState.Filesize > 0 Then ProgressBar1.Maximum = CInt(Math.Min(Integer.MaxValue, process.CurrState.Filesize))
+    End Sub
+
+    Private Sub frmTransferAlert_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             lblBytes.Text = "0 / " & TransferState.FileLength.ToString & " bytes transfered"
             ' The fade only starts when StayVisible is not set.
@@ -163,7 +175,7 @@ endSec:
         End Try
     End Sub
 
-    Private Sub pictureBox2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub pictureBox2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pictureBox1.MouseDown
         Try
             MouseCurrentlyDown = True
             MouseDownLocation = e.Location
@@ -172,7 +184,7 @@ endSec:
         End Try
     End Sub
 
-    Private Sub pictureBox2_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub pictureBox2_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pictureBox1.MouseMove
         Try
             If MouseCurrentlyDown = True AndAlso e.Button = Windows.Forms.MouseButtons.Left Then
                 ' Subtracting the grab offset keeps the grabbed point under the cursor. A press at
@@ -184,7 +196,7 @@ endSec:
         End Try
     End Sub
 
-    Private Sub pictureBox2_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub pictureBox2_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pictureBox1.MouseUp
         Try
             MouseCurrentlyDown = False
         Catch ex As Exception
@@ -192,7 +204,7 @@ endSec:
         End Try
     End Sub
 
-    Private Sub frmTransferAlert_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub frmTransferAlert_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Try
             Process = Nothing
             TransferState = Nothing

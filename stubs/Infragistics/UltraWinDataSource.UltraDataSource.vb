@@ -1,0 +1,104 @@
+' Stand-in for Infragistics.Win.UltraWinDataSource.UltraDataSource: an in-memory data source whose
+' band columns and rows live in a DataTable; a grid bound to it (DataSource = it) shows that table.
+' See README.md, stubs/Infragistics.
+Imports System.Collections
+Imports System.ComponentModel
+Imports System.Data
+
+Namespace Infragistics.Win.UltraWinDataSource
+
+    Public Class UltraDataColumn
+        Public Sub New(ByVal key As String)
+            Me.Key = key
+        End Sub
+        Public ReadOnly Property Key As String
+        Public Property DataType As Type = GetType(String)
+    End Class
+
+    Public Class UltraDataColumnsCollection
+        Private ReadOnly _table As DataTable
+        Friend Sub New(ByVal table As DataTable)
+            _table = table
+        End Sub
+        Public Function Add(ByVal key As String, Optional ByVal dataType As Type = Nothing) As UltraDataColumn
+            Dim c As New UltraDataColumn(key)
+            If dataType IsNot Nothing Then c.DataType = dataType
+            _table.Columns.Add(key, c.DataType)
+            Return c
+        End Function
+        Public Sub AddRange(ByVal columns As Object())
+            For Each c As UltraDataColumn In columns
+                _table.Columns.Add(c.Key, c.DataType)
+            Next
+        End Sub
+        Public ReadOnly Property Count As Integer
+            Get
+                Return _table.Columns.Count
+            End Get
+        End Property
+    End Class
+
+    Public Class UltraDataBand
+        Friend Sub New(ByVal table As DataTable)
+            Columns = New UltraDataColumnsCollection(table)
+        End Sub
+        Public ReadOnly Property Columns As UltraDataColumnsCollection
+    End Class
+
+    Public Class UltraDataRowsCollection
+        Private ReadOnly _table As DataTable
+        Friend Sub New(ByVal table As DataTable)
+            _table = table
+        End Sub
+        ''' <summary>Adds a row holding these cell values, in column order.</summary>
+        Public Function Add(ByVal cellValues As Object()) As DataRow
+            SyncLock _table
+                Return _table.Rows.Add(cellValues)
+            End SyncLock
+        End Function
+        Public Sub Clear()
+            SyncLock _table
+                _table.Rows.Clear()
+            End SyncLock
+        End Sub
+        Public ReadOnly Property Count As Integer
+            Get
+                Return _table.Rows.Count
+            End Get
+        End Property
+    End Class
+
+    Public Class UltraDataSource
+        Inherits Component
+        Implements IListSource, ISupportInitialize
+
+        Private ReadOnly _table As New DataTable("Band 0")
+
+        Public Sub New()
+            Band = New UltraDataBand(_table)
+            Rows = New UltraDataRowsCollection(_table)
+        End Sub
+        Public Sub New(ByVal container As IContainer)
+            Me.New()
+            container.Add(Me)
+        End Sub
+
+        Public ReadOnly Property Band As UltraDataBand
+        Public ReadOnly Property Rows As UltraDataRowsCollection
+
+        Public ReadOnly Property ContainsListCollection As Boolean Implements IListSource.ContainsListCollection
+            Get
+                Return False
+            End Get
+        End Property
+        Public Function GetList() As IList Implements IListSource.GetList
+            Return CType(_table, IListSource).GetList()
+        End Function
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+End Namespace

@@ -1,0 +1,33 @@
+' Stand-in for nsoftware.IPWorks.Http: an HTTP client (System.Net.WebClient); Get fetches a URL and
+' its body is TransferredData.
+Namespace nsoftware.IPWorks
+
+    Public Class Http
+        Inherits Component
+
+        Public Sub New()
+        End Sub
+        Public Sub New(ByVal container As IContainer)
+            container.Add(Me)
+        End Sub
+
+        Public Property About As String = ""
+        ''' <summary>The body of the last page fetched.</summary>
+        Public ReadOnly Property TransferredData As String = ""
+
+        ''' <summary>Fetches a URL with GET; an HTTP or network error is raised as IPWorksException.</summary>
+        Public Sub [Get](ByVal url As String)
+            _TransferredData = ""
+            Try
+                Using client As New System.Net.WebClient()
+                    client.Encoding = System.Text.Encoding.UTF8
+                    client.Proxy = Nothing
+                    _TransferredData = client.DownloadString(url)
+                End Using
+            Catch ex As System.Net.WebException
+                Throw New IPWorksException(1, ex.Message)
+            End Try
+        End Sub
+    End Class
+
+End Namespace

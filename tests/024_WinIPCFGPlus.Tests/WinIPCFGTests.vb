@@ -1,0 +1,175 @@
+Imports System.IO
+Imports System.Net.NetworkInformation
+Imports Infragistics.Win.UltraWinToolbars
+Imports WinIPCFG_Plus
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public Class WinIPCFGTests
+    Implements IDisposable
+
+    Private ReadOnly f As MainForm
+
+    Public Sub New()
+        Process.Start("bash", "../../../../../stubs/hosts/sweep/start.sh").WaitForExit()
+        f = New MainForm()
+        f.Show()
+        Pump(Function() f.cmbNICv6.Items.Count > 0 AndAlso f.lblIP.Text <> "")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        f.Dispose()
+    End Sub
+
+    Private Shared Function Pump(done As Func(Of Boolean), Optional seconds As Integer = 20) As Boolean
+        Dim stopAt = Now.AddSeconds(seconds)
+        Do Until done() OrElse Now > stopAt
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Return done()
+    End Function
+
+    Private Sub Tool(key As String)
+        CallMember(f, "UltraToolbarsManager1_ToolClick", f.UltraToolbarsManager1, New ToolClickEventArgs(f.UltraToolbarsManager1.Tools(key)))
+    End Sub
+
+    Private Shared Function IndexOf(name As String) As Integer
+        Return Array.FindIndex(NetworkInterface.GetAllNetworkInterfaces(), Function(n) n.Name = name)
+    End Function
+
+    Private Function DnsServers() As String
+        Return String.Join(" ", File.ReadAllLines("/etc/resolv.conf").Where(Function(l) l.StartsWith("nameserver")).Select(Function(l) l.Split(" "c).Last()))
+    End Function
+
+    <Fact>
+    Public Sub SwitchingAdaptersRefillsTheIPv4Details()
+        f.cmbNIC.SelectedIndex = IndexOf("lo")
+        Assert.True(Pump(Function() f.lblIP.Text = "127.0.0.1"))
+        Assert.Equal("255.0.0.0", f.lblSubnet.Text)
+        f.cmbNIC.SelectedIndex = IndexOf("gsw0")
+        Assert.True(Pump(Function() f.lblIP.Text = "10.206.0.1"))
+        Assert.Equal("255.255.255.0", f.lblSubnet.Text)
+        Dim mac = File.ReadAllText("/sys/class/net/gsw0/address").Trim().ToUpperInvariant().Replace(":", "-")
+        Assert.Equal(mac, f.lblAdapter.Text)
+        Assert.Equal(DnsServers(), String.Join(" ", f.cmbDNS.Items))
+        Assert.Equal(Environment.MachineName, f.lblHost.Text)
+    End Sub
+
+    <Fact>
+    Public Sub TheIPv6TabShowsTheAdapterAddressesAndItsOwnNetBiosBox()
+        f.chkBIOS.Checked = False
+        f.cmbNICv6.SelectedIndex = IndexOf("lo")
+        CallMember(f, "cmbNICv6_SelectionChangeCommitted", f.cmbNICv6, EventArgs.Empty)
+        Assert.Contains("::1", f.txtIPAddINFo.Text)
+        Assert.Equal("Loopback", f.lblNICtype.Text)
+        ' The IPv6 MTU is unknown under Mono; the DNS servers after it are still listed.
+        Assert.Equal(DnsServers(), String.Join(" ", f.cmbDNSIPv6.Items))
+        Assert.True(f.chkTCPIP.Checked)
+        Assert.False(f.chkBIOS.Checked)
+    End Sub
+
+    <Fact>
+    Public Sub ReleaseAndRenewRunTheHelperAgainstTheTestDhcpServer()
+        ' The helper runs inside the client namespace of dhcpns.sh: a WinIPCFG_Release_Renew.exe in
+        ' the working directory hands its argument on to the built one there.
+        Dim dir = Path.Combine(Path.GetTempPath(), "winipcfg-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        Dim helper = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../bin/WinIPCFG_Release_Renew.exe"))
+        File.WriteAllText(Path.Combine(dir, "WinIPCFG_Release_Renew.exe"), "#!/bin/sh" & vbLf & "exec ip netns exec garlavo-dhcpc mono '" & helper & "' ""$@""" & vbLf)
+        Process.Start("chmod", "+x " & Path.Combine(dir, "WinIPCFG_Release_Renew.exe")).WaitForExit()
+        Dim net = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "dhcpns.sh")
+        Dim before = Environment.CurrentDirectory
+        Process.Start("bash", net & " up").WaitForExit()
+        Try
+            Environment.CurrentDirectory = dir
+            Dim address = Function() Run("ip netns exec garlavo-dhcpc ip -4 -o addr show dev gdhc0")
+            f.cmbNIC.SelectedIndex = 1   ' gdhc0 in the client namespace (lo is 0)
+            Click(f, "btnRenew_Click")
+            Assert.Matches("inet 10\.207\.0\.(5\d|60)/24", address())
+            Assert.Contains("dhcp-server-identifier 10.207.0.1", File.ReadAllText("/var/lib/dhcp/dhclient.gdhc0.leases"))
+            Click(f, "btnRelease_Click")
+            Assert.DoesNotContain("inet ", address())
+            Click(f, "btnRenewA_Click")
+            Assert.Contains("inet 10.207.0.", address())
+            Click(f, "btnReleaseA_Click")
+            Assert.DoesNotContain("inet ", address())
+        Finally
+            Environment.CurrentDirectory = before
+            Process.Start("bash", net & " down").WaitForExit()
+        End Try
+    End Sub
+
+    Private Shared Function Run(command As String) As String
+        Dim p = Process.Start(New ProcessStartInfo("bash", "-c """ & command & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim output = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        Return output
+    End Function
+
+    <Fact>
+    Public Sub MoreOrLessLayoutIsKeptForTheNextStart()
+        Tool("MoreInfo")
+        Assert.Equal(1, WinIPCFG_Plus.My.MySettings.Default.MoreLess)
+        Assert.True(f.gpbxEthernet.Visible)
+        f.Close()
+        Using again As New MainForm()
+            again.Show()
+            Assert.True(again.IPV4MoreInfo)
+            Assert.True(again.gpbxEthernet.Visible)
+            CallMember(again, "UltraToolbarsManager1_ToolClick", again.UltraToolbarsManager1, New ToolClickEventArgs(again.UltraToolbarsManager1.Tools("LessInfo")))
+            Assert.Equal(0, WinIPCFG_Plus.My.MySettings.Default.MoreLess)
+            Assert.False(again.gpbxEthernet.Visible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ExportsWriteTheShownValuesWithTheDnsServers()
+        f.cmbNIC.SelectedIndex = IndexOf("lo")
+        Assert.True(Pump(Function() f.lblIP.Text = "127.0.0.1"))
+        Dim dir = Path.Combine(Path.GetTempPath(), "winipcfg-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        For Each pair In {({"Text File", "SaveFileDialog2", " - "}), ({"HTML File", "SaveFileDialog1", " - "}), ({"Excel (CSV) File", "SaveFileDialog3", " , "})}
+            Dim dialog = DirectCast(CallByName(f, pair(1), CallType.Get), SaveFileDialog)
+            dialog.FileName = Path.Combine(dir, pair(1))
+            Using New Dialogs(DialogResult.OK)
+                Tool(pair(0))
+            End Using
+            Dim text = File.ReadAllText(dialog.FileName)
+            Assert.Contains(f.UltraLabel2.Text & pair(2) & "127.0.0.1", text)
+            Assert.Contains(pair(2) & DnsServers(), text)
+        Next
+        f.SaveFileDialog2.FileName = Path.Combine(dir, "both.txt")
+        Using New Dialogs(DialogResult.OK)
+            Tool("Text File_Both")
+        End Using
+        Dim both = File.ReadAllText(f.SaveFileDialog2.FileName)
+        Assert.Contains("127.0.0.1", both)
+        Assert.Contains(f.txtIPAddINFo.Text.Split(CChar(vbCr))(0).Trim(), both)
+    End Sub
+
+    <Fact>
+    Public Sub PrintPreviewDrawsTheIPv4Page()
+        f.cmbNIC.SelectedIndex = IndexOf("lo")
+        Assert.True(Pump(Function() f.lblIP.Text = "127.0.0.1"))
+        Dim current = Path.Combine(Application.UserAppDataPath, "print", "Current.txt")
+        If File.Exists(current) Then File.Delete(current)
+        Using d As New Dialogs(DialogResult.OK)
+            Tool("IPv4_Print")
+        End Using
+        Assert.Contains(f.UltraLabel2.Text & " - 127.0.0.1", File.ReadAllText(current))
+    End Sub
+
+    <Fact>
+    Public Sub HelpMenuShowsAboutAndAsksBeforeFeedback()
+        Using d As New Dialogs(DialogResult.No)
+            Tool("About")
+            Tool("Submit Feedback")
+            Tool("Contents")
+            Assert.Equal(1, d.Seen.Count)
+            Assert.StartsWith("Submit Feedback?", d.Seen(0))
+        End Using
+        Assert.Contains(Application.OpenForms.Cast(Of Form)(), Function(x) TypeOf x Is About)
+        Application.OpenForms.Cast(Of Form)().OfType(Of About)().ToList().ForEach(Sub(a) a.Close())
+    End Sub
+End Class
