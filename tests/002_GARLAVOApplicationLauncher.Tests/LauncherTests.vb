@@ -85,6 +85,34 @@ Public Class LauncherTests
     End Sub
 
     <Fact>
+    Public Sub SplashStartsThePartWithItsToken()
+        ' Splash sits beside the programs; the test's copy runs the built 012 from bin/.
+        Dim bin As String = IO.Path.GetFullPath(IO.Path.Combine(GetType(Mainform).Assembly.Location, "..", "..", "..", "..", "..", "..", "bin"))
+        Dim starter As Process = Process.Start(New ProcessStartInfo("mono", """" & IO.Path.Combine(bin, "Splash.exe") & """ snmpsettings") With {.UseShellExecute = False})
+        Assert.True(starter.WaitForExit(20000))
+        Dim child As Process = Nothing
+        For i As Integer = 1 To 50
+            child = Process.GetProcesses().FirstOrDefault(Function(p) CommandLineOf(p).Contains("SNMPSecuritySettings.exe"))
+            If child IsNot Nothing Then Exit For
+            Threading.Thread.Sleep(200)
+        Next
+        Assert.NotNull(child)
+        Try
+            Assert.EndsWith("SNMPSecuritySettings.exe " & Splash.Splash.LaunchToken("SNMPSecuritySettings"), CommandLineOf(child))
+        Finally
+            child.Kill()
+        End Try
+    End Sub
+
+    Private Shared Function CommandLineOf(p As Process) As String
+        Try
+            Return IO.File.ReadAllText("/proc/" & p.Id & "/cmdline").Replace(ChrW(0), " ").Trim()
+        Catch
+            Return ""
+        End Try
+    End Function
+
+    <Fact>
     Public Sub ExitAsksFirstAndAboutOpens()
         Using d As New Dialogs(DialogResult.No)
             Click(f, "picbxexit_Click")
