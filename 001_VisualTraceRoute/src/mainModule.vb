@@ -28,7 +28,7 @@ Module mainModule
                 ' The install copy of NR4Blue.isl is stored under the "(default)" name, so the
                 ' setting value is remapped before the file is loaded.
                 If AppStyle = "NR4Blue.isl" Then AppStyle = "NR4Blue(default).isl"
-                Infragistics.Win.AppStyling.StyleManager.Load(TheInitializer + "\styles\" + AppStyle)
+                Infragistics.Win.AppStyling.StyleManager.Load(TheInitializer + "\Styles\" + AppStyle)
                 Select Case AppStyle
                     '''' THIS IS JUST ONE OF MANY OF THE WAYS TO DO IT.
                     Case "RubberBlack.isl"

@@ -50,7 +50,7 @@ Module mainModule
                 ' stored default name is mapped to the copied file.
                 If stylenameload = "NR4Blue.isl" Then stylenameload = "NR4Blue(default).isl"
                 ' Loads the app style from the file.
-                Infragistics.Win.AppStyling.StyleManager.Load(SettingsPath & "\styles\" & stylenameload)
+                Infragistics.Win.AppStyling.StyleManager.Load(SettingsPath & "\Styles\" & stylenameload)
                 'Changes the mainforms background color to go with the correct theme.
                 With My.Forms.MainForm
                     Select Case stylenameload

@@ -81,7 +81,7 @@ Public Class AddRangeForm
             Dim endi As Long = IPToLong(EndIP.Text)
             ' Equal start and end addresses are rejected; the end must be strictly greater.
             If endi > starti Then
-                Dim itemcount As Integer = CInt(endi - starti)
+                Dim itemcount As Integer = CInt(endi - starti + 1)
                 If itemcount > 10 Then
                     If MessageBox.Show("Are you sure you wish to add " & itemcount.ToString & " addresses?", "Add Address Range", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                         addrange(starti, endi)

@@ -85,9 +85,9 @@ Public Class MainForm
             If runthread = True Then
                 Application.DoEvents()
                 Dim QPing As New Ping
-                ' The timeout is 4000 ms. If Send throws, for example on a host name that cannot
-                ' be resolved, the outer Catch logs it and no loss is counted.
-                Dim reply As PingReply = QPing.Send(Ipadd, 4000)
+                ' The timeout is the one set in Settings. If Send throws, for example on a host name
+                ' that cannot be resolved, the outer Catch logs it and no loss is counted.
+                Dim reply As PingReply = QPing.Send(Ipadd, My.Settings.timeout)
                 Application.DoEvents()
                 If reply.Status = IPStatus.Success Then
                     Application.DoEvents()

@@ -17,14 +17,14 @@ Public Class Mainform
 
 
             'sets path for xml
-            Dim appPATH As String = UserAppData.Main_AppPath()
+            UserAppData.Main_AppPath()
             Dim INI As New INI(UserAppData.SettingsPath + "\GlobalSettings\Settings.xml")
 
 
             'get path for all xmls and make list of belonging to combobox
             Dim resorter As System.IO.FileInfo
             Dim splitintwo As Array
-            For Each foundFile As String In System.IO.Directory.GetFiles(UserAppData.SettingsPath + "\styles")
+            For Each foundFile As String In System.IO.Directory.GetFiles(UserAppData.SettingsPath + "\Styles")
                 resorter = New System.IO.FileInfo(foundFile)
                 ' Only the text before the first dot is listed, so "NR4Blue.isl" shows as
                 ' "NR4Blue". A file named "a.b.isl" would list as "a".
@@ -34,6 +34,8 @@ Public Class Mainform
 
             Dim Themessplit As Array
             currentappstyle = INI.GetSettings("General", "AppStyle", "NR4Blue.isl", GetType(String))
+            ' Setup copies the default NR4Blue.isl as NR4Blue(default).isl, as mainModule.Load knows.
+            If currentappstyle = "NR4Blue.isl" Then currentappstyle = "NR4Blue(default).isl"
             Themessplit = Split(currentappstyle, ".")
             Dim index As Integer
             ' The loop does not stop at a match, so with duplicate names the last one wins.
@@ -50,7 +52,7 @@ Public Class Mainform
 
 
             'sets path for xml
-            Dim appPATHappstlye As String = UserAppData.Main_AppPath()
+            UserAppData.Main_AppPath()
             ' This path and its spelling must match the one used in appstylingOn, or the flag is
             ' read from a different file.
             Dim TheAppstylemfolder As String = UserAppData.SettingsPath + "\GlobalSettings\Apsstyle.xml"
@@ -93,11 +95,11 @@ Public Class Mainform
             ' The item text must match a file name in the styles folder, because ".isl" is
             ' appended to build the path.
             If ListBox1.SelectedItem.ToString = "NoAppstyling" Then
-                Infragistics.Win.AppStyling.StyleManager.Load(UserAppData.SettingsPath + "\styles\NoAppstyling.isl")
+                Infragistics.Win.AppStyling.StyleManager.Load(UserAppData.SettingsPath + "\Styles\NoAppstyling.isl")
             Else
                 Dim currentskin As String
                 currentskin = ListBox1.SelectedItem.ToString
-                Infragistics.Win.AppStyling.StyleManager.Load(UserAppData.SettingsPath + "\styles\" + currentskin + ".isl")
+                Infragistics.Win.AppStyling.StyleManager.Load(UserAppData.SettingsPath + "\Styles\" + currentskin + ".isl")
             End If
         Catch ex As Exception
             WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
@@ -137,7 +139,7 @@ Public Class Mainform
 
             ' Must come before saveappstyle, which reads the selected item. The selection change
             ' also previews the theme.
-            ListBox1.SelectedItem = "NR4Blue"
+            ListBox1.SelectedItem = "NR4Blue(default)"
             appstylingOn(True)
             saveappstyle()
             MessageBox.Show("Default succesfully set to garlaVo Defualt Theme.", "Default Set", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -598,8 +598,8 @@ Public Class MainForm
             End Try
 
             If StopRunningCode = True Then Exit Function
-            ' noSuchName and noAccess are both taken to mean a read-only credential. Any other
-            ' result counts as success.
+            ' noSuchName, noAccess, notWritable and readOnly are taken to mean a read-only
+            ' credential. Any other result counts as success.
             If mysnmp1.ErrorDescription = "noSuchName" Then
 
 
@@ -608,7 +608,7 @@ Public Class MainForm
                 LoggingForm.LogData("SNMP communication successful, however the SNMP security credentials appear to be read-only and not read-write. Please select ""Modify"" next to the ""SNMP Settings"" Field and select or add the appropriate SNMP read-write credentials to use, and try again.")
                 Return False
 
-            ElseIf mysnmp1.ErrorDescription = "noAccess" Then
+            ElseIf mysnmp1.ErrorDescription = "noAccess" OrElse mysnmp1.ErrorDescription = "notWritable" OrElse mysnmp1.ErrorDescription = "readOnly" Then
 
                 MessageBox.Show("SNMP communication successful, however the SNMP security credentials appear to be read-only and not read-write. Please select ""Modify"" next to the ""SNMP Settings"" Field and select or add the appropriate SNMP read-write credentials to use, and try again.", "Invalid Permissions", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 lblStatus.Text = "Test Failed. The Current SNMP Community String doese not have both Read and Write Permissions."
@@ -762,6 +762,8 @@ Public Class MainForm
             mysnmp1.Objects.Add(New SNMPObject("1.3.6.1.2.1.2.2.1.1", Nothing, SNMPObjectTypes.sotOctetString))
             mysnmp1.Objects.Add(New SNMPObject("1.3.6.1.2.1.2.2.1.2", Nothing, SNMPObjectTypes.sotOctetString))
             ifcount = 0
+            ' Rows of an earlier device go, so none is shown or queried for this one.
+            Array.Clear(ifinfo, 0, ifinfo.Length)
             If StopRunningCode = True Then
                 Exit Sub
             End If
@@ -1001,7 +1003,7 @@ Public Class MainForm
     Private Sub optsetipv_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optsetipv.ValueChanged
         Try
             ' Clears the address so text typed for one address type is not kept for another.
-            txtHostAdd.Text = " "
+            txtHostAdd.Text = ""
             If optsetipv.CheckedIndex = 0 Then
                 My.Settings.ipv = optsetipv.CheckedIndex
             ElseIf optsetipv.CheckedIndex = 1 Then

@@ -29,7 +29,8 @@ Partial Public Class MainForm
 
 	Private Sub Form1_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
 		Try
-			' Timeout and hosts are not written here.
+			' Hosts are not written here.
+			My.Settings.timeout = zzTimeOut
 			My.Settings.dont_fragment = zzdontfragment
 			My.Settings.failure_play = zzplayfailure
 			My.Settings.success_play = zzplaysuccess

@@ -67,7 +67,7 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
             ' The IPs are saved before FormClosingCode runs, so they are stored even if that code
             ' throws.
@@ -83,7 +83,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
 
 

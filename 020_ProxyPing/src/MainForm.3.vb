@@ -268,6 +268,8 @@ Partial Public Class MainForm
                 arrByte = System.Text.Encoding.ASCII.GetBytes(My.Settings.PacketSize)
                 mgr.Objects.Clear()
                 mgr.Objects.Add(New SNMPObject("1.3.6.1.4.1.9.9.16.1.1.1.5.4356", arrByte, SNMPObjectTypes.otInteger))
+                mgr.Objects(0).SetValue(arrByte, 1, arrByte.Length)
+                mgr.Objects(0).Value = My.Settings.PacketSize
                 mgr.Timeout = 2
                 SetStatus("Setting Packet Size")
                 If doping = False Then

@@ -28,7 +28,7 @@ Module SNMPModule
 
             'Configure SNMP Object
             'Set Configuration Setting to enable SNMP querying for IPv6 Devices
-            If detectIPversion(Ipadd) = AddressType.Invalid Then
+            If detectIPversion(Ipadd) = AddressType.IPv6 Then
                 SNMPManager.Config("UseIPv6=True")
             Else
                 SNMPManager.Config("UseIPv6=False")
@@ -139,6 +139,7 @@ Module SNMPModule
             SNMPManager.EncryptionPassword = SNMPCredForm.UltraGrid22.Rows.Item(CredRowIndex).Cells.Item("Encryption key").Value
 
         End If
+        SNMPManager.EncryptionAlgorithm = If(SNMPCredForm.UltraGrid22.Rows.Item(CredRowIndex).Cells.Item("Encryption type").Value.ToString = "AES - 128 bit", nsoftware.IPWorksSSNMP.SnmpmgrEncryptionAlgorithms.encraAES, nsoftware.IPWorksSSNMP.SnmpmgrEncryptionAlgorithms.encraDES)
     End Sub
 
     ''' <summary>

@@ -214,6 +214,5 @@ Partial Public Class MainForm
 
     End Sub
 
-    Public Delegate Sub resetPrxyPingbtnCaller()
 
 End Class

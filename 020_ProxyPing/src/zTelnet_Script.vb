@@ -258,8 +258,8 @@ Public Class zTelnet_Script
             tmpRow.Cells("Community String").Value = "Telnet"
             tmpRow.Cells("Packets Received/Sent").Value = perrec & " " & ptime.ToString & " %"
             tmpRow.Cells("Fastest Round Trip").Value = rndtrip.ToString
-            tmpRow.Cells("Slowest Round Trip").Value = msintpos.ToString
-            tmpRow.Cells("Average Round Trip").Value = actsmp.ToString
+            tmpRow.Cells("Slowest Round Trip").Value = actsmp.ToString
+            tmpRow.Cells("Average Round Trip").Value = msintpos.ToString
             MainForm.resetPrxyPingbtn()
             MainForm.btnPing.Text = "Ping"
             MainForm.SetStatus("Proxy Ping Complete")

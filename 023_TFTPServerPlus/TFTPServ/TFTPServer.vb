@@ -166,7 +166,12 @@ Namespace TFTPServ
         Private Sub StartClient(ByVal kind As TransferType, ByVal host As String, ByVal port As Integer, ByVal file As String, ByVal fileSize As Boolean, ByVal timeout As Integer, ByVal blockSize As Integer)
             Dim address As IPAddress = Nothing
             If Not IPAddress.TryParse(host, address) Then
-                address = Dns.GetHostAddresses(host).First(Function(a) a.AddressFamily = AddressFamily.InterNetwork)
+                Try
+                    address = Dns.GetHostAddresses(host).First(Function(a) a.AddressFamily = AddressFamily.InterNetwork)
+                Catch ex As Exception
+                    Log("Warning", "Cannot find host """ & host & """: " & ex.Message)
+                    Return
+                End Try
             End If
             Dim remoteName As String = file.Substring(file.LastIndexOfAny({"\"c, "/"c}) + 1)
             Dim localFile As String = If(remoteName = file, IO.Path.Combine(Path, file), file)

@@ -24,8 +24,9 @@ Partial Public Class MainForm
             End If
 
 
-            Dim thread_01 As New Thread(AddressOf IPv6) 'New thread
-            thread_01.Start() 'Starting thread  
+            ' The adapter readers fill the controls, so they run on the UI thread, after Load:
+            ' controls written from a worker thread end up owned by it under Mono.
+            Me.BeginInvoke(New MethodInvoker(AddressOf IPv6))
 
             Dim i As Integer
             ' AdapterIndex must be set before AdapterDescription is read. Combo order therefore
@@ -39,8 +40,7 @@ Partial Public Class MainForm
 
             If cmbNIC.Items.Count > 0 Then
                 cmbNIC.SelectedIndex = 0
-                Dim thread_03 As New Thread(AddressOf IpGetIPv4) 'New thread
-                thread_03.Start() 'Starting thread
+                Me.BeginInvoke(New MethodInvoker(AddressOf IpGetIPv4))
             End If
 
 
@@ -140,15 +140,15 @@ Partial Public Class MainForm
                     End If
                 End If
                 If finter.Supports(NetworkInterfaceComponent.IPv6) Then
-                    Dim IPV6int As IPv6InterfaceProperties = IPprops.GetIPv6Properties
-                    If IPV6int IsNot Nothing Then
-                        ' Mono has no IPv6 MTU (NotImplementedException): the box stays empty
-                        ' and the rest of the tab is still filled.
-                        Try
+                    ' Mono has no IPv6 properties (NotImplementedException): the MTU box stays
+                    ' empty and the rest of the tab is still filled.
+                    Try
+                        Dim IPV6int As IPv6InterfaceProperties = IPprops.GetIPv6Properties
+                        If IPV6int IsNot Nothing Then
                             lblMTU6.Text = IPV6int.Mtu
-                        Catch ex As NotImplementedException
-                        End Try
-                    End If
+                        End If
+                    Catch ex As NotImplementedException
+                    End Try
                 End If
             End If
 
@@ -373,10 +373,8 @@ Partial Public Class MainForm
     Private Sub cmbNIC_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbNIC.ValueChanged
         Try
 
-            ' Each value change starts a new worker, which is why the Set* helpers marshal to the
-            ' UI thread.
-            Dim thread_02 As New Thread(AddressOf IpGetIPv4) 'New thread
-            thread_02.Start() 'Starting thread
+            ' Each value change refills the details on the UI thread, after the change.
+            Me.BeginInvoke(New MethodInvoker(AddressOf IpGetIPv4))
 
         Catch ex As Exception
             Errors.WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)

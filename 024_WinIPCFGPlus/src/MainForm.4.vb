@@ -22,9 +22,8 @@ Partial Public Class MainForm
             End If
 
             ' FileMode.Create truncates Current.txt, and all three reports write this same file,
-            ' so it only ever holds the last report printed. The "\Print\" spelling names the same
-            ' folder as "\print\" on the default case-insensitive Windows file system.
-            Dim fs As New FileStream(System.Windows.Forms.Application.UserAppDataPath & "\Print\Current.txt", FileMode.Create, FileAccess.ReadWrite)
+            ' so it only ever holds the last report printed.
+            Dim fs As New FileStream(System.Windows.Forms.Application.UserAppDataPath & "\print\Current.txt", FileMode.Create, FileAccess.ReadWrite)
             Dim sw As New StreamWriter(fs)
 
             ' If any control read below throws, the catch skips both the file write and the
@@ -87,7 +86,7 @@ Partial Public Class MainForm
                 Directory.CreateDirectory(System.Windows.Forms.Application.UserAppDataPath & "\print\")
             End If
 
-            Dim fs As New FileStream(System.Windows.Forms.Application.UserAppDataPath & "\Print\Current.txt", FileMode.Create, FileAccess.ReadWrite)
+            Dim fs As New FileStream(System.Windows.Forms.Application.UserAppDataPath & "\print\Current.txt", FileMode.Create, FileAccess.ReadWrite)
             Dim sw As New StreamWriter(fs)
 
             Dim C As String = ""
@@ -131,7 +130,7 @@ Partial Public Class MainForm
                 Directory.CreateDirectory(System.Windows.Forms.Application.UserAppDataPath & "\print\")
             End If
 
-            Dim fs As New FileStream(System.Windows.Forms.Application.UserAppDataPath & "\Print\Current.txt", FileMode.Create, FileAccess.ReadWrite)
+            Dim fs As New FileStream(System.Windows.Forms.Application.UserAppDataPath & "\print\Current.txt", FileMode.Create, FileAccess.ReadWrite)
             Dim sw As New StreamWriter(fs)
 
             Dim C As String = ""

@@ -45,6 +45,20 @@ Namespace Infragistics.Win.Misc
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
 
+        ''' <summary>
+        ''' As in Windows Forms: a group box whose window is not made yet (a hidden one) asks the nearest
+        ''' parent that has one (Mono answers False there, and the caller then touches it from its thread).
+        ''' </summary>
+        Public Shadows ReadOnly Property InvokeRequired As Boolean
+            Get
+                Dim c As Control = Me
+                Do While c IsNot Nothing AndAlso Not c.IsHandleCreated
+                    c = c.Parent
+                Loop
+                Return c IsNot Nothing AndAlso c.InvokeRequired
+            End Get
+        End Property
+
         ' The parts find these controls by the text of their accessible object.
         Protected Overrides Function CreateAccessibilityInstance() As AccessibleObject
             Return New Accessible(Me)
@@ -73,6 +87,7 @@ Namespace Infragistics.Win.Misc
         Public Property BorderStyleOuter As Infragistics.Win.UIElementBorderStyle
         Public Property UseHotTracking As Infragistics.Win.DefaultableBoolean
         Public Property HotTrackAppearance As Infragistics.Win.Appearance
+        Public Property ImageSize As Size
         Public Property BorderStyleInner As Infragistics.Win.UIElementBorderStyle
         Public Property UseAppStyling As Boolean = True
     End Class

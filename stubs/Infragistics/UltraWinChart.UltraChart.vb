@@ -15,7 +15,20 @@ Namespace Infragistics.UltraChart.Shared.Styles
         AreaChart = 2
         LineChart = 3
         PieChart = 7
+        ColumnChart3D = 9
+        AreaChart3D = 10
+        LineChart3D = 11
         PieChart3D = 14
+        SplineChart = 21
+        SplineChart3D = 49
+        SplineAreaChart3D = 50
+    End Enum
+
+    Public Enum LegendLocation
+        Left = 0
+        Right = 1
+        Top = 2
+        Bottom = 3
     End Enum
 
     Public Enum TextOrientation
@@ -63,6 +76,8 @@ Namespace Infragistics.UltraChart.Shared.Styles
         PureRandom = 4
         Office2007Style = 5
         Grayscale = 6
+        LinearRandom = 7
+        Wireframe = 8
     End Enum
 
 End Namespace
@@ -95,6 +110,10 @@ Namespace Infragistics.UltraChart.Resources.Appearance
         Public Property XRotation As Single
         Public Property YRotation As Single
         Public Property ZRotation As Single
+        Public Property Perspective As Single
+    End Class
+
+    Public Class SplineChart3DAppearance
     End Class
 
 End Namespace
@@ -179,6 +198,7 @@ Namespace Infragistics.Win.UltraWinChart
             _chart = chart
         End Sub
         Public Property DataSource As Object
+        Public Property SwapRowsAndColumns As Boolean
         ''' <summary>The numbers bound last, one per row of the source.</summary>
         Public ReadOnly Property Values As New List(Of Double)
         Public Sub DataBind()
@@ -260,6 +280,7 @@ Namespace Infragistics.Win.UltraWinChart
 
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
             MyBase.OnPaint(e)
+            If PaintSeries(e.Graphics) Then Return
             Dim values As Double()
             SyncLock Data.Values
                 values = Data.Values.ToArray()

@@ -13,6 +13,8 @@ Namespace Infragistics.Win.UltraWinDataSource
         End Sub
         Public ReadOnly Property Key As String
         Public Property DataType As Type = GetType(String)
+        ''' <summary>The value a new row holds in this column.</summary>
+        Public Property DefaultValue As Object
     End Class
 
     Public Class UltraDataColumnsCollection
@@ -26,9 +28,14 @@ Namespace Infragistics.Win.UltraWinDataSource
             _table.Columns.Add(key, c.DataType)
             Return c
         End Function
+        Public Sub Clear()
+            SyncLock _table
+                _table.Columns.Clear()
+            End SyncLock
+        End Sub
         Public Sub AddRange(ByVal columns As Object())
             For Each c As UltraDataColumn In columns
-                _table.Columns.Add(c.Key, c.DataType)
+                _table.Columns.Add(c.Key, c.DataType).DefaultValue = If(c.DefaultValue, DBNull.Value)
             Next
         End Sub
         Public ReadOnly Property Count As Integer
@@ -36,6 +43,14 @@ Namespace Infragistics.Win.UltraWinDataSource
                 Return _table.Columns.Count
             End Get
         End Property
+    End Class
+
+    ''' <summary>A row the designers add, with its cell values in column order.</summary>
+    Public Class UltraDataRow
+        Public Sub New(ByVal cellValues As Object())
+            Me.CellValues = cellValues
+        End Sub
+        Friend ReadOnly CellValues As Object()
     End Class
 
     Public Class UltraDataBand
@@ -56,9 +71,23 @@ Namespace Infragistics.Win.UltraWinDataSource
                 Return _table.Rows.Add(cellValues)
             End SyncLock
         End Function
+        ''' <summary>Adds an empty row.</summary>
+        Public Function Add() As DataRow
+            Return Add(New Object() {})
+        End Function
+        Public Sub AddRange(ByVal rows As Object())
+            For Each r As UltraDataRow In rows
+                Add(r.CellValues)
+            Next
+        End Sub
         Public Sub Clear()
             SyncLock _table
                 _table.Rows.Clear()
+            End SyncLock
+        End Sub
+        Public Sub RemoveAt(ByVal index As Integer)
+            SyncLock _table
+                _table.Rows.RemoveAt(index)
             End SyncLock
         End Sub
         Public ReadOnly Property Count As Integer

@@ -115,6 +115,23 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property AutoCompleteMode As Infragistics.Win.AutoCompleteMode
         Public Property CellAppearance As Infragistics.Win.Appearance
         Public Property CellButtonAppearance As Infragistics.Win.Appearance
+        Public Property FilterCellAppearance As Infragistics.Win.Appearance
+        Public Property FilterOperatorAppearance As Infragistics.Win.Appearance
+        Public Property MergedCellAppearance As Infragistics.Win.Appearance
+        Private _editor As Control
+        ''' <summary>The control that edits the cells; a check box (set before the band is shown) makes them check boxes.</summary>
+        Public Property EditorControl As Control
+            Get
+                Return _editor
+            End Get
+            Set(ByVal value As Control)
+                _editor = value
+                If TypeOf value Is CheckBox AndAlso Band Is Nothing AndAlso Not TypeOf GridColumn Is DataGridViewCheckBoxColumn Then
+                    GridColumn = New DataGridViewCheckBoxColumn() With {.Name = GridColumn.Name, .DataPropertyName = GridColumn.DataPropertyName,
+                        .HeaderText = GridColumn.HeaderText, .Visible = GridColumn.Visible, .ReadOnly = GridColumn.ReadOnly, .Width = GridColumn.Width}
+                End If
+            End Set
+        End Property
 
         Public ReadOnly Property Index As Integer
             Get
@@ -366,7 +383,14 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property MaxRowScrollRegions As Integer
         Public Property ScrollBounds As ScrollBounds
         Public Property ScrollStyle As ScrollStyle
+        Public Property ViewStyleBand As ViewStyleBand
     End Class
+
+    Public Enum ViewStyleBand
+        Vertical = 0
+        Horizontal = 1
+        OutlookGroupBy = 2
+    End Enum
 
     Public Class UltraGridCell
         Friend Sub New(ByVal row As UltraGridRow, ByVal column As UltraGridColumn)
@@ -447,6 +471,35 @@ Namespace Infragistics.Win.UltraWinGrid
                 Return Grid.LookOf(Key, "")
             End Get
         End Property
+        ''' <summary>Whether the row is selected (as a click on its row selector does).</summary>
+        Public Property Selected As Boolean
+            Get
+                Dim r = Grid.BaseRowOf(Me)
+                Return r IsNot Nothing AndAlso r.Selected
+            End Get
+            Set(ByVal value As Boolean)
+                Dim r = Grid.BaseRowOf(Me)
+                If r IsNot Nothing Then r.Selected = value
+            End Set
+        End Property
+        ''' <summary>Whether this is the active row; False leaves the grid without one.</summary>
+        Public Property Activated As Boolean
+            Get
+                Dim a = Grid.ActiveRow
+                Return a IsNot Nothing AndAlso a.Index = Index
+            End Get
+            Set(ByVal value As Boolean)
+                If value Then
+                    Grid.ActiveRow = Me
+                ElseIf Activated Then
+                    Grid.ActiveRow = Nothing
+                End If
+            End Set
+        End Property
+        ''' <summary>Removes the row from the data source.</summary>
+        Public Sub Delete()
+            Grid.DeleteRow(Me)
+        End Sub
         Friend ReadOnly Property Key As Object
             Get
                 If TypeOf ListObject Is DataRowView Then Return CType(ListObject, DataRowView).Row
@@ -650,6 +703,8 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim item As Object = CType(_list, IBindingList).AddNew()
             If TypeOf _list Is BindingSource Then CType(_list, BindingSource).EndEdit()
             If TypeOf item Is IEditableObject Then CType(item, IEditableObject).EndEdit()
+            ' Mono's DataGridView shows a committed new row twice (the pending one stays, blank): show the list again.
+            If MyBase.Rows.Count > _list.Count Then CType(BindingContext(_list), CurrencyManager).Refresh()
             Return New UltraGridRow(Me, item, _list.IndexOf(item))
         End Function
 
@@ -688,6 +743,32 @@ Namespace Infragistics.Win.UltraWinGrid
             End If
             Dim gridRow As DataGridViewRow = BaseRow(row.Index)
             If gridRow IsNot Nothing Then gridRow.Cells(c.GridColumn.Index).Value = value
+        End Sub
+
+        ''' <summary>The rows selected, in their order.</summary>
+        Public ReadOnly Property Selected As SelectedItems
+            Get
+                Return New SelectedItems(MyBase.SelectedRows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Index).OrderBy(Function(i) i).Where(Function(i) i < Rows.Count).Select(Function(i) Rows(i)).ToList())
+            End Get
+        End Property
+
+        Friend Function BaseRowOf(ByVal row As UltraGridRow) As DataGridViewRow
+            Return BaseRow(row.Index)
+        End Function
+
+        Friend Sub DeleteRow(ByVal row As UltraGridRow)
+            If InvokeRequired Then
+                Invoke(New Action(Sub() DeleteRow(row)))
+                Return
+            End If
+            If TypeOf row.ListObject Is DataRowView Then
+                Dim r As DataRow = CType(row.ListObject, DataRowView).Row
+                SyncLock r.Table
+                    r.Table.Rows.Remove(r)
+                End SyncLock
+            ElseIf _list IsNot Nothing Then
+                _list.RemoveAt(row.Index)
+            End If
         End Sub
 
         Private Function BaseRow(ByVal index As Integer) As DataGridViewRow

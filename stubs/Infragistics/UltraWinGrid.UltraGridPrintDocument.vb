@@ -1,11 +1,22 @@
 ' Stand-in for Infragistics.Win.UltraWinGrid.UltraGridPrintDocument: a Windows Forms PrintDocument
-' that keeps the grid it prints. See README.md, stubs/Infragistics.
+' that prints the grid it keeps as a table (captions, then rows, over as many pages as needed) under
+' its header's centre text. See README.md, stubs/Infragistics.
 Imports System.ComponentModel
+Imports System.Drawing.Printing
 
 Namespace Infragistics.Win.UltraWinGrid
 
+    ''' <summary>The text printed at the top of each page, in the font its Appearance gives.</summary>
+    Public Class PrintHeader
+        Public Property TextCenter As String = ""
+        Public Property Appearance As New Infragistics.Win.Appearance
+    End Class
+
     Public Class UltraGridPrintDocument
         Inherits System.Drawing.Printing.PrintDocument
+
+        Private lines As List(Of String())
+        Private nextLine As Integer
 
         Public Sub New()
         End Sub
@@ -14,6 +25,41 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         Public Property Grid As UltraGrid
+        Public ReadOnly Property Header As New PrintHeader
+
+        Protected Overrides Sub OnBeginPrint(ByVal e As PrintEventArgs)
+            MyBase.OnBeginPrint(e)
+            lines = If(Grid Is Nothing, New List(Of String()) From {New String() {}}, GridText.Lines(Grid))
+            nextLine = 1
+        End Sub
+
+        Protected Overrides Sub OnPrintPage(ByVal e As PrintPageEventArgs)
+            MyBase.OnPrintPage(e)
+            Dim area As RectangleF = e.MarginBounds
+            Dim look = Header.Appearance.FontData
+            Dim style = If(look.Bold = DefaultableBoolean.True, FontStyle.Bold, FontStyle.Regular) Or If(look.Underline = DefaultableBoolean.True, FontStyle.Underline, FontStyle.Regular)
+            Dim y As Single = area.Top
+            Using headerFont As New Font(FontFamily.GenericSansSerif, If(look.SizeInPoints > 0, look.SizeInPoints, 10), style),
+                  bold As New Font(FontFamily.GenericSansSerif, 8, FontStyle.Bold), regular As New Font(FontFamily.GenericSansSerif, 8)
+                If Header.TextCenter <> "" Then
+                    e.Graphics.DrawString(Header.TextCenter, headerFont, Brushes.Black, New RectangleF(area.Left, y, area.Width, headerFont.GetHeight(e.Graphics)), New StringFormat With {.Alignment = StringAlignment.Center})
+                    y += headerFont.GetHeight(e.Graphics) * 1.5F
+                End If
+                Dim width = area.Width / Math.Max(1, lines(0).Length)
+                Dim row = Sub(cells As String(), f As Font)
+                              For c As Integer = 0 To cells.Length - 1
+                                  e.Graphics.DrawString(cells(c), f, Brushes.Black, New RectangleF(area.Left + c * width, y, width, f.GetHeight(e.Graphics)), New StringFormat With {.Trimming = StringTrimming.EllipsisCharacter, .FormatFlags = StringFormatFlags.NoWrap})
+                              Next
+                              y += f.GetHeight(e.Graphics) * 1.3F
+                          End Sub
+                row(lines(0), bold)
+                While nextLine < lines.Count AndAlso y + regular.GetHeight(e.Graphics) <= area.Bottom
+                    row(lines(nextLine), regular)
+                    nextLine += 1
+                End While
+            End Using
+            e.HasMorePages = nextLine < lines.Count
+        End Sub
     End Class
 
 End Namespace

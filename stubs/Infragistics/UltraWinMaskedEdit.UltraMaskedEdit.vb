@@ -13,6 +13,8 @@ Namespace Infragistics.Win.UltraWinMaskedEdit
         Currency = 5
         IPAddress = 6
         EmailAddress = 7
+        None = 8
+        Number = 9
     End Enum
 
     Public MustInherit Class SectionBase

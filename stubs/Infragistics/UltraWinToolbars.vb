@@ -289,7 +289,7 @@ Namespace Infragistics.Win.UltraWinToolbars
 
     Public Class UltraToolbarsManager
         Inherits Component
-        Implements ISupportInitialize
+        Implements ISupportInitialize, System.Configuration.IPersistComponentSettings
 
         Public Event ToolClick As ToolClickEventHandler
 
@@ -324,6 +324,17 @@ Namespace Infragistics.Win.UltraWinToolbars
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             Build()
+        End Sub
+
+        ' The toolbar layout that the real control keeps in the user's settings: the key and flag are
+        ' kept; the layout here is always the designer's.
+        Public Property SaveSettings As Boolean Implements System.Configuration.IPersistComponentSettings.SaveSettings
+        Public Property SettingsKey As String Implements System.Configuration.IPersistComponentSettings.SettingsKey
+        Public Sub LoadComponentSettings() Implements System.Configuration.IPersistComponentSettings.LoadComponentSettings
+        End Sub
+        Public Sub SaveComponentSettings() Implements System.Configuration.IPersistComponentSettings.SaveComponentSettings
+        End Sub
+        Public Sub ResetComponentSettings() Implements System.Configuration.IPersistComponentSettings.ResetComponentSettings
         End Sub
 
         ''' <summary>Raises ToolClick for the tool of this key, as a click on it does.</summary>

@@ -38,6 +38,7 @@ Namespace Infragistics.Win
         Dashed = 8
         Etched = 9
         Rounded1 = 10
+        Rounded1Etched = 14
         Rounded4 = 11
         TwoColor = 12
         Rounded3 = 13
@@ -56,6 +57,7 @@ Namespace Infragistics.Win
         Office2007 = 2
         Office2010 = 3
         VisualStudio2005 = 4
+        Office2003 = 5
     End Enum
 
     Public Enum UIElementButtonStyle
@@ -184,6 +186,7 @@ Namespace Infragistics.Win
         Public Property Underline As DefaultableBoolean
         Public Property BoldAsString As String
         Public Property UnderlineAsString As String
+        Public Property ItalicAsString As String
     End Class
 
 End Namespace

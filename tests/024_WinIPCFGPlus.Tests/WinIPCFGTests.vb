@@ -30,6 +30,28 @@ Public Class WinIPCFGTests
         Return done()
     End Function
 
+    ''' <summary>Runs the action while a timer hands each modal dialog it opens to answer (until answer returns True).</summary>
+    Private Shared Sub WithModal(action As Action, answer As Func(Of Form, Boolean))
+        Dim known = Application.OpenForms.Cast(Of Form)().ToList()
+        Using t As New Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub()
+                                   Dim d = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Modal AndAlso Not known.Contains(x))
+                                   If d IsNot Nothing AndAlso answer(d) Then t.Stop()
+                               End Sub
+            t.Start()
+            action()
+        End Using
+    End Sub
+
+    ''' <summary>Types the file name into a save dialog and presses Save.</summary>
+    Private Shared Function SaveAs(d As Form, file As String) As Boolean
+        Dim all As Func(Of Control, IEnumerable(Of Control)) = Nothing
+        all = Function(c) c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(all(x)))
+        all(d).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+        all(d).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Save").PerformClick()
+        Return True
+    End Function
+
     Private Sub Tool(key As String)
         CallMember(f, "UltraToolbarsManager1_ToolClick", f.UltraToolbarsManager1, New ToolClickEventArgs(f.UltraToolbarsManager1.Tools(key)))
     End Sub
@@ -63,6 +85,10 @@ Public Class WinIPCFGTests
         CallMember(f, "cmbNICv6_SelectionChangeCommitted", f.cmbNICv6, EventArgs.Empty)
         Assert.Contains("::1", f.txtIPAddINFo.Text)
         Assert.Equal("Loopback", f.lblNICtype.Text)
+        f.cmbNICv6.SelectedIndex = IndexOf("gsw0")
+        CallMember(f, "cmbNICv6_SelectionChangeCommitted", f.cmbNICv6, EventArgs.Empty)
+        Assert.Matches("Link Local Unicast\s+fe80::", f.txtIPAddINFo.Text)
+        Assert.Equal(File.ReadAllText("/sys/class/net/gsw0/address").Trim().ToUpperInvariant().Replace(":", "-"), f.txtPhysicalAdd.Text)
         ' The IPv6 MTU is unknown under Mono; the DNS servers after it are still listed.
         Assert.Equal(DnsServers(), String.Join(" ", f.cmbDNSIPv6.Items))
         Assert.True(f.chkTCPIP.Checked)
@@ -129,21 +155,15 @@ Public Class WinIPCFGTests
         Assert.True(Pump(Function() f.lblIP.Text = "127.0.0.1"))
         Dim dir = Path.Combine(Path.GetTempPath(), "winipcfg-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(dir)
-        For Each pair In {({"Text File", "SaveFileDialog2", " - "}), ({"HTML File", "SaveFileDialog1", " - "}), ({"Excel (CSV) File", "SaveFileDialog3", " , "})}
-            Dim dialog = DirectCast(CallByName(f, pair(1), CallType.Get), SaveFileDialog)
-            dialog.FileName = Path.Combine(dir, pair(1))
-            Using New Dialogs(DialogResult.OK)
-                Tool(pair(0))
-            End Using
-            Dim text = File.ReadAllText(dialog.FileName)
-            Assert.Contains(f.UltraLabel2.Text & pair(2) & "127.0.0.1", text)
-            Assert.Contains(pair(2) & DnsServers(), text)
+        For Each export In {({"Text File", " - "}), ({"HTML File", " - "}), ({"Excel (CSV) File", " , "})}
+            Dim file = Path.Combine(dir, export(0).Split(" "c)(0))
+            WithModal(Sub() Tool(export(0)), Function(d) SaveAs(d, file))
+            Dim text = IO.File.ReadAllText(Directory.GetFiles(dir, Path.GetFileName(file) & "*").Single())
+            Assert.Contains(f.UltraLabel2.Text & export(1) & "127.0.0.1", text)
+            Assert.Contains(export(1) & DnsServers(), text)
         Next
-        f.SaveFileDialog2.FileName = Path.Combine(dir, "both.txt")
-        Using New Dialogs(DialogResult.OK)
-            Tool("Text File_Both")
-        End Using
-        Dim both = File.ReadAllText(f.SaveFileDialog2.FileName)
+        WithModal(Sub() Tool("Text File_Both"), Function(d) SaveAs(d, Path.Combine(dir, "both")))
+        Dim both = File.ReadAllText(Directory.GetFiles(dir, "both*").Single())
         Assert.Contains("127.0.0.1", both)
         Assert.Contains(f.txtIPAddINFo.Text.Split(CChar(vbCr))(0).Trim(), both)
     End Sub
@@ -154,15 +174,23 @@ Public Class WinIPCFGTests
         Assert.True(Pump(Function() f.lblIP.Text = "127.0.0.1"))
         Dim current = Path.Combine(Application.UserAppDataPath, "print", "Current.txt")
         If File.Exists(current) Then File.Delete(current)
-        Using d As New Dialogs(DialogResult.OK)
-            Tool("IPv4_Print")
-        End Using
+        Process.Start("bash", "../../../../../stubs/hosts/cups/start.sh").WaitForExit()
+        Dim stopAt = Now.AddSeconds(15)
+        WithModal(Sub() Tool("IPv4_Print"), Function(d)
+                                                 If Not File.Exists(current) AndAlso Now < stopAt Then Return False
+                                                 d.Close()
+                                                 Return True
+                                             End Function)
         Assert.Contains(f.UltraLabel2.Text & " - 127.0.0.1", File.ReadAllText(current))
     End Sub
 
     <Fact>
-    Public Sub HelpMenuShowsAboutAndAsksBeforeFeedback()
-        Using d As New Dialogs(DialogResult.No)
+    Public Sub StartChecksForIPv6AndHelpMenuShowsAboutAndAsksBeforeFeedback()
+        WinIPCFG_Plus.My.MySettings.Default.Ipv6Installed = 0
+        Using d As New Dialogs(DialogResult.No), again As New MainForm()
+            again.Show()
+            Application.DoEvents()
+            Assert.Empty(d.Seen)   ' IPv6 is installed here: no Ipv6_Error
             Tool("About")
             Tool("Submit Feedback")
             Tool("Contents")

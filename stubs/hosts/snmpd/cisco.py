@@ -49,10 +49,18 @@ def load(i):
         return min(100, round(float(f.read().split()[i]) * 100 / (os.cpu_count() or 1)))
 
 
-def init_netflow():
+def add_interfaces():
+    """A NetFlow enable entry for each real interface, also for those made after the start."""
     for name in os.listdir('/sys/class/net'):
-        with open('/sys/class/net/%s/ifindex' % name) as f:
-            netflow[NF + (1, 1, 1, 1, int(f.read()))] = ('integer', '0')
+        try:
+            with open('/sys/class/net/%s/ifindex' % name) as f:
+                netflow.setdefault(NF + (1, 1, 1, 1, int(f.read())), ('integer', '0'))
+        except OSError:
+            pass   # gone since the listing
+
+
+def init_netflow():
+    add_interfaces()
     netflow[NF + (2, 1, 1, 1, 0)] = ('gauge', '9')   # export version
     netflow[NF + (2, 2, 0)] = ('gauge', '2')         # export destinations allowed
 
@@ -210,6 +218,8 @@ def reply(oid, tv):
 
 
 def answer(cmd, oid, text):
+    with lock:
+        add_interfaces()
     if cmd == 'set':
         return handle_set(oid, text)
     with lock:
