@@ -1024,7 +1024,7 @@ Public Class MainForm
                 Directory.CreateDirectory(Application.UserAppDataPath & "\print\")
             End If
 
-            Dim fs As New FileStream(Application.UserAppDataPath & "\Print\Current.txt", _
+            Dim fs As New FileStream(Application.UserAppDataPath & "\print\Current.txt", _
                                       FileMode.OpenOrCreate, FileAccess.ReadWrite)
 
             Dim m_streamWriter As New StreamWriter(fs)

@@ -24,16 +24,6 @@ Namespace Infragistics.Win.UltraWinEditors
             RaiseEvent ValueChanged(Me, e)
         End Sub
 
-        ' As in Windows Forms, Enter in a one-line editor on a form with an AcceptButton goes to that
-        ' button alone (Mono raises KeyPress for it too).
-        Protected Overrides Sub OnKeyPress(ByVal e As KeyPressEventArgs)
-            If e.KeyChar = ChrW(13) AndAlso Not Multiline AndAlso FindForm() IsNot Nothing AndAlso FindForm().AcceptButton IsNot Nothing Then
-                e.Handled = True
-                Return
-            End If
-            MyBase.OnKeyPress(e)
-        End Sub
-
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit

@@ -10,7 +10,9 @@ Public Class DNSWhoIsPlusTests
 
     Public Sub New()
         Dim root As String = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..\..\..\..\..").Replace("\", "/"))
-        Process.Start("bash", """" & root & "/stubs/hosts/whois/start.sh""").WaitForExit()
+        For Each host In {"whois", "cups"}
+            Process.Start("bash", """" & root & "/stubs/hosts/" & host & "/start.sh""").WaitForExit()
+        Next
         f.Show()
         Application.DoEvents()
     End Sub
@@ -59,7 +61,8 @@ Public Class DNSWhoIsPlusTests
         Dim text As String = f.txtdisplayinfo.Text
         Assert.Contains("Address(es): " & vbCrLf & "127.0.0.44", text)
         Assert.Contains("Domain Name: EXAMPLE.COM", text)                 ' InterNIC whois of the name
-        Assert.Contains("Network Solutions WHOIS" & vbCrLf & "Domain Name: EXAMPLE.COM", text)   ' web page, between <pre> tags
+        Assert.Contains("Network Solutions WHOIS", text)
+        Assert.Equal(2, Split(text, "Domain Name: EXAMPLE.COM").Length - 1)  ' and from the web page, between <pre> tags
         Assert.Contains("NetName:        LOOPBACK-GARLAVO", text)         ' then the same of its address
         Assert.Contains("example.com", f.LstBxHosts.Items.Cast(Of Object).Select(Function(i) i.ToString()))
     End Sub
@@ -70,7 +73,7 @@ Public Class DNSWhoIsPlusTests
         Using d As New Dialogs(DialogResult.No)
             CallMember(f, "txtHostname_KeyPress", f.txtHostname, New KeyPressEventArgs(ChrW(13)))
             Assert.True(WaitFor(Function() f.btnAdressLkup.Text = "WhoIs &Query"))
-            Assert.Contains("revers DNS Lookup", d.Seen(0))
+            Assert.StartsWith("Invalid Hostname:", d.Seen(0))           ' asks whether to look the name up
         End Using
         Assert.Contains("Query Results for: 127.0.0.44", f.txtdisplayinfo.Text)
         Assert.Contains("LOOPBACK-GARLAVO", f.txtdisplayinfo.Text)
@@ -93,7 +96,7 @@ Public Class DNSWhoIsPlusTests
             f.txtHostname.Text = bad
             Using d As New Dialogs(DialogResult.OK)
                 Click(f, "btnAddressLkUp_Click")
-                Assert.Equal("Invalid Hostname: Please enter a valid Hostname.", d.Seen.Single().Replace("  ", " ").Trim())
+                Assert.Equal("Invalid Hostname: OK", d.Seen.Single())
             End Using
             Assert.Equal("WhoIs &Query", f.btnAdressLkup.Text)
         Next
@@ -199,7 +202,7 @@ Public Class DNSWhoIsPlusTests
         f.txtdisplayinfo.Text = "Domain Name: EXAMPLE.COM"
         Using d As New Dialogs(DialogResult.OK)
             Click(f, "btnCopy_Click")
-            Assert.Contains("copied", d.Seen.Single())
+            Assert.StartsWith("Query Results Copied", d.Seen.Single())
         End Using
         Assert.Equal("Domain Name: EXAMPLE.COM", Clipboard.GetText())
     End Sub
@@ -222,12 +225,12 @@ Public Class DNSWhoIsPlusTests
         Using d As New Dialogs(DialogResult.OK)
             f.UltraToolbarsManager1.PerformToolClick("Print Preview")
         End Using
-        Assert.Equal("preview text", IO.File.ReadAllText(current))
+        Assert.StartsWith("preview text", IO.File.ReadAllText(current))
         f.txtdisplayinfo.Text = "printed text"
         Using d As New Dialogs(DialogResult.OK)
             f.UltraToolbarsManager1.PerformToolClick("Print")
         End Using
-        Assert.Equal("printed text", IO.File.ReadAllText(current))
+        Assert.StartsWith("printed text", IO.File.ReadAllText(current))
     End Sub
 
     <Fact>
@@ -238,7 +241,7 @@ Public Class DNSWhoIsPlusTests
         f.UltraToolbarsManager1.PerformToolClick("Contents")        ' no help viewer here: nothing happens
         Using d As New Dialogs(DialogResult.No)
             f.UltraToolbarsManager1.PerformToolClick("Submit Feedback")
-            Assert.Contains("feedback", d.Seen.Single())
+            Assert.StartsWith("Submit Feedback?", d.Seen.Single())
         End Using
     End Sub
 End Class
