@@ -230,7 +230,6 @@ Public Class MainForm
 			' The control name is "Cntrl_" followed by the address, for example Cntrl_192.0.2.1.
 			zUsercontrol.Name = "Cntrl_" & zInfo.IPAdd
 
-			NotifyIcon1.Dispose()
 			AddControl(zUsercontrol)
 
 		Catch ex As Exception
@@ -343,10 +342,9 @@ Public Class MainForm
 					Exit Sub
 
 				Case "Exit"
-					' End terminates the process right after FormClosingCode, without raising
-					' FormClosing.
-					FormClosingCode()
-					End
+					' Closing the main form runs MainForm_FormClosing (stops the gauges, saves the
+					' addresses, FormClosingCode) and ends the program.
+					Me.Close()
 				Case "About"
 					About.ShowDialog()
 				Case "Settings"
@@ -416,7 +414,7 @@ Public Class MainForm
 	Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 		Try
 
-			For Each c As UserControl1 In FlowLayoutPanel1.Controls
+			For Each c As UserControl1 In FlowLayoutPanel1.Controls.OfType(Of UserControl1)().ToList()
 				FlowLayoutPanel1.Controls.Remove(c)
 				c.Kill()
                 c.Dispose()

@@ -2,6 +2,9 @@ Public Class UserControl1
 
     Dim masterthreadinfo As MainForm.ThreadInfo
     Dim running As Boolean = My.Settings.running
+    ' The main form that adds this gauge (taken on its thread): the polling threads use it, as a
+    ' default instance read on another thread would be a new, hidden form.
+    Private ReadOnly MainForm As MainForm = My.Forms.MainForm
 
     Public Sub New(ByVal routerinfo As MainForm.ThreadInfo, Optional ByVal VerifySNMP_IP As Boolean = False)
         ' This call is required by the designer.
@@ -130,6 +133,7 @@ Public Class UserControl1
     End Sub
 
     Public Sub Contact_Router()
+Contact:
         Dim name As String = ""
         Dim SnmpManager As New nsoftware.IPWorksSSNMP.Snmpmgr
         MainForm.setipv(SnmpManager, masterthreadinfo.IPv.ToString) ' Select IPv4 or IPv6
@@ -207,13 +211,11 @@ Public Class UserControl1
                 UltraGroupBox1.HeaderAppearance.ForeColor = Color.Red
                 If bPingReply = True Then ' SNMP Authentication Failure
                     setUltrtext(masterthreadinfo.IPAdd & " : " & masterthreadinfo.Name & " : SNMP Authentication Failure")
-                    Contact_Router()
                 ElseIf bPingReply = False Then ' No Response
                     setUltrtext(masterthreadinfo.IPAdd & " : " & masterthreadinfo.Name & " : No Response")
-                    Contact_Router()
                 End If
-                running = False
-                Exit Sub
+                ' Contact starts again from the router's name, in this same call.
+                GoTo Contact
             End Try
 
 

@@ -36,6 +36,7 @@ Public Class MainForm
             ' is the full timer interval.
             Dim ca As Boolean = My.Computer.Network.Ping(RemoteAddress, 2000)
             Application.DoEvents()
+            setipv(zSnmpmgr1)
             SetSNMP(zSnmpmgr1, RemoteAddress)
             zSnmpmgr1.Interrupt()
             zSnmpmgr1.Objects.Clear()
@@ -140,9 +141,9 @@ Public Class MainForm
             ' access-key marker.
             txtSNMP.Text = Replace(loadsnmp.ztype, "&", "&&")
             ' Setting CheckedIndex raises optsetipv_ValueChanged, which blanks the address,
-            ' applies that mode's mask and saves the settings.
+            ' applies that mode's mask and saves the settings; the saved address is shown again after it.
             optsetipv.CheckedIndex = My.Settings.optset
-            txtIPAddress.Text = " "
+            txtIPAddress.Text = My.Settings.ipadd
             Exit Sub
         Catch ex As Exception
             Errors.WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
@@ -177,7 +178,6 @@ Public Class MainForm
     Private Sub btnMonitor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMonitor.Click
         Try
             If zzMonitor = False Then
-                lblStatus.Text = "Monitoring"
                 If detectIPversion(txtIPAddress.Text) = AddressType.Invalid Then
                     MessageBox.Show("Please verify the host address and try again.", "Invalid Host Address", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Exit Sub
@@ -203,6 +203,7 @@ Public Class MainForm
                         Exit Sub
                     End If
                 End If
+                lblStatus.Text = "Monitoring"
                 RemoteAddress = StrX
                 btnMonitor.Text = "&Stop"
                 zlblDeviceName.Text = ""
@@ -214,6 +215,7 @@ Public Class MainForm
                 zSnmpmgr1.Interrupt()
                 zSnmpmgr1.Dispose()
                 zSnmpmgr1 = New nsoftware.IPWorksSSNMP.Snmpmgr
+                setipv(zSnmpmgr1)
                 SetSNMP(zSnmpmgr1, RemoteAddress)
                 zSnmpmgr1.Objects.Clear()
                 ' GetNext returns the object that follows this OID, and that value becomes the
@@ -341,10 +343,9 @@ Public Class MainForm
                     End If
                 Case "Exit"
                     lblStatus.Text = "Good-Bye"
-                    ' End stops the process at once, so Mainform_FormClosing does not run on this
-                    ' path and the address is not saved there.
-                    FormClosingCode()
-                    End
+                    ' Closing the main form runs Mainform_FormClosing (saves the address, FormClosingCode)
+                    ' and ends the program.
+                    Me.Close()
                 Case "About"
                     About.ShowDialog()
                 Case "Contents"
@@ -386,7 +387,7 @@ Public Class MainForm
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         Try
             lblStatus.Text = "Good-Bye"
-            End
+            Me.Close()
         Catch ex As Exception
             Errors.WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
             Exit Sub

@@ -9,7 +9,7 @@ Public Class MainForm
     ''' consecutive failed pings for that row. It is reset to 0 on every successful reply, and for
     ''' all rows when monitoring starts.
     ''' </summary>
-    Private ReplyInfo(10000000, 1) As String
+    Private ReplyInfo(0, 1) As String
 
     ''' <summary>
     ''' Copied by value into each worker thread. RowIndex ties the result back to a grid row by
@@ -143,7 +143,7 @@ Public Class MainForm
                             End If
                         Next
                     Else
-                        For intCntr2 As Integer = 0 To tempstr.Length
+                        For intCntr2 As Integer = 0 To tempstr.Length - 1
                             If tempstr(intCntr2).ToString <> "" Then
                                 AddtoCMB(CmbHostBox, tempstr(intCntr2).ToString)
                             End If
@@ -280,7 +280,7 @@ Public Class MainForm
                 End If
             Next
         Catch ex As Exception
-            WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
+            LogFromWorker(ex, True)
         End Try
     End Sub
 
@@ -296,7 +296,7 @@ Public Class MainForm
 
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
         Try
-            For Each x As Infragistics.Win.UltraWinGrid.UltraGridRow In UltraGrid1.Selected.Rows
+            For Each x As Infragistics.Win.UltraWinGrid.UltraGridRow In UltraGrid1.Selected.Rows.ToArray()
                 UltraGrid1.Rows(x.Index).Delete()
             Next
         Catch ex As Exception
@@ -320,6 +320,17 @@ Public Class MainForm
                 control.AppendText(value)
             End If
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Logs a worker thread's error on the form's thread: on a worker thread the log's MainForm
+    ''' (whose title names the log folder) would be a new form of that thread.
+    ''' </summary>
+    Private Sub LogFromWorker(ByVal ex As Exception, ByVal NotifyUser As Boolean)
+        Try
+            BeginInvoke(New Action(Sub() WriteToErrorLog(ex, NotifyUser)))
+        Catch
+        End Try
     End Sub
 
     Public Sub PingNode(ByVal Info As PingInfo)
@@ -431,7 +442,7 @@ Public Class MainForm
                 End If
             End If
         Catch ex As Exception
-            WriteToErrorLog(ex, False)
+            LogFromWorker(ex, False)
         End Try
 
     End Sub
@@ -554,6 +565,7 @@ Public Class MainForm
 
     Public Sub GetSNMPInfo()
         Try
+            ReDim ReplyInfo(UltraGrid1.Rows.Count, 1)
             For x = 0 To UltraGrid1.Rows.Count - 1
                 ' Restarting the monitor restarts every row's miss count at zero.
                 ReplyInfo(x, 1) = 0
@@ -609,8 +621,8 @@ Public Class MainForm
                     snmpcred.CredentialName = loadsnmpset.CredentialName
                 End If
             ElseIf info.hostname <> "" Then
-                zSnmpmgr1.RemoteHost = info.hostname
-                info.IPaddress = zSnmpmgr1.RemoteHost
+                tzSnmp.RemoteHost = info.hostname
+                info.IPaddress = tzSnmp.RemoteHost
                 snmpcred = SNMPLoadSaveModule.getassocCredential(info.IPaddress)
                 If snmpcred.Found = True Then
                     credindex = snmpcred.Rowindex
@@ -647,7 +659,7 @@ Public Class MainForm
             If foundname Then Exit Sub
 
         Catch ex As Exception
-            WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
+            LogFromWorker(ex, True)
         End Try
     End Sub
 
@@ -768,10 +780,9 @@ Public Class MainForm
             Case "File"
             Case "Help"
             Case "Exit"
-                ' End stops the process without raising FormClosing, so FormClosingCode is called
-                ' here first, and the host list save in Form1_FormClosing does not run on this
-                ' path.
-                FormClosingCode()
+                ' End stops the process without raising FormClosing, so the window is closed
+                ' first: Form1_FormClosing saves the host list and calls FormClosingCode.
+                Close()
                 End
 
             Case "About"
@@ -854,6 +865,7 @@ Public Class MainForm
         If e.KeyChar = ChrW(Keys.Return) Then
             e.Handled = True
             btnAdd_Click(sender, e)
+        End If
 
             If optsetipv.CheckedIndex = 1 Then
 
@@ -889,7 +901,6 @@ Public Class MainForm
                         e.Handled = True
                 End Select
             End If
-        End If
     End Sub
     Private Sub txthostadd_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txthostadd.ValueChanged
         If optsetipv.CheckedIndex = 0 Then

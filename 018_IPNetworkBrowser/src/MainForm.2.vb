@@ -59,16 +59,17 @@ Partial Public Class MainForm
             snmp.Timeout = 2
             Dim response As String = ""
             ' Each GetNext moves every object in the list to its next instance, so after a reply
-            ' Objects(k) holds column k+1 of the same row; the walk stops only when column 1 comes
-            ' back "0" or empty.
+            ' Objects(k) holds column k+1 of the same row; the walk stops when the table ends or
+            ' column 1 comes back "0" or empty.
             Do
                 t = t + 1
-                ' A failed request is swallowed so one timeout does not end the walk; the values
-                ' read next are whatever the objects hold after the failed call.
+                ' A failed request ends the walk.
                 Try
                     snmp.SendGetNextRequest()
                 Catch ex As Exception
+                    Exit Do
                 End Try
+                If TableEnded(snmp, 0, "1.3.6.1.2.1.4.35.1") Then Exit Do
                 next_id = snmp.Objects(0).Value   'value
                 If snmp.Objects(0).Value <> "" Then   ' name
                     index_name = IPToLong(IPAddress).ToString + "ipNetToPhysicalIfIndex"
@@ -254,12 +255,13 @@ Partial Public Class MainForm
             Dim response As String = ""
             Do
                 t = t + 1
-                ' A failed request is swallowed so one timeout does not end the walk.
+                ' A failed request ends the walk.
                 Try
                     snmp.SendGetNextRequest()
                 Catch ex As Exception
-
+                    Exit Do
                 End Try
+                If TableEnded(snmp, 0, "1.3.6.1.2.1.55.1.12.1") Then Exit Do
 
                 next_id = snmp.Objects(0).Value   'value
 
@@ -414,12 +416,13 @@ Partial Public Class MainForm
             Dim response As String = ""
             Do
                 t = t + 1
-                ' A failed request is swallowed so one timeout does not end the walk.
+                ' A failed request ends the walk.
                 Try
                     snmp.SendGetNextRequest()
                 Catch ex As Exception
-
+                    Exit Do
                 End Try
+                If TableEnded(snmp, 1, "1.3.6.1.2.1.4.20.1.1") Then Exit Do
                 System.Windows.Forms.Application.DoEvents()
                 If performscan = False Then
                     Exit Sub
@@ -436,10 +439,10 @@ Partial Public Class MainForm
                         trvMain.Nodes(nodekey).Nodes.Add(index_name, "IPv4 Address Entry Information")
                     End If
                     trvMain.Nodes(nodekey).Nodes(index_name).Nodes.Add(txtipAdEntAddr, "The IPv4 address to which this entry pertains :  " + snmp.Objects(0).Value)
-                    trvMain.Nodes(nodekey).Nodes(index_name).Nodes(txtipAdEntAddr).Nodes.Add(txtipAdEntAddr + "ipAdEntIfIndex", "The index of the interface to which the is Address is associated  :  " & snmp.Objects(1).Value)
-                    trvMain.Nodes(nodekey).Nodes(index_name).Nodes(txtipAdEntAddr).Nodes.Add(txtipAdEntAddr + "ipAdEntNetMask", "The subnet mask associated with the IPv4 address  :  " & snmp.Objects(2).Value)
-                    trvMain.Nodes(nodekey).Nodes(index_name).Nodes(txtipAdEntAddr).Nodes.Add(txtipAdEntAddr + "ipAdEntBcastAddr", "The value of the least-significant bit in the IPv4 Broadcast Address   :  " & snmp.Objects(3).Value)
-                    trvMain.Nodes(nodekey).Nodes(index_name).Nodes(txtipAdEntAddr).Nodes.Add(txtipAdEntAddr + "ipAdEntReasmMaxSize", "The size of the largest IPv4 datagram which this entity can re-assemble  :  " & snmp.Objects(4).Value)
+                    trvMain.Nodes(nodekey).Nodes(index_name).Nodes(txtipAdEntAddr).Nodes.Add(txtipAdEntAddr + "ipAdEntIfIndex", "The index of the interface to which the is Address is associated  :  " & snmp.Objects(2).Value)
+                    trvMain.Nodes(nodekey).Nodes(index_name).Nodes(txtipAdEntAddr).Nodes.Add(txtipAdEntAddr + "ipAdEntNetMask", "The subnet mask associated with the IPv4 address  :  " & snmp.Objects(3).Value)
+                    trvMain.Nodes(nodekey).Nodes(index_name).Nodes(txtipAdEntAddr).Nodes.Add(txtipAdEntAddr + "ipAdEntBcastAddr", "The value of the least-significant bit in the IPv4 Broadcast Address   :  " & snmp.Objects(4).Value)
+                    trvMain.Nodes(nodekey).Nodes(index_name).Nodes(txtipAdEntAddr).Nodes.Add(txtipAdEntAddr + "ipAdEntReasmMaxSize", "The size of the largest IPv4 datagram which this entity can re-assemble  :  " & snmp.Objects(5).Value)
                     System.Windows.Forms.Application.DoEvents()
                     If performscan = False Then
                         Exit Sub

@@ -83,12 +83,11 @@ Partial Public Class MainForm
                 index += 1
 
                 Try
-                    ' A failed request is ignored here. Whether the loop goes on depends only on
-                    ' what Objects(0) holds afterwards.
                     snmp.SendGetNextRequest()
                 Catch ex As Exception
-
+                    Exit Do
                 End Try
+                If TableEnded(snmp, 0, "1.3.6.1.2.1.55.1.8.1") Then Exit Do
 
                 Application.DoEvents()
                 If Not performscan Then Return
@@ -269,8 +268,9 @@ Partial Public Class MainForm
                 Try
                     snmp.SendGetNextRequest()
                 Catch ex As Exception
-
+                    Exit Do
                 End Try
+                If TableEnded(snmp, 0, "1.3.6.1.2.1.22.1.1") Then Exit Do
 
                 For i As Integer = 1 To 7
 

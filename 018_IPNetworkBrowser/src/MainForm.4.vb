@@ -36,6 +36,7 @@ Partial Public Class MainForm
 
             Call setipv(snmpmgr)
             SNMPCredForm.FillTableAdapter()
+            SetSNMP(snmpmgr, IPAddress)
             ' The device's node at the tree root is keyed by its address number. Every path below
             ' starts from it.
             parentnode = IPToLong(IPAddress)
@@ -55,13 +56,12 @@ Partial Public Class MainForm
             ' Every request in this method uses the same 2-second timeout.
             snmpmgr.Timeout = 2
             Try
-                ' Request failures are swallowed here. The code still reads the object list
-                ' afterwards, so a bad value or a missing index surfaces as an exception caught by
-                ' the outer handler.
                 snmpmgr.SendGetNextRequest()
             Catch ex As Exception
-
+                Exit Sub
             End Try
+            ' A device without the snapshot MIB answers with an object past its subtree: nothing is shown.
+            If TableEnded(snmpmgr, 0, "1.3.6.1.4.1.9.9.19") Then Exit Sub
 
             vartext = ""
             Application.DoEvents()

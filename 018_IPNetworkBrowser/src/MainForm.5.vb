@@ -758,7 +758,7 @@ Partial Public Class MainForm
     ''' Persists the items of the five address combos to user settings, then runs
     ''' mainModule.FormClosingCode. Any exception is logged and the close goes ahead.
     ''' </summary>
-    Private Sub MainForm_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub MainForm_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
             ' CleanUp gets its own Try with an empty Catch, so a failure there cannot stop the
             ' recent-address lists from being saved.

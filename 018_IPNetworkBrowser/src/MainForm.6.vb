@@ -123,7 +123,7 @@ Partial Public Class MainForm
     ''' Clears the current log setting and saves it before the saved scan lists are loaded, so each
     ''' session starts with an empty CurLog.
     ''' </summary>
-    Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             MasterThreadList = New System.Collections.ArrayList
             My.Settings.CurLog = ""
@@ -142,7 +142,7 @@ Partial Public Class MainForm
     ''' The three boxes mirror one setting. The inequality guard stops the cascade: setting chk3 and
     ''' chk2 raises their handlers, but by then they already equal chk1, so nothing is saved twice.
     ''' </summary>
-    Private Sub chk1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chk1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk1.CheckedChanged
         Try
             If chk1.Checked <> chk3.Checked Then
                 chk3.Checked = chk1.Checked
@@ -155,7 +155,7 @@ Partial Public Class MainForm
             WriteToErrorLog(ex, True)
         End Try
     End Sub
-    Private Sub chk2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chk2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk2.CheckedChanged
         Try
             If chk2.Checked <> chk1.Checked Then
                 chk1.Checked = chk2.Checked
@@ -168,7 +168,7 @@ Partial Public Class MainForm
             WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
         End Try
     End Sub
-    Private Sub chk3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chk3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chk3.CheckedChanged
         Try
             If chk3.Checked <> chk1.Checked Then
                 chk1.Checked = chk3.Checked
@@ -182,7 +182,7 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    Private Sub UltraToolbarsManager1_ToolClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs)
+    Private Sub UltraToolbarsManager1_ToolClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs) Handles UltraToolbarsManager1.ToolClick
         Try
             Select Case e.Tool.Key
                 Case "Submit Feedback"
@@ -260,7 +260,7 @@ Partial Public Class MainForm
 
 #Region "Toolbar Button Clicks"
 
-    Private Sub cmbBeginIPAdd_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub cmbBeginIPAdd_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cmbBeginIPAdd.KeyPress
         Try
             ' Handled suppresses the Enter character, so pressing Enter starts the matching scan
             ' without inserting anything into the combo.
@@ -275,7 +275,7 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    Private Sub cmbEndIPAdd_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub cmbEndIPAdd_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cmbEndIPAdd.KeyPress
         Try
             If e.KeyChar = ControlChars.Cr Then
                 e.Handled = True
@@ -288,7 +288,7 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    Private Sub cmbSingIPAdd_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub cmbSingIPAdd_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cmbSingIPAdd.KeyPress
         Try
             If e.KeyChar = ControlChars.Cr Then
                 e.Handled = True
@@ -301,7 +301,7 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    Private Sub cmbSubnetAdd_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub cmbSubnetAdd_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cmbSubnetAdd.KeyPress
         Try
             If e.KeyChar = ControlChars.Cr Then
                 e.Handled = True
@@ -313,7 +313,7 @@ Partial Public Class MainForm
             WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
         End Try
     End Sub
-    Private Sub cmbSubnetMask_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub cmbSubnetMask_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cmbSubnetMask.KeyPress
         Try
             If e.KeyChar = ControlChars.Cr Then
                 e.Handled = True
@@ -326,7 +326,7 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    Private Sub UltraButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub UltraButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles UltraButton1.Click
         Try
             ' Opens a new instance each time, while the other two buttons open the default
             ' instance.
@@ -338,7 +338,7 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    Private Sub UltraButton2_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub UltraButton2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles UltraButton2.Click
         Try
             SNMPCredForm.ShowDialog()
 
@@ -347,7 +347,7 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    Private Sub UltraButton3_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub UltraButton3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles UltraButton3.Click
         Try
             SNMPCredForm.ShowDialog()
 
@@ -472,7 +472,7 @@ Partial Public Class MainForm
     ''' Parent, and the SharedPrinters and SharedFolders nodes have no underscore in their keys, so
     ''' both throw. The inner Catch ignores those cases without logging.
     ''' </summary>
-    Private Sub trvMain_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub trvMain_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles trvMain.MouseDoubleClick
         Try
             Try
                 Dim par As String
@@ -510,7 +510,7 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    Private Sub txtbeginipad_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtbeginipad_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtbeginipad.ValueChanged
         ' The mask and the per-octet range of 0 to 255 are applied again on every value change.
         ' Each octet accepts up to three digits.
         txtbeginipad.EditAs = Infragistics.Win.UltraWinMaskedEdit.EditAsType.UseSpecifiedMask
@@ -530,7 +530,7 @@ Partial Public Class MainForm
     ''' <summary>
     ''' Same mask and octet range as the begin-address box, mirrored into cmbEndIPAdd.
     ''' </summary>
-    Private Sub txtendipad_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtendipad_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtendipad.ValueChanged
         txtendipad.EditAs = Infragistics.Win.UltraWinMaskedEdit.EditAsType.UseSpecifiedMask
         txtendipad.InputMask = "nnn\.nnn\.nnn\.nnn"
         Dim numSection As Infragistics.Win.UltraWinMaskedEdit.NumberSection

@@ -27,7 +27,7 @@ Partial Public Class MainForm
     ''' Re-applies the dotted-quad mask on every change, then mirrors the text into cmbSubnetMask so
     ''' the field and the drop-down show the same value.
     ''' </summary>
-    Private Sub txtsubnetmask_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtsubnetmask_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtsubnetmask.ValueChanged
 
         txtsubnetmask.EditAs = Infragistics.Win.UltraWinMaskedEdit.EditAsType.Text
         txtsubnetmask.InputMask = "nnn\.nnn\.nnn\.nnn"
@@ -49,7 +49,7 @@ Partial Public Class MainForm
     ''' <summary>
     ''' Same mask, range and mirroring as txtsubnetmask_ValueChanged, for the subnet address pair.
     ''' </summary>
-    Private Sub txtsubnetadd_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtsubnetadd_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtsubnetadd.ValueChanged
         txtsubnetadd.EditAs = Infragistics.Win.UltraWinMaskedEdit.EditAsType.Text
         txtsubnetadd.InputMask = "nnn\.nnn\.nnn\.nnn"
 
@@ -68,26 +68,26 @@ Partial Public Class MainForm
     ''' The four SelectionChanged handlers copy the chosen entry into the paired masked field, the
     ''' reverse direction of the ValueChanged mirroring.
     ''' </summary>
-    Private Sub cmbSubnetAdd_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbSubnetAdd_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbSubnetAdd.SelectionChanged
         txtsubnetadd.Text = cmbSubnetAdd.Text
     End Sub
 
-    Private Sub cmbSubnetMask_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbSubnetMask_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbSubnetMask.SelectionChanged
         txtsubnetmask.Text = cmbSubnetMask.Text
     End Sub
 
-    Private Sub cmbBeginIPAdd_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbBeginIPAdd_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbBeginIPAdd.SelectionChanged
         txtbeginipad.Text = cmbBeginIPAdd.Text
     End Sub
 
-    Private Sub cmbEndIPAdd_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbEndIPAdd_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbEndIPAdd.SelectionChanged
         txtendipad.Text = cmbEndIPAdd.Text
     End Sub
 
     ''' <summary>
     ''' Show opens the log window modeless, so the main form stays usable while it is open.
     ''' </summary>
-    Private Sub txtLog_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub txtLog_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtLog.MouseClick
         LoggingForm.Show()
     End Sub
 

@@ -52,8 +52,8 @@ Partial Public Class MainForm
             snmpClient.Objects.Add(New SNMPObject("1.3.6.1.2.1.7.5.1.2"))
 
             ' Each GetNext moves the objects on to the next OIDs the agent returns, so repeated
-            ' calls walk the table one row at a time. The walk ends only when the port read back
-            ' is "0".
+            ' calls walk the table one row at a time. The walk ends when a request fails, the port
+            ' column ends, or the port read back is "0".
             Do
                 Application.DoEvents()
                 If performscan = False Then
@@ -62,12 +62,11 @@ Partial Public Class MainForm
                 i = i + 1
                 snmpClient.Timeout = 2
                 Try
-                    ' A failed or timed-out request is not reported here. The values read back
-                    ' below decide whether the walk continues.
                     snmpClient.SendGetNextRequest()
                 Catch
-
+                    Exit Do
                 End Try
+                If TableEnded(snmpClient, 2, "1.3.6.1.2.1.7.5.1.2") Then Exit Do
                 For x = 1 To 3
                 Next
 
@@ -184,13 +183,15 @@ Partial Public Class MainForm
                 Try
                     snmpClient.SendGetNextRequest()
                 Catch ex As System.Exception
+                    Exit Do
                 End Try
+                If TableEnded(snmpClient, 0, "1.3.6.1.2.1.31.1.1.1.1") Then Exit Do
                 Application.DoEvents()
                 If performscan = False Then
                     Exit Sub
                 End If
 
-                ' doneonce is this row's ifName. The walk stops only when it reads back as "0".
+                ' doneonce is this row's ifName. The walk also stops when it reads back as "0".
                 doneonce = snmpClient.Objects.Item(0).Value
                 ' unk is every ifName already handled, joined into one string. Contains matches
                 ' anywhere inside it, so an empty name always counts as seen. A name such as
@@ -364,7 +365,9 @@ Partial Public Class MainForm
                 Try
                     snmpClient.SendGetNextRequest()
                 Catch ex As System.Exception
+                    Exit Do
                 End Try
+                If TableEnded(snmpClient, 0, "1.3.6.1.4.1.23.2.5.1.1.1.1") Then Exit Do
                 ' The walk ends when the identifier reads back as "0" or empty. An empty
                 ' identifier also adds no row.
                 doneonce = snmpClient.Objects.Item(0).Value
@@ -493,7 +496,9 @@ Partial Public Class MainForm
                 Try
                     snmpClient.SendGetNextRequest()
                 Catch ex As System.Exception
+                    Exit Do
                 End Try
+                If TableEnded(snmpClient, 0, "1.3.6.1.2.1.4.22.1.1") Then Exit Do
                 Application.DoEvents()
                 If performscan = False Then
                     Exit Sub

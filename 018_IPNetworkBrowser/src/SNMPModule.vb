@@ -39,7 +39,7 @@ Module SNMPModule
                 Throw New ApplicationException("Unable to resolve Credential Information")
             End If
 
-            If mainModule.detectIPversion(Ipadd) = mainModule.AddressType.Invalid Then
+            If mainModule.detectIPversion(Ipadd) = mainModule.AddressType.IPv6 Then
                 SNMPManager.Config("UseIPv6=True")
             Else
                 SNMPManager.Config("UseIPv6=False")
@@ -120,7 +120,7 @@ Module SNMPModule
             ' untouched.
             If SNMPCredForm.UltraGrid22.Rows(CredRowIndex).Cells("Authentication type").Value = "MD5" Then
                 SNMPManager.AuthenticationProtocol = nsoftware.IPWorksSSNMP.SnmpmgrAuthenticationProtocols.authpHMACMD596
-                SNMPManager.AuthenticationPassword = CStr(SNMPCredForm.UltraGrid22.Rows(CredRowIndex).Cells("").Value)
+                SNMPManager.AuthenticationPassword = CStr(SNMPCredForm.UltraGrid22.Rows(CredRowIndex).Cells("Authentication key").Value)
             ElseIf SNMPCredForm.UltraGrid22.Rows(CredRowIndex).Cells("Authentication type").Value = "SHA1" Then
                 SNMPManager.AuthenticationProtocol = nsoftware.IPWorksSSNMP.SnmpmgrAuthenticationProtocols.authpHMACSHA96
                 SNMPManager.AuthenticationPassword = CStr(SNMPCredForm.UltraGrid22.Rows(CredRowIndex).Cells("Authentication key").Value)
@@ -130,6 +130,7 @@ Module SNMPModule
         If SNMPCredForm.UltraGrid22.Rows(CredRowIndex).Cells("Encryption key").Value <> "" Then
             SNMPManager.EncryptionPassword = CStr(SNMPCredForm.UltraGrid22.Rows(CredRowIndex).Cells("Encryption key").Value)
         End If
+        SNMPManager.EncryptionAlgorithm = If(SNMPCredForm.UltraGrid22.Rows(CredRowIndex).Cells("Encryption type").Value.ToString = "AES - 128 bit", nsoftware.IPWorksSSNMP.SnmpmgrEncryptionAlgorithms.encraAES, nsoftware.IPWorksSSNMP.SnmpmgrEncryptionAlgorithms.encraDES)
     End Sub
 
     ''' <summary>

@@ -28,7 +28,7 @@ Module SNMPModule
             End If
 
 
-            If detectIPversion(Ipadd) = AddressType.Invalid Then
+            If detectIPversion(Ipadd) = AddressType.IPv6 Then
                 SNMPManager.Config("UseIPv6=True")
             Else
                 SNMPManager.Config("UseIPv6=False")
@@ -98,7 +98,7 @@ Module SNMPModule
     End Sub
     ''' <summary>
     ''' An empty key leaves the protocol and password unchanged. An authentication type other than
-    ''' MD5 or SHA1 sets no protocol.
+    ''' MD5 or SHA1 sets no protocol. "AES - 128 bit" chooses AES privacy, any other type DES.
     ''' </summary>
     Public Sub snmpcont(ByVal SNMPManager As Snmpmgr, ByVal CredRowIndex As Integer)
         If SNMPCredForm.UltraGrid22.Rows(CredRowIndex).Cells("Authentication key").Value <> "" Then
@@ -113,6 +113,7 @@ Module SNMPModule
         If SNMPCredForm.UltraGrid22.Rows(CredRowIndex).Cells("Encryption key").Value <> "" Then
             SNMPManager.EncryptionPassword = SNMPCredForm.UltraGrid22.Rows(CredRowIndex).Cells("Encryption key").Value
         End If
+        SNMPManager.EncryptionAlgorithm = If(SNMPCredForm.UltraGrid22.Rows(CredRowIndex).Cells("Encryption type").Value.ToString = "AES - 128 bit", SnmpmgrEncryptionAlgorithms.encraAES, SnmpmgrEncryptionAlgorithms.encraDES)
     End Sub
     ''' <summary>
     ''' Runs the raw SQL text and returns one ArrayList per row, with the values in column order.

@@ -21,6 +21,9 @@ Namespace Infragistics.Win.Misc
         Rounded = 4
         None = 5
         FlatNoneCaptionCenterParentStyle = 6
+        GroupBoxBorderOnly = 7
+        Formless = 9
+        TabControlBorder = 8
     End Enum
 
     Public Enum GroupBoxCaptionAlignment
@@ -39,6 +42,7 @@ Namespace Infragistics.Win.Misc
         Public Property CaptionAlignment As GroupBoxCaptionAlignment
         Public Property BorderStyle As GroupBoxBorderStyle
         Public Property Appearance As Infragistics.Win.Appearance
+        Public Property HeaderAppearance As New Infragistics.Win.Appearance
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub

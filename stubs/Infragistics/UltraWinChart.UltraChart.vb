@@ -2,7 +2,8 @@
 ' enums and Infragistics.UltraChart.Resources.Appearance settings): a Windows Forms control that binds
 ' Data.DataSource (a DataTable or list of numbers) on Data.DataBind and draws a pie chart of the first
 ' numeric column, one slice per row, in ColorModel.CustomPalette's colours (else ColorBegin..ColorEnd).
-' Transform3D.YRotation turns the pie; axis, effect, tooltip and other 3D settings only keep their values. See README.md, stubs/Infragistics.
+' Transform3D.YRotation turns the pie; axis, effect, tooltip and other 3D settings only keep their values.
+' The line, area, spline and column types are drawn by UltraWinChart.UltraChart.Series.vb. See README.md, stubs/Infragistics.
 Imports System.Collections
 Imports System.ComponentModel
 Imports System.Data

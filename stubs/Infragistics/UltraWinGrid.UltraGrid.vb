@@ -3,7 +3,7 @@
 ' cells and columns are found by index or key (keys ignore case); a row is its data item, so cell values
 ' are read and written in the data source; a column inserted by the code gets a column in the
 ' underlying DataTable (or, for other lists, an unbound grid column). Row and cell appearances (fore
-' colour, bold) are drawn; other styling only keeps its value. Writes from other threads are passed to
+' and back colour, bold) are drawn; other styling only keeps its value. Writes from other threads are passed to
 ' the grid's thread. See README.md, stubs/Infragistics.
 Imports System.Collections
 Imports System.ComponentModel
@@ -700,6 +700,16 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Friend Function AddRow() As UltraGridRow
             If _list Is Nothing Then Throw New InvalidOperationException("The grid has no data source.")
+            Dim t As DataTable = Table()
+            If t IsNot Nothing Then
+                ' A DataTable row is added to the table itself: the list's AddNew would move the grid's
+                ' current row, which Mono's DataGridView fails on while its own add-row is current.
+                Dim r As DataRow = t.NewRow()
+                t.Rows.Add(r)
+                For i As Integer = 0 To _list.Count - 1
+                    If TypeOf _list(i) Is DataRowView AndAlso CType(_list(i), DataRowView).Row Is r Then Return New UltraGridRow(Me, _list(i), i)
+                Next
+            End If
             Dim item As Object = CType(_list, IBindingList).AddNew()
             If TypeOf _list Is BindingSource Then CType(_list, BindingSource).EndEdit()
             If TypeOf item Is IEditableObject Then CType(item, IEditableObject).EndEdit()
@@ -810,6 +820,7 @@ Namespace Infragistics.Win.UltraWinGrid
             For Each look As Infragistics.Win.Appearance In {rowLook, cellLook}
                 If look Is Nothing Then Continue For
                 If look.ForeColor <> Color.Empty Then e.CellStyle.ForeColor = look.ForeColor
+                If look.BackColor <> Color.Empty Then e.CellStyle.BackColor = look.BackColor
                 If look.FontData.Bold = Infragistics.Win.DefaultableBoolean.True Then
                     If _bold Is Nothing Then _bold = New Font(Font, FontStyle.Bold)
                     e.CellStyle.Font = _bold
@@ -857,6 +868,18 @@ Namespace Infragistics.Win.UltraWinGrid
                         Exit For
                     End If
                 Next
+            End Set
+        End Property
+
+        ''' <summary>The cell the user is on; setting it makes its row the active one.</summary>
+        Private _activeCell As UltraGridCell
+        Public Property ActiveCell As UltraGridCell
+            Get
+                Return _activeCell
+            End Get
+            Set(ByVal value As UltraGridCell)
+                _activeCell = value
+                If value IsNot Nothing Then ActiveRow = value.Row
             End Set
         End Property
 

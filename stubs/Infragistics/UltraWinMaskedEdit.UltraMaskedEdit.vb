@@ -15,6 +15,9 @@ Namespace Infragistics.Win.UltraWinMaskedEdit
         EmailAddress = 7
         None = 8
         Number = 9
+        HexNumber = 10
+        IPv4 = 11
+        Custom = 12
     End Enum
 
     Public MustInherit Class SectionBase

@@ -10,6 +10,7 @@ Namespace Infragistics.Win.UltraWinScrollBar
         Standard = 1
         Office2007 = 2
         Office2003 = 3
+        UltraFlat = 4
     End Enum
 
     Public Class ScrollBarLook

@@ -353,6 +353,19 @@ Namespace Infragistics.Win.UltraWinToolbars
             If _built Then BuildContextMenu(control, popupMenuKey)
         End Sub
 
+        Private ReadOnly _iconMenus As New Dictionary(Of NotifyIcon, String)
+
+        ''' <summary>The same for a tray icon: its menu shows the popup menu tool's tools.</summary>
+        Public Sub SetContextMenuUltra(ByVal icon As NotifyIcon, ByVal popupMenuKey As String)
+            _iconMenus(icon) = popupMenuKey
+            Dim popup As PopupMenuTool = TryCast(Tools.Find(popupMenuKey), PopupMenuTool)
+            If Not _built OrElse popup Is Nothing Then Exit Sub
+            icon.ContextMenuStrip = New ContextMenuStrip
+            For Each child As ToolBase In popup.Tools
+                icon.ContextMenuStrip.Items.Add(MakeItem(child, False))
+            Next
+        End Sub
+
         Private Sub BuildContextMenu(ByVal control As Control, ByVal popupMenuKey As String)
             Dim popup As PopupMenuTool = TryCast(Tools.Find(popupMenuKey), PopupMenuTool)
             If popup Is Nothing Then Exit Sub
@@ -368,6 +381,9 @@ Namespace Infragistics.Win.UltraWinToolbars
             _built = True
             For Each t As ToolBase In Tools
                 t.Manager = Me
+            Next
+            For Each pair In _iconMenus
+                SetContextMenuUltra(pair.Key, pair.Value)
             Next
             For Each pair In _contextMenus
                 BuildContextMenu(pair.Key, pair.Value)

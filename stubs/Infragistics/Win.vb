@@ -42,6 +42,8 @@ Namespace Infragistics.Win
         Rounded4 = 11
         TwoColor = 12
         Rounded3 = 13
+        Rectangle = 15
+        VisualStudio2005 = 16
     End Enum
 
     Public Enum Alpha
@@ -77,6 +79,7 @@ Namespace Infragistics.Win
         FlatBorderless = 12
         OfficeXPButton = 13
         WindowsXPButton = 14
+        WindowsVista = 15
     End Enum
 
     Public Enum GradientStyle

@@ -7,10 +7,11 @@ Imports nsoftware.IPWorksSSNMP
 ''' </summary>
 Public Class SNMPSecuritySettingsTests
     Private Shared ReadOnly Forms As SNMP_Security_Settings.My.MyProject.MyForms = SNMP_Security_Settings.My.MyProject.Forms
+    Private Shared ReadOnly Here As String = IO.Path.GetDirectoryName(GetType(SNMPSecuritySettingsTests).Assembly.Location)
 
     ''' <summary>A first-run settings folder of its own: the schema script run, the connection string set as Load sets it.</summary>
     Private Shared Function Fresh() As SNMPCredForm
-        Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
+        Environment.CurrentDirectory = Here
         Dim f = Forms.SNMPCredForm
         Environment.SetEnvironmentVariable("LOCALAPPDATA", IO.Path.Combine(IO.Path.GetTempPath(), "garlavo012-" & Guid.NewGuid().ToString("N")))
         UserAppData.Main_AppPath()
@@ -51,7 +52,7 @@ Public Class SNMPSecuritySettingsTests
     End Sub
 
     Private Shared Sub StartRouter()
-        Dim dir = New IO.DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        Dim dir = New IO.DirectoryInfo(Here)
         Do Until IO.File.Exists(IO.Path.Combine(dir.FullName, "stubs/hosts/snmpd/start.sh"))
             dir = dir.Parent
         Loop

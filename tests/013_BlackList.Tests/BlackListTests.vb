@@ -57,18 +57,30 @@ Public Class BlackListTests
         Return String.Join("|", {"Black Listed", "Return Value", "Description", "Status"}.Select(Function(k) r.Cells(k).Text))
     End Function
 
+    Private Shared _failed As Exception
+
     Private Shared Sub Tool(ByVal f As mainForm, ByVal key As String)
+        _failed = Nothing
         CallMember(f, "UltraToolbarsManager1_ToolClick", f.UltraToolbarsManager1, New ToolClickEventArgs(f.UltraToolbarsManager1.Tools(key)))
+        If _failed IsNot Nothing Then Throw New Exception("In a dialog: " & _failed.ToString())
     End Sub
 
-    ''' <summary>Acts in the next form of type T that opens (a modal dialog), as its user would.</summary>
+    ''' <summary>Acts in the next form of type T that opens (a modal dialog), as its user would; a failed
+    ''' act closes the dialogs, and Tool reports it.</summary>
     Private Shared Sub OnOpen(Of T As Form)(ByVal act As Action(Of T))
         Dim tm As New Timer With {.Interval = 50}
         AddHandler tm.Tick, Sub()
                                 Dim form As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
                                 If form Is Nothing Then Return
                                 tm.Stop()
-                                act(form)
+                                Try
+                                    act(form)
+                                Catch ex As Exception
+                                    _failed = If(_failed, ex)
+                                    For Each open As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
+                                        open.Close()
+                                    Next
+                                End Try
                             End Sub
         tm.Start()
     End Sub
@@ -174,10 +186,10 @@ Public Class BlackListTests
                                                               a.lblserverdomain.Text = "test.blacklist.test"
                                                               a.lblserveraddress.Text = "http://removal.blacklist.test/"
                                                               a.lblservername.Text = "Test List"
-                                                              For Each code In {({"127.0.0.2", "Spam source"}), ({"127.0.0.3", "Open relay"})}
+                                                              For Each code As String In {"127.0.0.2=Spam source", "127.0.0.3=Open relay"}
                                                                   Dim r As UltraGridRow = a.UltraGrid1.DisplayLayout.Bands(0).AddNew()
-                                                                  r.Cells("Response Address").Value = code(0)
-                                                                  r.Cells("Response Definition").Value = code(1)
+                                                                  r.Cells("Response Address").Value = code.Split("="c)(0)
+                                                                  r.Cells("Response Definition").Value = code.Split("="c)(1)
                                                               Next
                                                               Click(a, "btnAdd_Click")
                                                           End Sub)

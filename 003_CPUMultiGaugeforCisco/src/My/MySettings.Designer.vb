@@ -281,3 +281,18 @@ Namespace My
         End Property
     End Class
 End Namespace
+
+Namespace My
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+    Friend Module MySettingsProperty
+
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
+        Friend ReadOnly Property Settings() As Global.CPU_Multi_Gauge_for_Cisco.My.MySettings
+            Get
+                Return Global.CPU_Multi_Gauge_for_Cisco.My.MySettings.Default
+            End Get
+        End Property
+    End Module
+End Namespace

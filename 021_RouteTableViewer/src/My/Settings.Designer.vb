@@ -59,7 +59,7 @@ Namespace My
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("data source="&Global.Microsoft.VisualBasic.ChrW(34)&"C:\Documents"& _ 
-            " and Settings\All Users\Application Data\GARLAVO\SOLRETIA\SQLITE\NR4")>  _
+            " and Settings\All Users\Application Data\GARLAVO\SOLRETIA\SQLITE\NR4"&Global.Microsoft.VisualBasic.ChrW(34))>  _
         Public Property ConnectionString() As String
             Get
                 Return CType(Me("ConnectionString"),String)
