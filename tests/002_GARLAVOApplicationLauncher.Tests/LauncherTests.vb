@@ -86,18 +86,13 @@ Public Class LauncherTests
 
     <Fact>
     Public Sub SplashStartsThePartWithItsToken()
-        ' Splash sits beside the programs; the test's copy runs the built 012 from bin/.
-        Dim bin As String = IO.Path.GetFullPath(IO.Path.Combine(GetType(Mainform).Assembly.Location, "..", "..", "..", "..", "..", "..", "bin"))
-        Dim starter As Process = Process.Start(New ProcessStartInfo("mono", """" & IO.Path.Combine(bin, "Splash.exe") & """ snmpsettings") With {.UseShellExecute = False})
-        Assert.True(starter.WaitForExit(20000))
-        Dim child As Process = Nothing
-        For i As Integer = 1 To 50
-            child = Process.GetProcesses().FirstOrDefault(Function(p) CommandLineOf(p).Contains("SNMPSecuritySettings.exe"))
-            If child IsNot Nothing Then Exit For
-            Threading.Thread.Sleep(200)
-        Next
-        Assert.NotNull(child)
+        ' The test's folder holds Splash and 012 side by side, as bin/ does.
+        Dim child As Process = Splash.Splash.Launch("snmpsettings")
         Try
+            For i As Integer = 1 To 100 ' until the new process has started the program
+                If CommandLineOf(child).Contains("SNMPSecuritySettings.exe") Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
             Assert.EndsWith("SNMPSecuritySettings.exe " & Splash.Splash.LaunchToken("SNMPSecuritySettings"), CommandLineOf(child))
         Finally
             child.Kill()
