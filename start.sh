@@ -14,6 +14,8 @@ if [ -z "$DISPLAY" ]; then
   pgrep -f "Xvfb :99" >/dev/null || { Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 & sleep 1; }
 fi
 bash "$here/install/link.sh"
+# Windows commands the tools run, as stand-ins (stubs/hosts/samba/bin: "net view").
+export PATH="$here/stubs/hosts/samba/bin:$PATH"
 # The stand-in hosts (stubs/hosts) the tools talk to; they need root and their Debian packages (.ci/apt-packages).
 if [ "$(id -u)" = 0 ]; then
   for s in "$here"/stubs/hosts/*/start.sh; do bash "$s" >/dev/null 2>&1 || echo "start.sh: $s did not start" >&2; done

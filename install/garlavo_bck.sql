@@ -9,6 +9,16 @@ CREATE TABLE IF NOT EXISTS credentials (
   "key" INTEGER PRIMARY KEY, "AssociatedIPAdress" TEXT);
 -- The default set that GlobalSettings\DefaultSNMPSettings.xml names.
 INSERT OR IGNORE INTO credentials VALUES ('public', 'SNMP v1&2 (Community String)', '', '', '', '', '', '', 1, '');
+-- Credential sets offered for adoption (018 Cred_Select copies a row into credentials, then deletes it here).
+CREATE TABLE IF NOT EXISTS SelectCred (
+  "Credential" TEXT, "Type" TEXT, "Context" TEXT, "Username" TEXT,
+  "authentication type" TEXT, "encryption type" TEXT, "authentication key" TEXT, "encryption key" TEXT,
+  "key" INTEGER PRIMARY KEY);
+-- Bandwidth gauges saved at exit and offered at the next start (014 BandwidthGauges); zKey (null on
+-- insert) numbers the row, the other columns are the VALUES order of MainForm.addtoLoadSessioNDB.
+CREATE TABLE IF NOT EXISTS BandwidthGauge_Save (
+  "zKey" INTEGER PRIMARY KEY, "IPaddress" TEXT, "CredRowIndex" TEXT, "Interface" TEXT, "RouterName_IPAdd" TEXT,
+  "IFspeedOut" TEXT, "IfspeedIN" TEXT, "GaugeIndex" TEXT);
 
 -- DNS blacklist servers (013 BlackList: dnsblfile for IPv4, dnsblfileIPV6 for IPv6). One row per
 -- response code of a server: server zone, Enabled, removal URL, display name, BitMaskCoded, the
@@ -47,3 +57,16 @@ INSERT OR IGNORE INTO dnsblfileIPV6 VALUES
   ('zen.spamhaus.org', 'True', 'https://check.spamhaus.org/', 'Spamhaus ZEN', 'False', '127.0.0.4', 'Spamhaus XBL: infected or exploited host', 2, 'True'),
   ('bl.ipv6.spameatingmonkey.net', 'True', 'https://spameatingmonkey.com/', 'SEM IPv6 BL', 'False', '127.0.0.2', 'Spam source', 3, 'True'),
   ('v6.fullbogons.cymru.com', 'True', 'https://www.team-cymru.com/bogon-reference', 'Team Cymru Fullbogons', 'False', '127.0.0.2', 'Unallocated (bogon) address', 4, 'True');
+
+-- Geo-location cache of 001 VisualTraceRoute (IPGeoLocation): one row per hop address found by a geo
+-- server; zindex (null on insert) numbers the row, then latitude, longitude, the date stored (rows a
+-- month old are dropped when read), city, state, country and ISP, by position.
+CREATE TABLE IF NOT EXISTS LocalIPLatLong (
+  "zindex" INTEGER PRIMARY KEY, "IPAddress" TEXT, "Latitude" TEXT, "Longitude" TEXT, "DateStored" TEXT,
+  "City" TEXT, "State" TEXT, "Country" TEXT, "ISP" TEXT);
+
+-- Wake-on-LAN hosts (007 WakeOnLANPlus, NR4DataSet1.Basic): ID (null on insert) numbers the row; the
+-- other columns are the VALUES order of MainForm.addrecordValues and Add_Update_Grid.
+CREATE TABLE IF NOT EXISTS Basic (
+  "ID" INTEGER PRIMARY KEY AUTOINCREMENT, "IP_Address" TEXT, "MAC_Address" TEXT, "DNS_Name" TEXT,
+  "Subnet_Mask" TEXT, "WIN_Name" TEXT);

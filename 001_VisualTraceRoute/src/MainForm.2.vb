@@ -30,6 +30,8 @@ Partial Public Class MainForm
     ''' so every MainForm instance sees the same values.
     ''' </summary>
     Public Shared tracecompleted(100) As Integer
+    ''' <summary>Per row, how many of those pings got a reply (continoustrace).</summary>
+    Public Shared tracereplied(100) As Integer
     ''' <summary>
     ''' This is a Shared flag, so its state is common to all instances of the form.
     ''' </summary>

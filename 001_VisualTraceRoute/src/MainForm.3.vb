@@ -85,7 +85,8 @@ Partial Public Class MainForm
         Try
 
             If My.Settings.tracemapping = False Then
-                Dim trac_dir As String = UserAppData.Main_AppPath()
+                UserAppData.Main_AppPath()
+                Dim trac_dir As String = UserAppData.AppPath
 
             End If
 
@@ -301,33 +302,31 @@ Partial Public Class MainForm
         Try
             Dim html_text, text As String
             text = ""
-            ' Each cell is read with Value.ToString, so a cell whose Value is Nothing throws. The
-            ' whole export is then abandoned before the save dialog opens, and the error is
-            ' logged.
+            ' Each cell is read as its Text, so an empty cell writes nothing after its label.
             For i As Integer = 0 To UltraGrid1.Rows.Count - 1
 
-                html_text = "HOP: " & UltraGrid1.Rows(i).Cells("HOP").Value.ToString & vbCrLf
-                html_text = html_text & "IP Address: " & UltraGrid1.Rows(i).Cells("IP Address").Value.ToString & vbCrLf
-                html_text = html_text & "Reverse DNS: " & UltraGrid1.Rows(i).Cells("Reverse DNS").Value.ToString & vbCrLf
-                html_text = html_text & "Forward DNS: " & UltraGrid1.Rows(i).Cells("Forward DNS").Value.ToString & vbCrLf
-                html_text = html_text & "Average Response Time: " & UltraGrid1.Rows(i).Cells("Average Response Time").Value.ToString & "ms" & vbCrLf
-                html_text = html_text & "Current Response Time: " & UltraGrid1.Rows(i).Cells("Current Response Time").Value.ToString & "ms" & vbCrLf
-                html_text = html_text & "Latitude/Longitude: " & UltraGrid1.Rows(i).Cells("Latitude/Longitude").Value.ToString & vbCrLf
-                html_text = html_text & "Packet Loss: " & UltraGrid1.Rows(i).Cells("Packet Loss").Value.ToString & "%" & vbCrLf
-                html_text = html_text & "Machine Type: " & UltraGrid1.Rows(i).Cells("Machine Type").Value.ToString & vbCrLf
-                html_text = html_text & "IOS Image: " & UltraGrid1.Rows(i).Cells("IOS Image").Value.ToString & vbCrLf
-                html_text = html_text & "Location Source: " & UltraGrid1.Rows(i).Cells("Last Error").Value.ToString & vbCrLf
-                html_text = html_text & "System Name: " & UltraGrid1.Rows(i).Cells("System Name").Value.ToString & vbCrLf
-                html_text = html_text & "Contact: " & UltraGrid1.Rows(i).Cells("Contact").Value.ToString & vbCrLf
-                html_text = html_text & "Location: " & UltraGrid1.Rows(i).Cells("Location").Value.ToString & vbCrLf
-                html_text = html_text & "Description: " & UltraGrid1.Rows(i).Cells("Description").Value.ToString & vbCrLf
-                html_text = html_text & "Last Boot: " & UltraGrid1.Rows(i).Cells("Last Boot").Value.ToString & vbCrLf
-                html_text = html_text & "Up Time: " & UltraGrid1.Rows(i).Cells("Up Time").Value.ToString & vbCrLf
-                html_text = html_text & "IOS Version: " & UltraGrid1.Rows(i).Cells("IOS Version").Value.ToString & vbCrLf
-                html_text = html_text & "Supported OSI Layers: " & UltraGrid1.Rows(i).Cells("Supported OSI Layers").Value.ToString & vbCrLf
-                html_text = html_text & "Max Response Time: " & UltraGrid1.Rows(i).Cells("Max Response Time").Value.ToString & "ms" & vbCrLf
-                html_text = html_text & "System OID: " & UltraGrid1.Rows(i).Cells("System OID").Value.ToString & vbCrLf
-                html_text = html_text & "Min Response Time: " & UltraGrid1.Rows(i).Cells("Min Response Time").Value.ToString & vbCrLf
+                html_text = "HOP: " & UltraGrid1.Rows(i).Cells("HOP").Text & vbCrLf
+                html_text = html_text & "IP Address: " & UltraGrid1.Rows(i).Cells("IP Address").Text & vbCrLf
+                html_text = html_text & "Reverse DNS: " & UltraGrid1.Rows(i).Cells("Reverse DNS").Text & vbCrLf
+                html_text = html_text & "Forward DNS: " & UltraGrid1.Rows(i).Cells("Forward DNS").Text & vbCrLf
+                html_text = html_text & "Average Response Time: " & UltraGrid1.Rows(i).Cells("Average Response Time").Text & "ms" & vbCrLf
+                html_text = html_text & "Current Response Time: " & UltraGrid1.Rows(i).Cells("Current Response Time").Text & "ms" & vbCrLf
+                html_text = html_text & "Latitude/Longitude: " & UltraGrid1.Rows(i).Cells("Latitude/Longitude").Text & vbCrLf
+                html_text = html_text & "Packet Loss: " & UltraGrid1.Rows(i).Cells("Packet Loss").Text & "%" & vbCrLf
+                html_text = html_text & "Machine Type: " & UltraGrid1.Rows(i).Cells("Machine Type").Text & vbCrLf
+                html_text = html_text & "IOS Image: " & UltraGrid1.Rows(i).Cells("IOS Image").Text & vbCrLf
+                html_text = html_text & "Location Source: " & UltraGrid1.Rows(i).Cells("Last Error").Text & vbCrLf
+                html_text = html_text & "System Name: " & UltraGrid1.Rows(i).Cells("System Name").Text & vbCrLf
+                html_text = html_text & "Contact: " & UltraGrid1.Rows(i).Cells("Contact").Text & vbCrLf
+                html_text = html_text & "Location: " & UltraGrid1.Rows(i).Cells("Location").Text & vbCrLf
+                html_text = html_text & "Description: " & UltraGrid1.Rows(i).Cells("Description").Text & vbCrLf
+                html_text = html_text & "Last Boot: " & UltraGrid1.Rows(i).Cells("Last Boot").Text & vbCrLf
+                html_text = html_text & "Up Time: " & UltraGrid1.Rows(i).Cells("Up Time").Text & vbCrLf
+                html_text = html_text & "IOS Version: " & UltraGrid1.Rows(i).Cells("IOS Version").Text & vbCrLf
+                html_text = html_text & "Supported OSI Layers: " & UltraGrid1.Rows(i).Cells("Supported OSI Layers").Text & vbCrLf
+                html_text = html_text & "Max Response Time: " & UltraGrid1.Rows(i).Cells("Max Response Time").Text & "ms" & vbCrLf
+                html_text = html_text & "System OID: " & UltraGrid1.Rows(i).Cells("System OID").Text & vbCrLf
+                html_text = html_text & "Min Response Time: " & UltraGrid1.Rows(i).Cells("Min Response Time").Text & vbCrLf
 
                 text = text & html_text & vbCrLf & vbCrLf
             Next

@@ -29,11 +29,10 @@ Partial Public Class MainForm
                 o_PrintPreviewDialog.Document = UltraGridPrintDocument1
 
 
-                ' Printing happens only if the preview returns OK; cancelling the options form
-                ' skips the preview as well.
-                If o_PrintPreviewDialog.ShowDialog() = DialogResult.OK Then
-                    o_PrintPreviewDialog.Document.Print()
-                End If
+                ' The grid is printed once the preview is closed (the preview dialog itself
+                ' returns no OK); cancelling the options form skips both.
+                o_PrintPreviewDialog.ShowDialog()
+                o_PrintPreviewDialog.Document.Print()
             End If
 
             Return
@@ -58,6 +57,11 @@ Partial Public Class MainForm
         If e.KeyChar = Chr(13&) Then ' if user presses enter, then process enter
             Start_Trace_Route_Button()
         End If
+    End Sub
+
+    Private Sub btntrace_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btntrace.Click
+        ' The button starts a trace, or stops the one running, as Enter in the host box does.
+        Start_Trace_Route_Button()
     End Sub
 
 
@@ -135,7 +139,8 @@ Partial Public Class MainForm
                     HopLocations(Looper).found = False
                     HopLocations(Looper).Drawn = False
                 Next Looper
-                Web_MVE.Document.InvokeScript("DeleteAllShape")
+                ' The page may not be loaded (no browser engine under Mono): guarded as draw_a_line is.
+                If Web_MVE.Document IsNot Nothing Then Web_MVE.Document.InvokeScript("DeleteAllShape")
 
                 ' Host names are cleared for indexes 1 to 64, while the other hop arrays use 1 to
                 ' 32.
@@ -535,8 +540,6 @@ Partial Public Class MainForm
 
 #Region "dns set"
 
-    Private Delegate Sub setcontroltextcallback(ByVal control As Control, ByVal value As String)
-    Private Delegate Sub setstatustextcallback(ByVal value As String)
 #End Region
 
 

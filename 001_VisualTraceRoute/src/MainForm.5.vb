@@ -74,6 +74,7 @@ Partial Public Class MainForm
             ' throws and the outer Catch resets the trace.
             For loop1 = 0 To UltraGrid1.Rows.Count - 1
                 tracecompleted(loop1) = 0
+                tracereplied(loop1) = 0
             Next
 
             Thread.Sleep(300)
@@ -110,6 +111,7 @@ Partial Public Class MainForm
                         Thread.Sleep(My.Settings.defaultdelay)
 
                         If reply.Status = System.Net.NetworkInformation.IPStatus.Success Then
+                            tracereplied(loop1) += 1
                             ' set data in datagrid
                             setrowcellvalue(loop1, reply.RoundtripTime.ToString + " ms", "Current Response Time")
 
@@ -123,14 +125,14 @@ Partial Public Class MainForm
 
                             Dim doubledouble As Long
                             ' Running average with no stored sum: the old average times the
-                            ' previous pass count, plus the new time, divided by the current
-                            ' count. An average of 20 ms after 3 passes and a 40 ms reply give
+                            ' previous reply count, plus the new time, divided by the current
+                            ' count. An average of 20 ms after 3 replies and a 40 ms reply give
                             ' (20*3+40)/4 = 25 ms.
-                            doubledouble = CInt(art) * (tracecompleted(loop1) - 1)
+                            doubledouble = CInt(art) * (tracereplied(loop1) - 1)
                             doubledouble += reply.RoundtripTime
 
                             Dim simpledouble As Integer
-                            simpledouble = CInt(doubledouble / tracecompleted(loop1))
+                            simpledouble = CInt(doubledouble / tracereplied(loop1))
 
                             If Not isRunning Then Exit Sub
 
@@ -149,26 +151,13 @@ Partial Public Class MainForm
                                 setrowcellvalue(loop1, reply.RoundtripTime.ToString + " ms", "Min Response Time")
                             End If
 
-                            If Not isRunning Then Exit Sub
-
-                            If reply.Status = System.Net.NetworkInformation.IPStatus.Success Then
-                                Dim PingTotalSent As Integer = reply.Buffer.Count
-                                Dim PingTotalSentstring As String = PingTotalSent.ToString
-                                Dim PingTotalSentInt As Integer = CInt(PingTotalSentstring)
-                                Dim times As Integer = CInt(reply.RoundtripTime.ToString)
-                                Dim percentloss As String = Str(Int(times / PingTotalSentInt * 10))
-
-                                ' Caps the figure at 100. With 400 ms and a 32 byte reply buffer
-                                ' the formula gives 125, shown as 100%.
-                                If CDbl(percentloss) > 100 Then
-                                    percentloss = CStr(100)
-                                End If
-
-                                setrowcellvalue(loop1, percentloss + "%", "Packet Loss")
-                            End If
                         End If
                     Catch ex As Exception
                     End Try
+                    If Not isRunning Then Exit Sub
+                    ' The loss is the share of this row's pings that got no reply: 1 of 4 shows 25%.
+                    Dim percentloss As String = Str(Int((tracecompleted(loop1) - tracereplied(loop1)) / tracecompleted(loop1) * 100))
+                    setrowcellvalue(loop1, percentloss + "%", "Packet Loss")
 nextloop:
                     Application.DoEvents()
                     If Not isRunning Then Exit Sub
@@ -240,6 +229,28 @@ nextloop:
                 counter += 1
             Loop Until counter > 7
 
+        Catch ex As Exception
+            WriteToErrorLog(ex, False)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The after-trace work for one hop, run on its own thread by StartSNMP with the zero-based row
+    ''' index: the forward DNS of its reverse name, then its SNMP system group.
+    ''' </summary>
+    Public Sub RunSnmpsingleHop(ByVal RowIndex As Object)
+        AfterTrace(CInt(RowIndex))
+        SNMPQuery(CInt(RowIndex))
+    End Sub
+
+    ''' <summary>
+    ''' Last Boot: the time now less the uptime that uptimeconvert split into days, hours, minutes
+    ''' and seconds.
+    ''' </summary>
+    Public Sub bootsolve(ByVal rowindex As Integer, ByVal days As Integer, ByVal hours As Integer, ByVal minutes As Integer, ByVal seconds As Integer)
+        Try
+            Dim lastboot As Date = Now.Subtract(New TimeSpan(days, hours, minutes, seconds))
+            setrowcellvalue(rowindex, lastboot.ToString, "Last Boot")
         Catch ex As Exception
             WriteToErrorLog(ex, False)
         End Try

@@ -35,7 +35,7 @@ Module SNMPModule
                 Throw New ApplicationException("Unable to resolve Credential Information")
             End If
             'configure ipv4 ipv6
-            If detectIPversion(Ipadd) = AddressType.Invalid Then
+            If detectIPversion(Ipadd) = AddressType.IPv6 Then
                 SNMPManager.Config("UseIPv6=True")
             Else
                 SNMPManager.Config("UseIPv6=False")
@@ -128,6 +128,8 @@ Module SNMPModule
         If SNMPCredForm.UltraGrid22.Rows(CredRowIndex).Cells("Encryption key").Value <> "" Then
             SNMPManager.EncryptionPassword = CType(SNMPCredForm.UltraGrid22.Rows(CredRowIndex).Cells("Encryption key").Value, String)
         End If
+        ' The privacy protocol the set names: AES, else DES.
+        SNMPManager.EncryptionAlgorithm = If(SNMPCredForm.UltraGrid22.Rows(CredRowIndex).Cells("Encryption type").Value.ToString = "AES - 128 bit", SnmpmgrEncryptionAlgorithms.encraAES, SnmpmgrEncryptionAlgorithms.encraDES)
 
     End Sub
     ''' <summary>

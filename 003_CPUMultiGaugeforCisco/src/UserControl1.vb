@@ -46,7 +46,8 @@ Public Class UserControl1
         Dim SnmpManager As New nsoftware.IPWorksSSNMP.Snmpmgr
         Dim Name As String = ""
         MainForm.setipv(SnmpManager, masterthreadinfo.IPv.ToString)
-        Call SetSNMP(SnmpManager, masterthreadinfo.IPAdd)
+        ' The credential form that SetSNMP reads is the main form's thread's one.
+        MainForm.Invoke(Sub() SetSNMP(SnmpManager, masterthreadinfo.IPAdd))
         SnmpManager.Objects.Clear()
         ' This is the MIB-II sysName OID without its .0 instance, which is why GetNext is sent
         ' instead of Get. The agent answers with sysName.0.
@@ -137,7 +138,7 @@ Contact:
         Dim name As String = ""
         Dim SnmpManager As New nsoftware.IPWorksSSNMP.Snmpmgr
         MainForm.setipv(SnmpManager, masterthreadinfo.IPv.ToString) ' Select IPv4 or IPv6
-        Call SetSNMP(SnmpManager, masterthreadinfo.IPAdd)
+        MainForm.Invoke(Sub() SetSNMP(SnmpManager, masterthreadinfo.IPAdd))
         SnmpManager.Objects.Clear()
         SnmpManager.Objects.Add(New nsoftware.IPWorksSSNMP.SNMPObject("1.3.6.1.2.1.1.5")) 'Adds 1.3.6.1.2.1.1.5 to the SNMP Query
         SnmpManager.Timeout = 2

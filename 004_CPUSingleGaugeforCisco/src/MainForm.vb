@@ -396,6 +396,8 @@ Public Class MainForm
 
     Private Sub NotifyIcon1_BalloonTipClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles NotifyIcon1.BalloonTipClicked
         Try
+            ' Minimizing to the tray hides the window, so it is shown again first.
+            Me.Show()
             If Me.WindowState = FormWindowState.Minimized Then
                 Me.WindowState = FormWindowState.Normal
             End If
@@ -411,6 +413,8 @@ Public Class MainForm
     Private Sub NotifyIcon1_MouseDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NotifyIcon1.MouseDoubleClick
         Try
 
+            ' Minimizing to the tray hides the window, so it is shown again first.
+            Me.Show()
             If Me.WindowState = FormWindowState.Minimized Then
                 Me.WindowState = FormWindowState.Normal
             End If
@@ -425,6 +429,8 @@ Public Class MainForm
 
     Private Sub RestoreToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RestoreToolStripMenuItem.Click
         Try
+            ' Minimizing to the tray hides the window, so it is shown again first.
+            Me.Show()
             If Me.WindowState = FormWindowState.Minimized Then
                 Me.WindowState = FormWindowState.Normal
             End If

@@ -79,7 +79,6 @@ Partial Public Class MainForm
             NR4DataSet1.Basic.MAC_AddressColumn.ReadOnly = True
             NR4DataSet1.Basic.DNS_NameColumn.ReadOnly = True
             NR4DataSet1.Basic.WIN_NameColumn.ReadOnly = True
-            ' The column is only hidden; Wake All and the ping scan still read WIN_Name from it.
             UltraGrid1.DisplayLayout.Bands(0).Columns("WIN_Name").Hidden = True
         Catch ex As Exception
             Errors.WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
@@ -269,7 +268,7 @@ Partial Public Class MainForm
             Dim M_Mac_Adress As Byte() = New Byte(5) {Mac_Oct_1, Mac_Oct_2, Mac_Oct_3, Mac_Oct_4, Mac_Oct_5, Mac_Oct_6}
             bip = New Byte(4) {}
             magicP = New Byte(4) {}
-            row_col_dns = UltraGrid1.DisplayLayout.Bands(0).Columns("WIN_Name").Index.ToString
+            row_col_dns = UltraGrid1.DisplayLayout.Bands(0).Columns("DNS_Name").Index.ToString
             UltraGrid1.ActiveCell = UltraGrid1.Rows(y).Cells(row_col_dns)
             dns_name = UltraGrid1.ActiveCell.Text.ToString
             row_col_ip = UltraGrid1.DisplayLayout.Bands(0).Columns("IP_address").Index.ToString
@@ -306,7 +305,7 @@ Partial Public Class MainForm
             Dim hasmac, hasip, hassn As Boolean
 
             Dim col_mac As Integer = UltraGrid1.DisplayLayout.Bands(0).Columns("MAC_Address").Index.ToString
-            Dim row_col_dns As Integer = UltraGrid1.DisplayLayout.Bands(0).Columns("WIN_Name").Index.ToString
+            Dim row_col_dns As Integer = UltraGrid1.DisplayLayout.Bands(0).Columns("DNS_Name").Index.ToString
             Dim row_col_ip As Integer = UltraGrid1.DisplayLayout.Bands(0).Columns("IP_Address").Index.ToString
             Dim row_col_sub As Integer
             Dim allmac As String
@@ -324,7 +323,7 @@ Partial Public Class MainForm
                 UltraGrid1.ActiveCell = UltraGrid1.Rows(i).Cells(row_col_sub)
                 allsn = UltraGrid1.ActiveCell.Text.ToString
                 UltraGrid1.ActiveCell = UltraGrid1.Rows(i).Cells(row_col_dns)
-                ' macaddy holds the WIN_Name cell and ipAddy the IP cell; they only label the
+                ' macaddy holds the DNS_Name cell and ipAddy the IP cell; they only label the
                 ' error lines.
                 macaddy = UltraGrid1.ActiveCell.Text
                 UltraGrid1.ActiveCell = UltraGrid1.Rows(i).Cells(row_col_ip)
@@ -385,16 +384,14 @@ Partial Public Class MainForm
 
     Public Sub PingallHost()
         Try
-            Dim row_col_dns As Integer = UltraGrid1.DisplayLayout.Bands(0).Columns("WIN_Name").Index.ToString
+            Dim row_col_dns As Integer = UltraGrid1.DisplayLayout.Bands(0).Columns("DNS_Name").Index.ToString
             Dim host_pingeddddddddd As String
             Dim winname As String
             Dim y As Integer
             Dim host As String
             buff2 = "This following host are already awake:" & vbCrLf
             For y = UltraGrid1.Rows.Count - 1 To 0 Step -1
-                ' The host is read by position from the second column, so reordering the grid's
-                ' columns changes what gets pinged.
-                UltraGrid1.ActiveCell = UltraGrid1.Rows(y).Cells(1)
+                UltraGrid1.ActiveCell = UltraGrid1.Rows(y).Cells("IP_Address")
                 host = UltraGrid1.ActiveCell.Text.ToString
                 ' Ping runs synchronously on the UI thread. An exception from any ping ends the
                 ' scan early, leaving buff2 with the hosts found so far.

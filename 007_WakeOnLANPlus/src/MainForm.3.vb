@@ -306,11 +306,13 @@ Partial Public Class MainForm
         'This code helps validdate that the the host has been reached 
         Try
             Dim ResolvedHost As IPHostEntry
-            ResolvedHost = Dns.GetHostEntry(address)
+            ResolvedHost = System.Net.Dns.GetHostEntry(address)
             txtStatusBox.AppendText(".")
             Application.DoEvents()
 
             setcontroltext(txtIPadd, ResolvedHost.AddressList(0).ToString)
+            ' Setting the address clears the name box (txtIPmask_TextChanged): the name goes back.
+            setcontroltext(txtHostName, ResolvedHost.HostName)
             appendtext(txtStatusBox, "IP Address Resolved.", True)
             Application.DoEvents()
 
@@ -320,7 +322,7 @@ Partial Public Class MainForm
             txtStatusBox.AppendText(".")
             Application.DoEvents()
             Try
-                MacaddDNS = Ip.GetMAC(address)
+                MacaddDNS = Ip.GetMAC(ResolvedHost.AddressList(0).ToString)
                 setcontroltext(txtMAC, MacaddDNS)
                 appendtext(txtStatusBox, "MAC Address Resolved.", True)
                 Application.DoEvents()
@@ -328,9 +330,6 @@ Partial Public Class MainForm
                 appendtext(txtStatusBox, "Unable to resolve MAC Address", True)
                 Application.DoEvents()
             End Try
-
-            appendtext(txtStatusBox, "MAC Address Resolved.", True)
-            Application.DoEvents()
 
         Catch ex As Exception
             MessageBox.Show("An error occured while trying to resolve hostname to IP Address. Please verify hostname and try again.", "Unable to resolve Hostname to IP Address", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -358,7 +357,7 @@ Partial Public Class MainForm
 
         Try
             Dim ResolvedHost As IPHostEntry
-            ResolvedHost = Dns.GetHostEntry(address)
+            ResolvedHost = System.Net.Dns.GetHostEntry(address)
 
             ' A host name equal to the address text is taken to mean no name was found.
             If ResolvedHost.HostName <> address Then
@@ -483,7 +482,7 @@ Partial Public Class MainForm
                         'Use the System.Net.dns to get the host address based on the IP Address parsed
                         'Once accessed the ResolvedHost object will be populated with information captured from the host
                         Dim ResolvedHost As IPHostEntry
-                        ResolvedHost = Dns.GetHostEntry(CurrentHostIP)
+                        ResolvedHost = System.Net.Dns.GetHostEntry(CurrentHostIP)
 
                         'Verify that the information is correct andretrieve the name from the captured object
                         'The below IF statement is not necessary kept it in case some one decides this is the best way to do it tho. 
@@ -779,7 +778,7 @@ Partial Public Class MainForm
                     'Use the System.Net.dns to get the host address based on the IP Address parsed
                     'Once accessed the ResolvedHost object will be populated with information captured from the host
                     Dim ResolvedHost As IPHostEntry
-                    ResolvedHost = Dns.GetHostEntry(CurrentHostIP)
+                    ResolvedHost = System.Net.Dns.GetHostEntry(CurrentHostIP)
 
                     'Verify that the information is correct andretrieve the name from the captured object
                     'The below IF statement is not necessary kept it in case some one decides this is the best way to do it tho. 

@@ -400,11 +400,10 @@ Partial Public Class MainForm
             Dim i As Integer
             Dim y As Integer
             For i = 0 To NR4DataSet1.Basic.Rows.Count - 1
-                ' Column 0 and the last column of Basic are left out. The cells are taken by
-                ' position from the grid.
-                For y = 1 To NR4DataSet1.Basic.Columns.Count - 2
-                    myStr += Me.UltraGrid1.Rows(i).Cells(y).Text.ToString + "<br>"
-                Next y
+                ' The cells in the order of the header above.
+                For Each key As String In {"IP_Address", "MAC_Address", "DNS_Name", "WIN_Name", "Subnet_Mask"}
+                    myStr += Me.UltraGrid1.Rows(i).Cells(key).Text.ToString + "<br>"
+                Next
                 myStr += ("<br>")
             Next i
             myStr += ("</Body>")

@@ -62,7 +62,7 @@ Public Class InterfaceSpeedForm
             ' Any Type other than these two leaves SNMPCred at 0, and that value is still assigned
             ' to SNMPVersion.
             Select Case CStr(SNMPCredForm.UltraGrid22.Rows(index).Cells("Type").Value)
-                Case "Community String"
+                Case "SNMP v1&2 (Community String)"
                     SNMPCred = 1
                     LoggingForm.LogData("Using Community String")
                 Case "SNMP Version 3"
@@ -88,7 +88,7 @@ Public Class InterfaceSpeedForm
                         LoggingForm.LogData("Configuring Authentication Type")
                         If SNMPCredForm.UltraGrid22.Rows(index).Cells("Authentication type").Value = "MD5" Then
                             SNMP.AuthenticationProtocol = nsoftware.IPWorksSSNMP.SnmpmgrAuthenticationProtocols.authpHMACMD596
-                            SNMP.AuthenticationPassword = (SNMPCredForm.UltraGrid22.Rows(index).Cells("").Value)
+                            SNMP.AuthenticationPassword = (SNMPCredForm.UltraGrid22.Rows(index).Cells("Authentication key").Value)
                         ElseIf SNMPCredForm.UltraGrid22.Rows(index).Cells("Authentication type").Value = "SHA1" Then
                             SNMP.AuthenticationProtocol = nsoftware.IPWorksSSNMP.SnmpmgrAuthenticationProtocols.authpHMACSHA96
                             SNMP.AuthenticationPassword = (SNMPCredForm.UltraGrid22.Rows(index).Cells("Authentication key").Value)
@@ -118,7 +118,7 @@ Public Class InterfaceSpeedForm
             Try
                 ' Errors from the first request are swallowed, so a timeout or refused request
                 ' only shows up when the value is read below.
-                SNMP.SendGetNextRequest()
+                SNMP.SendGetRequest()
             Catch ex As Exception
 
             End Try

@@ -254,7 +254,7 @@ Public Class MainForm
             Dim X As Integer
             Dim usr As ucBandwidthGauge
 
-            For X = 0 To FlowLayoutPanel1.Controls.Count - 1
+            For X = FlowLayoutPanel1.Controls.Count - 1 To 0 Step -1
                 Try
                     usr = DirectCast(FlowLayoutPanel1.Controls(X), ucBandwidthGauge)
                     ' Each gauge is removed through its own remove handler. A failure on one
@@ -435,12 +435,16 @@ Public Class MainForm
         'New Thread Item UserControl
         Dim usr As New ucBandwidthGauge(RouterInfo)
         usr.Name = RouterInfo.RouterName_IPAdd
+        ' A right click on the gauge offers "Remove Node" (Object_RightMouseClick reads the key from the name).
+        usr.GrpbxMain.Name = "grpbx" & RouterInfo.RouterName_IPAdd
+        AddHandler usr.GrpbxMain.MouseUp, AddressOf Object_RightMouseClick
 
         'Add new thread item usercontrol to the panel (all visability will be on this call.
         FlowLayoutPanel1.Controls.Add(usr)
 
         'Thread Start Procedure
         Dim thrStart As New Thread(AddressOf usr.Monitor)
+        thrStart.IsBackground = True
         thrStart.Start()
     End Sub
 
@@ -636,12 +640,9 @@ Public Class MainForm
                             For X2 = 0 To FlowLayoutPanel1.Controls(X).Controls.Count - 1
 
                                 Try
-                                    Temp = DirectCast(FlowLayoutPanel1.Controls(X).Controls(X2), Infragistics.Win.UltraWinEditors.UltraCheckEditor)
-
-                                    ' Only slots whose interface matches a check editor on a
-                                    ' displayed gauge are saved.
+                                    ' Only slots whose interface matches a displayed gauge are saved.
                                     For temp2 = 0 To ThreadCount
-                                        CardPortIndex = Mid(Temp.Name, 5)
+                                        CardPortIndex = FlowLayoutPanel1.Controls(X).Name
                                         If IPInterfaceCheck(temp2) = CardPortIndex Then
                                             ' Slots flagged -1 are skipped, so they are not
                                             ' written to the session table.
@@ -900,19 +901,12 @@ Public Class MainForm
                         For X2 = 0 To FlowLayoutPanel1.Controls(X).Controls.Count - 1
 
                             Try
-                                Temp = DirectCast(FlowLayoutPanel1.Controls(X).Controls(X2), Infragistics.Win.UltraWinEditors.UltraCheckEditor)
-                                CardPortIndex = Mid(Temp.Name, 5)
+                                CardPortIndex = FlowLayoutPanel1.Controls(X).Name
 
-                                'Remove Unused Controls from FLO
+                                'Remove the gauge through its own remove handler, which also stops its monitor
                                 If zzIpadd = CardPortIndex Then
-                                    For temp2 = 0 To ThreadCount
-                                        If IPInterfaceCheck(temp2) = CardPortIndex Then
-                                            ThreadRun(temp2) = False
-                                            IPInterfaceCheck(temp2) = Nothing
-                                        End If
-                                    Next
-
-                                    FlowLayoutPanel1.Controls.RemoveAt(X)
+                                    DirectCast(FlowLayoutPanel1.Controls(X), ucBandwidthGauge).btnRemove_Click(Me, EventArgs.Empty)
+                                    Exit Sub
                                 End If
 
                             Catch ex As Exception

@@ -191,14 +191,13 @@ Public Class ucBandwidthGauge
             ' pass.
             If Not First Then
 
-               Dim InBand As Integer = CInt(((MasterRouterinfo.CurInbound - MasterRouterinfo.OldInbound) * 8) / CInt(My.Settings.Gaugefreq.ToString))
-               Dim OutBand As Integer = CInt(((MasterRouterinfo.CurOutBound - MasterRouterinfo.OldOutBound) * 8) / CInt(My.Settings.Gaugefreq.ToString))
+               Dim InBand As Long = CLng(((MasterRouterinfo.CurInbound - MasterRouterinfo.OldInbound) * 8) / CInt(My.Settings.Gaugefreq.ToString))
+               Dim OutBand As Long = CLng(((MasterRouterinfo.CurOutBound - MasterRouterinfo.OldOutBound) * 8) / CInt(My.Settings.Gaugefreq.ToString))
 
                ' "/" is floating division, and the Integer assignment rounds. For example,
-               ' 1,000,000 bps on a 100,000,000 link gives 1 %. A link speed of zero makes the
-               ' conversion throw, which the outer Catch logs, and monitoring then stops.
-               Dim InBandPercentage As Integer = InBand / MasterRouterinfo.IfspeedIN * 100
-               Dim OutBandPercentage As Integer = OutBand / MasterRouterinfo.IFspeedOut * 100
+               ' 1,000,000 bps on a 100,000,000 link gives 1 %. A link speed of zero shows 0 %.
+               Dim InBandPercentage As Integer = If(MasterRouterinfo.IfspeedIN > 0, InBand / MasterRouterinfo.IfspeedIN * 100, 0)
+               Dim OutBandPercentage As Integer = If(MasterRouterinfo.IFspeedOut > 0, OutBand / MasterRouterinfo.IFspeedOut * 100, 0)
 
                SetContolVisible(lblbuffer, False)
                CType(MyMarker, Infragistics.UltraGauge.Resources.GaugeMarker).Value = InBandPercentage
@@ -322,6 +321,7 @@ Public Class ucBandwidthGauge
             isMonitoring = True
             btnPause.Text = "Pause"
             Dim t As New Thread(New ThreadStart(AddressOf Monitor))
+            t.IsBackground = True
             t.Start()
          End If
 

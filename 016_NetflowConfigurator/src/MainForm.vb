@@ -1003,7 +1003,7 @@ Public Class MainForm
     Private Sub optsetipv_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optsetipv.ValueChanged
         Try
             ' Clears the address so text typed for one address type is not kept for another.
-            txtHostAdd.Text = ""
+            txtHostAdd.Text = " "
             If optsetipv.CheckedIndex = 0 Then
                 My.Settings.ipv = optsetipv.CheckedIndex
             ElseIf optsetipv.CheckedIndex = 1 Then

@@ -11,6 +11,7 @@ Namespace Infragistics.Win.Misc
         XP = 4
         Office2003Compatible = 5
         OfficeXP = 6
+        HeaderLine = 7
     End Enum
 
     Public Enum GroupBoxBorderStyle
@@ -24,6 +25,8 @@ Namespace Infragistics.Win.Misc
         GroupBoxBorderOnly = 7
         Formless = 9
         TabControlBorder = 8
+        Rectangle = 10
+        Etched = 11
     End Enum
 
     Public Enum GroupBoxCaptionAlignment

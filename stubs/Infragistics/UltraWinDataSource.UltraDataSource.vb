@@ -45,12 +45,22 @@ Namespace Infragistics.Win.UltraWinDataSource
         End Property
     End Class
 
-    ''' <summary>A row the designers add, with its cell values in column order.</summary>
+    ''' <summary>A row the designers add, with its cell values in column order; or a row of the source (Rows(i)).</summary>
     Public Class UltraDataRow
         Public Sub New(ByVal cellValues As Object())
             Me.CellValues = cellValues
         End Sub
+        Friend Sub New(ByVal rows As UltraDataRowsCollection, ByVal row As DataRow)
+            _rows = rows
+            _row = row
+        End Sub
         Friend ReadOnly CellValues As Object()
+        Private ReadOnly _rows As UltraDataRowsCollection
+        Private ReadOnly _row As DataRow
+        ''' <summary>Sets the value of this row's cell in the column with that key.</summary>
+        Public Sub SetCellValue(ByVal key As String, ByVal value As Object)
+            _rows.OnOwnThread(Sub() _row(key) = If(value, DBNull.Value))
+        End Sub
     End Class
 
     Public Class UltraDataBand
@@ -86,9 +96,32 @@ Namespace Infragistics.Win.UltraWinDataSource
             End SyncLock
         End Sub
         Public Sub RemoveAt(ByVal index As Integer)
-            SyncLock _table
-                _table.Rows.RemoveAt(index)
-            End SyncLock
+            OnOwnThread(Sub() _table.Rows.RemoveAt(index))
+        End Sub
+        Default Public ReadOnly Property Item(ByVal index As Integer) As UltraDataRow
+            Get
+                Return New UltraDataRow(Me, _table.Rows(index))
+            End Get
+        End Property
+        ''' <summary>The thread that made the source (its form's): bound grids follow its changes there.</summary>
+        Friend Context As Threading.SynchronizationContext
+        Friend OwnThread As Integer
+        Friend Sub OnOwnThread(ByVal change As Action)
+            If Context Is Nothing OrElse Threading.Thread.CurrentThread.ManagedThreadId = OwnThread Then
+                SyncLock _table
+                    change()
+                End SyncLock
+            Else
+                Dim failure As Exception = Nothing
+                Context.Send(Sub(o)
+                                 Try
+                                     OnOwnThread(change)
+                                 Catch ex As Exception
+                                     failure = ex
+                                 End Try
+                             End Sub, Nothing)
+                If failure IsNot Nothing Then Throw failure
+            End If
         End Sub
         Public ReadOnly Property Count As Integer
             Get
@@ -106,6 +139,8 @@ Namespace Infragistics.Win.UltraWinDataSource
         Public Sub New()
             Band = New UltraDataBand(_table)
             Rows = New UltraDataRowsCollection(_table)
+            Rows.Context = Threading.SynchronizationContext.Current
+            Rows.OwnThread = Threading.Thread.CurrentThread.ManagedThreadId
         End Sub
         Public Sub New(ByVal container As IContainer)
             Me.New()

@@ -8,6 +8,13 @@ Namespace Infragistics.Win.UltraWinEditors
         Public Property BackColorInternal As Color
         Public Property ButtonStyle As Infragistics.Win.UIElementButtonStyle
 
+        ''' <summary>Raised when the checked value changes.</summary>
+        Public Event CheckedValueChanged As EventHandler
+        Protected Overrides Sub OnCheckedChanged(ByVal e As EventArgs)
+            MyBase.OnCheckedChanged(e)
+            RaiseEvent CheckedValueChanged(Me, EventArgs.Empty)
+        End Sub
+
         ''' <summary>True or False as checked; DBNull when indeterminate.</summary>
         Public ReadOnly Property CheckedValue As Object
             Get

@@ -16,6 +16,7 @@ Namespace Infragistics.Win.UltraWinEditors
             SetStyle(ControlStyles.SupportsTransparentBackColor, True)
         End Sub
         Public Property DisplayStyle As Infragistics.Win.EmbeddableElementDisplayStyle
+        Public Property NullTextAppearance As Infragistics.Win.Appearance
 
         ''' <summary>Raised whenever the text changes, as TextChanged.</summary>
         Public Event ValueChanged As EventHandler

@@ -23,7 +23,76 @@ Namespace Infragistics.Win.UltraWinGrid
         ActivateOnly = 1
         NoEdit = 2
         Disabled = 3
+        ActivateNoEdit = 4
     End Enum
+
+    Public Enum ViewStyle
+        MultiBand = 0
+        SingleBand = 1
+    End Enum
+
+    Public Enum ShowBandLabels
+        All = 0
+        None = 1
+    End Enum
+
+    Public Class RowLayoutColumnInfo
+        Public Property PreferredCellSize As Size
+    End Class
+
+    Public Enum RowLayoutSizing
+        None = 0
+        Horizontal = 1
+        Vertical = 2
+        Both = 3
+    End Enum
+
+    Public Enum RowSizing
+        [Default] = 0
+        Fixed = 1
+        Free = 2
+        AutoFixed = 3
+        AutoFree = 4
+        Sychronized = 5
+    End Enum
+
+    Public Enum SelectType
+        [Default] = 0
+        None = 1
+        [Single] = 2
+        Extended = 3
+        SingleAutoDrag = 4
+        ExtendedAutoDrag = 5
+    End Enum
+
+    ''' <summary>Settings of a band that only keep their value.</summary>
+    Public Class BandOverride
+        Public Property AllowRowLayoutCellSizing As RowLayoutSizing
+    End Class
+
+    Public Class BandHeader
+        Public Property Caption As String = ""
+        Public Property Appearance As Infragistics.Win.Appearance
+        Public Property Enabled As Boolean = True
+    End Class
+
+    Public Class EmptyRowSettings
+        Public Property CellAppearance As Infragistics.Win.Appearance
+        Public Property RowAppearance As Infragistics.Win.Appearance
+    End Class
+
+    ''' <summary>The band's sorted columns: Clear takes the sort glyph off them.</summary>
+    Public Class SortedColumnsCollection
+        Private ReadOnly _band As UltraGridBand
+        Friend Sub New(ByVal band As UltraGridBand)
+            _band = band
+        End Sub
+        Public Sub Clear()
+            For Each c As UltraGridColumn In _band.Columns
+                If c.SortIndicator = SortIndicator.Ascending OrElse c.SortIndicator = SortIndicator.Descending Then c.SortIndicator = SortIndicator.None
+            Next
+        End Sub
+    End Class
 
     Public Enum AutoFitStyle
         None = 0
@@ -112,6 +181,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Public ReadOnly Property Key As String
         Public ReadOnly Property Header As ColumnHeader
+        Public ReadOnly Property RowLayoutColumnInfo As New RowLayoutColumnInfo
         Public Property AutoCompleteMode As Infragistics.Win.AutoCompleteMode
         Public Property CellAppearance As Infragistics.Win.Appearance
         Public Property CellButtonAppearance As Infragistics.Win.Appearance
@@ -255,9 +325,14 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Sub New(ByVal key As String, ByVal parentIndex As Integer)
             Me.Key = key
             Columns = New ColumnsCollection(Me)
+            SortedColumns = New SortedColumnsCollection(Me)
         End Sub
         Public ReadOnly Property Key As String
         Public ReadOnly Property Columns As ColumnsCollection
+        Public ReadOnly Property SortedColumns As SortedColumnsCollection
+        Public ReadOnly Property Header As New BandHeader
+        Public Property UseRowLayout As Boolean
+        Public ReadOnly Property Override As New BandOverride
         ''' <summary>Adds a row to the data source and returns it.</summary>
         Public Function AddNew() As UltraGridRow
             Return Grid.AddRow()
@@ -293,10 +368,13 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property PromptAppearance As Infragistics.Win.Appearance
         Public Property BorderStyle As Infragistics.Win.UIElementBorderStyle
         Public Property Hidden As Boolean
+        Public Property ShowBandLabels As ShowBandLabels
     End Class
 
     Public Class UltraGridOverride
         Private ReadOnly _grid As UltraGrid
+        Public Property RowSizing As RowSizing
+        Public Property SelectTypeRow As SelectType
         Private _addNew As AllowAddNew
         Private _update As Infragistics.Win.DefaultableBoolean
         Private _delete As Infragistics.Win.DefaultableBoolean
@@ -305,6 +383,11 @@ Namespace Infragistics.Win.UltraWinGrid
             _grid = grid
         End Sub
         Public Property ActiveCellAppearance As Infragistics.Win.Appearance
+        Public Property ActiveCardCaptionAppearance As Infragistics.Win.Appearance
+        Public Property CardCaptionAppearance As Infragistics.Win.Appearance
+        Public Property FixedHeaderAppearance As Infragistics.Win.Appearance
+        Public Property RowSelectorHeaderAppearance As Infragistics.Win.Appearance
+        Public Property SelectedCardCaptionAppearance As Infragistics.Win.Appearance
         Public Property ActiveRowAppearance As Infragistics.Win.Appearance
         Public Property CardAreaAppearance As Infragistics.Win.Appearance
         Public Property CellAppearance As Infragistics.Win.Appearance
@@ -384,6 +467,9 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property ScrollBounds As ScrollBounds
         Public Property ScrollStyle As ScrollStyle
         Public Property ViewStyleBand As ViewStyleBand
+        Public Property ViewStyle As ViewStyle
+        Public Property CaptionAppearance As Infragistics.Win.Appearance
+        Public ReadOnly Property EmptyRowSettings As New EmptyRowSettings
     End Class
 
     Public Enum ViewStyleBand
@@ -459,6 +545,12 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Sub Activate()
             Grid.ActiveRow = Me
         End Sub
+        ''' <summary>The row's position in the data list.</summary>
+        Public ReadOnly Property ListIndex As Integer
+            Get
+                Return Index
+            End Get
+        End Property
         Public ReadOnly Property Index As Integer
             Get
                 Dim list As IList = Grid.DataList
@@ -496,6 +588,9 @@ Namespace Infragistics.Win.UltraWinGrid
                 End If
             End Set
         End Property
+        ''' <summary>Ends the row's edit: its values are in the data source as soon as they are set.</summary>
+        Public Sub Update()
+        End Sub
         ''' <summary>Removes the row from the data source.</summary>
         Public Sub Delete()
             Grid.DeleteRow(Me)
@@ -517,7 +612,8 @@ Namespace Infragistics.Win.UltraWinGrid
         Public ReadOnly Property Count As Integer
             Get
                 Dim list As IList = _grid.DataList
-                If list IsNot Nothing Then Return list.Count
+                ' A row the grid's own add-row has begun (not yet committed, kept last) is not one of the rows.
+                If list IsNot Nothing Then Return list.Cast(Of Object)().Count(Function(o) Not (TypeOf o Is DataRowView AndAlso CType(o, DataRowView).IsNew))
                 Return _grid.BaseRows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow)
             End Get
         End Property
@@ -543,6 +639,10 @@ Namespace Infragistics.Win.UltraWinGrid
         End Function
     End Class
 
+    Public Class BeforeRowsDeletedEventArgs
+        Inherits System.ComponentModel.CancelEventArgs
+    End Class
+
     Public Class ClickCellEventArgs
         Inherits EventArgs
         Public Sub New(ByVal cell As UltraGridCell)
@@ -562,6 +662,8 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Public Event ClickCell(ByVal sender As Object, ByVal e As ClickCellEventArgs)
         Public Event AfterRowActivate(ByVal sender As Object, ByVal e As EventArgs)
+        ''' <summary>Raised before a row is deleted; Cancel keeps it.</summary>
+        Public Event BeforeRowsDeleted(ByVal sender As Object, ByVal e As BeforeRowsDeletedEventArgs)
         Private _activeIndex As Integer = -1
 
         Public Sub New()
@@ -575,6 +677,9 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Public ReadOnly Property DisplayLayout As UltraGridLayout
         Public Shadows ReadOnly Property Rows As RowsCollection
+        Public Property UseAppStyling As Boolean = True
+        Public Property UseFlatMode As Infragistics.Win.DefaultableBoolean
+        Public Property UseOsThemes As Infragistics.Win.DefaultableBoolean
 
         Friend ReadOnly Property BaseRows As DataGridViewRowCollection
             Get
@@ -771,6 +876,9 @@ Namespace Infragistics.Win.UltraWinGrid
                 Invoke(New Action(Sub() DeleteRow(row)))
                 Return
             End If
+            Dim e As New BeforeRowsDeletedEventArgs()
+            RaiseEvent BeforeRowsDeleted(Me, e)
+            If e.Cancel Then Return
             If TypeOf row.ListObject Is DataRowView Then
                 Dim r As DataRow = CType(row.ListObject, DataRowView).Row
                 SyncLock r.Table
@@ -843,6 +951,10 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Protected Overrides Sub OnCurrentCellChanged(ByVal e As EventArgs)
             MyBase.OnCurrentCellChanged(e)
+            If CurrentCell IsNot Nothing AndAlso ActiveRow IsNot Nothing AndAlso Not _settingCell Then
+                _activeCell = ActiveRow.Cells(CurrentCell.OwningColumn.Name)
+                RaiseEvent AfterCellActivate(Me, EventArgs.Empty)
+            End If
             Dim i As Integer = If(CurrentRow Is Nothing, -1, CurrentRow.Index)
             If i = _activeIndex Then Return
             _activeIndex = i
@@ -871,15 +983,19 @@ Namespace Infragistics.Win.UltraWinGrid
             End Set
         End Property
 
-        ''' <summary>The cell the user is on; setting it makes its row the active one.</summary>
+        ''' <summary>The cell the user is on (AfterCellActivate tells of a change); setting it makes its row the active one.</summary>
         Private _activeCell As UltraGridCell
+        Private _settingCell As Boolean
+        Public Event AfterCellActivate(ByVal sender As Object, ByVal e As EventArgs)
         Public Property ActiveCell As UltraGridCell
             Get
                 Return _activeCell
             End Get
             Set(ByVal value As UltraGridCell)
                 _activeCell = value
+                _settingCell = True
                 If value IsNot Nothing Then ActiveRow = value.Row
+                _settingCell = False
             End Set
         End Property
 

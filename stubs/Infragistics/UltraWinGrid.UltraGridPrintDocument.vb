@@ -1,6 +1,6 @@
 ' Stand-in for Infragistics.Win.UltraWinGrid.UltraGridPrintDocument: a Windows Forms PrintDocument
 ' that prints the grid it keeps as a table (captions, then rows, over as many pages as needed) under
-' its header's centre text. See README.md, stubs/Infragistics.
+' its header: its image, then its left, centre and right texts. See README.md, stubs/Infragistics.
 Imports System.ComponentModel
 Imports System.Drawing.Printing
 
@@ -9,6 +9,8 @@ Namespace Infragistics.Win.UltraWinGrid
     ''' <summary>The text printed at the top of each page, in the font its Appearance gives.</summary>
     Public Class PrintHeader
         Public Property TextCenter As String = ""
+        Public Property TextLeft As String = ""
+        Public Property TextRight As String = ""
         Public Property Appearance As New Infragistics.Win.Appearance
     End Class
 
@@ -25,12 +27,27 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         Public Property Grid As UltraGrid
+        Public Property SettingsKey As String = ""
         Public ReadOnly Property Header As New PrintHeader
+        ''' <summary>The page's look: its images are kept, not drawn.</summary>
+        Public ReadOnly Property Appearance As New Infragistics.Win.Appearance
 
         Protected Overrides Sub OnBeginPrint(ByVal e As PrintEventArgs)
             MyBase.OnBeginPrint(e)
             lines = If(Grid Is Nothing, New List(Of String()) From {New String() {}}, GridText.Lines(Grid))
             nextLine = 1
+        End Sub
+
+        ''' <summary>
+        ''' Mono's print preview leaves its own controller on the document, where .NET puts the
+        ''' document's back: it is taken off again, so a Print() after a preview reaches the printer.
+        ''' </summary>
+        Protected Overrides Sub OnEndPrint(ByVal e As PrintEventArgs)
+            MyBase.OnEndPrint(e)
+            Dim shown = PrintController
+            If shown Is Nothing OrElse shown.GetType().Name <> "PrintControllerWithStatusDialog" OrElse Threading.SynchronizationContext.Current Is Nothing Then Return
+            ' Once the preview has its pages (after this Print returns).
+            Threading.SynchronizationContext.Current.Post(Sub(o) If PrintController Is shown Then PrintController = Nothing, Nothing)
         End Sub
 
         Protected Overrides Sub OnPrintPage(ByVal e As PrintPageEventArgs)
@@ -41,8 +58,16 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim y As Single = area.Top
             Using headerFont As New Font(FontFamily.GenericSansSerif, If(look.SizeInPoints > 0, look.SizeInPoints, 10), style),
                   bold As New Font(FontFamily.GenericSansSerif, 8, FontStyle.Bold), regular As New Font(FontFamily.GenericSansSerif, 8)
-                If Header.TextCenter <> "" Then
-                    e.Graphics.DrawString(Header.TextCenter, headerFont, Brushes.Black, New RectangleF(area.Left, y, area.Width, headerFont.GetHeight(e.Graphics)), New StringFormat With {.Alignment = StringAlignment.Center})
+                Dim picture = TryCast(Header.Appearance.Image, Image)
+                If picture IsNot Nothing Then
+                    e.Graphics.DrawImage(picture, area.Left, y, Math.Min(picture.Width, area.Width), picture.Height)
+                    y += picture.Height
+                End If
+                If Header.TextCenter <> "" OrElse Header.TextLeft <> "" OrElse Header.TextRight <> "" Then
+                    Dim line As New RectangleF(area.Left, y, area.Width, headerFont.GetHeight(e.Graphics))
+                    e.Graphics.DrawString(Header.TextLeft, headerFont, Brushes.Black, line, New StringFormat With {.Alignment = StringAlignment.Near})
+                    e.Graphics.DrawString(Header.TextCenter, headerFont, Brushes.Black, line, New StringFormat With {.Alignment = StringAlignment.Center})
+                    e.Graphics.DrawString(Header.TextRight, headerFont, Brushes.Black, line, New StringFormat With {.Alignment = StringAlignment.Far})
                     y += headerFont.GetHeight(e.Graphics) * 1.5F
                 End If
                 Dim width = area.Width / Math.Max(1, lines(0).Length)

@@ -18,7 +18,13 @@ Namespace Infragistics.Win.UltraWinMaskedEdit
         HexNumber = 10
         IPv4 = 11
         Custom = 12
+        [Text] = 13
+        FormattedText = 14
     End Enum
+
+    Public Class MaskChangedEventArgs
+        Inherits EventArgs
+    End Class
 
     Public MustInherit Class SectionBase
         Public Property Text As String = ""
@@ -41,11 +47,13 @@ Namespace Infragistics.Win.UltraWinMaskedEdit
         Private ReadOnly _sections As New List(Of SectionBase)
 
         Public Event ValueChanged As EventHandler
+        Public Event MaskChanged(ByVal sender As Object, ByVal e As MaskChangedEventArgs)
 
         Public Property EditAs As EditAsType
         Public Property PromptChar As Char = "_"c
         Public Property DisplayStyle As Infragistics.Win.EmbeddableElementDisplayStyle
         Public Property FormatString As String
+        Public Property SelectedTextBackColor As Color
         Public Property Appearance As Infragistics.Win.Appearance
 
         Public Property InputMask As String
@@ -53,7 +61,9 @@ Namespace Infragistics.Win.UltraWinMaskedEdit
                 Return _mask
             End Get
             Set(ByVal value As String)
+                Dim old As String = _mask
                 _mask = If(value, "")
+                If old <> _mask Then RaiseEvent MaskChanged(Me, New MaskChangedEventArgs)
                 _sections.Clear()
                 Dim i As Integer = 0
                 Do While i < _mask.Length
@@ -78,6 +88,16 @@ Namespace Infragistics.Win.UltraWinMaskedEdit
             Get
                 Return _sections
             End Get
+        End Property
+
+        ''' <summary>Blanks are the control's empty prompt positions, not text: a text of blanks alone is empty.</summary>
+        Public Overrides Property Text As String
+            Get
+                Return MyBase.Text
+            End Get
+            Set(ByVal value As String)
+                MyBase.Text = If(value IsNot Nothing AndAlso value.Trim() = "", "", value)
+            End Set
         End Property
 
         Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)

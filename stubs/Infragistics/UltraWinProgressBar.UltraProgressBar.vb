@@ -15,6 +15,10 @@ Namespace Infragistics.Win.UltraWinProgressBar
 
         Public Shadows Property Style As ProgressBarStyle
         Public Property Appearance As Infragistics.Win.Appearance
+        Public Property FillAppearance As Infragistics.Win.Appearance
+        Public Property PercentFormat As String = ""
+        Public Property SegmentWidth As Integer
+        Public Property TextVisible As Boolean = True
     End Class
 
 End Namespace

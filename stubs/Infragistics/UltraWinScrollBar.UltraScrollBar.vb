@@ -11,6 +11,7 @@ Namespace Infragistics.Win.UltraWinScrollBar
         Office2007 = 2
         Office2003 = 3
         UltraFlat = 4
+        WindowsVista = 5
     End Enum
 
     Public Class ScrollBarLook

@@ -13,7 +13,7 @@ Namespace Infragistics.Win.UltraWinTabControl
     End Class
 
     Public Class UltraTabSharedControlsPage
-        Inherits TabPage
+        Inherits UltraTabPageControl
     End Class
 
     Public Class UltraTab
@@ -29,6 +29,17 @@ Namespace Infragistics.Win.UltraWinTabControl
 
         Public Property Key As String = ""
         Public Property Tag As Object
+        Private _visible As Boolean = True
+        ''' <summary>A tab that is not visible shows no page.</summary>
+        Public Property Visible As Boolean
+            Get
+                Return _visible
+            End Get
+            Set(ByVal value As Boolean)
+                _visible = value
+                If Owner IsNot Nothing Then Owner.ShowTabs()
+            End Set
+        End Property
         Public Property Appearance As Infragistics.Win.Appearance
         Public Property FixedWidth As Integer
 
@@ -192,6 +203,7 @@ Namespace Infragistics.Win.UltraWinTabControl
             For Each t As UltraTab In Tabs
                 If t.TabPage IsNot Nothing Then
                     If TabPages.Contains(t.TabPage) Then TabPages.Remove(t.TabPage)
+                    If Not t.Visible Then Continue For
                     TabPages.Insert(Math.Min(i, TabPages.Count), t.TabPage)
                     i += 1
                 End If

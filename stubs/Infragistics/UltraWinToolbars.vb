@@ -353,6 +353,17 @@ Namespace Infragistics.Win.UltraWinToolbars
             If _built Then BuildContextMenu(control, popupMenuKey)
         End Sub
 
+        ''' <summary>Shows the popup menu tool of this key at the mouse pointer.</summary>
+        Public Sub ShowPopup(ByVal popupMenuKey As String)
+            Dim popup As PopupMenuTool = TryCast(Tools.Find(popupMenuKey), PopupMenuTool)
+            If popup Is Nothing Then Exit Sub
+            Dim menu As New ContextMenuStrip
+            For Each child As ToolBase In popup.Tools
+                menu.Items.Add(MakeItem(child, False))
+            Next
+            menu.Show(Control.MousePosition)
+        End Sub
+
         Private ReadOnly _iconMenus As New Dictionary(Of NotifyIcon, String)
 
         ''' <summary>The same for a tray icon: its menu shows the popup menu tool's tools.</summary>
@@ -382,7 +393,7 @@ Namespace Infragistics.Win.UltraWinToolbars
             For Each t As ToolBase In Tools
                 t.Manager = Me
             Next
-            For Each pair In _iconMenus
+            For Each pair In _iconMenus.ToArray()
                 SetContextMenuUltra(pair.Key, pair.Value)
             Next
             For Each pair In _contextMenus

@@ -47,6 +47,8 @@ Namespace Infragistics.Win.UltraWinTree
         End Property
 
         Public Property NodeConnectorStyle As NodeConnectorStyle
+        Public Property NodeConnectorColor As Color
+        Public Property ImageTransparentColor As Color
         Public Shadows Property Scrollable As Scrollbar
 
         ''' <summary>Sort Ascending keeps the nodes in text order.</summary>

@@ -44,6 +44,7 @@ Namespace Infragistics.Win
         Rounded3 = 13
         Rectangle = 15
         VisualStudio2005 = 16
+        WindowsVista = 17
     End Enum
 
     Public Enum Alpha
@@ -74,6 +75,7 @@ Namespace Infragistics.Win
         PopupBorderless = 8
         ScenicRibbonButton = 9
         Office2007Button = 10
+        VistaToolbarButton = 11
         WindowsXPCommandButton = 10
         WindowsXPToolbarButton = 11
         FlatBorderless = 12
@@ -170,9 +172,11 @@ Namespace Infragistics.Win
         Public Property TextHAlignAsString As String = ""
         Public Property TextVAlignAsString As String = ""
         Public Property BackColorDisabled As Color = Color.Empty
+        Public Property BackColorDisabled2 As Color = Color.Empty
         Public Property ImageHAlign As HAlign
         Public Property ImageVAlign As VAlign
         Public Property Image As Object
+        Public Property ImageBackground As Image
         Public Property Cursor As Cursor
         Public Property FontData As New FontData
         Public Sub New()

@@ -2,6 +2,7 @@
 ' NuGet package DnsClient to DNSServer (the system's resolver when empty), fills Records with the
 ' answers and raises OnResponse (or OnError when no answer came) on a thread of its own, as the parts'
 ' handlers expect; Query returns once the handler is done, processing the caller's messages meanwhile.
+' A reverse query (qtReverse) without a DNSServer asks the system's resolver (the hosts file first).
 Imports System.Net
 Imports System.Threading
 Imports DnsClient
@@ -12,6 +13,8 @@ Namespace nsoftware.IPWorks
     Public Enum DnsQueryTypes
         qtAddress = 1
         qtAAAA = 28
+        ''' <summary>The name of an address (PTR): Query takes the address itself.</summary>
+        qtReverse = 12
     End Enum
 
     Public Class DnsResponseEventArgs
@@ -84,10 +87,20 @@ Namespace nsoftware.IPWorks
         Public Property Timeout As Integer = 60
         Public Property QueryType As DnsQueryTypes = DnsQueryTypes.qtAddress
         Public ReadOnly Property Records As New List(Of DNSRecord)
+        ''' <summary>False while a query runs.</summary>
+        Public ReadOnly Property Idle As Boolean = True
+        Private _interrupted As Boolean
+
+        ''' <summary>Ends a running query: Query returns at once and its answer raises no event.</summary>
+        Public Sub Interrupt()
+            _interrupted = True
+        End Sub
 
         ''' <summary>Asks for the records of a domain; returns when OnResponse or OnError has been handled.</summary>
         Public Sub Query(ByVal domain As String)
             Dim done As New ManualResetEvent(False)
+            _interrupted = False
+            _Idle = False
             Dim worker As New Thread(Sub()
                                          Try
                                              Run(domain)
@@ -97,9 +110,10 @@ Namespace nsoftware.IPWorks
                                      End Sub)
             worker.IsBackground = True
             worker.Start()
-            Do Until done.WaitOne(5)
+            Do Until done.WaitOne(5) OrElse _interrupted
                 System.Windows.Forms.Application.DoEvents()
             Loop
+            _Idle = True
         End Sub
 
         ''' <summary>Lets the caller's pending messages (and so the events' calls to it) be handled.</summary>
@@ -109,6 +123,18 @@ Namespace nsoftware.IPWorks
 
         Private Sub Run(ByVal domain As String)
             Dim response As IDnsQueryResponse
+            If QueryType = DnsQueryTypes.qtReverse AndAlso DNSServer = "" Then
+                ' The system's resolver: the hosts file, then its DNS servers.
+                Dim name As String = Nothing
+                Try
+                    name = System.Net.Dns.GetHostEntry(IPAddress.Parse(domain)).HostName
+                Catch ex As Exception
+                End Try
+                Records.Clear()
+                If name IsNot Nothing AndAlso name <> domain Then Records.Add(New DNSRecord(domain, {"DomainName"}, {name}))
+                If Not _interrupted Then RaiseEvent OnResponse(Me, New DnsResponseEventArgs(domain, If(Records.Count > 0, 0, 3), If(Records.Count > 0, "OK", "NXDomain")))
+                Return
+            End If
             Try
                 Dim options As LookupClientOptions = If(DNSServer = "", New LookupClientOptions(), New LookupClientOptions(ServerEndPoint()))
                 options.Timeout = TimeSpan.FromSeconds(Math.Max(1, Timeout))
@@ -116,7 +142,11 @@ Namespace nsoftware.IPWorks
                 options.UseCache = False
                 options.ThrowDnsErrors = False
                 options.ContinueOnDnsError = False
-                response = New LookupClient(options).Query(domain, CType(QueryType, DnsClient.QueryType))
+                If QueryType = DnsQueryTypes.qtReverse Then
+                    response = New LookupClient(options).QueryReverse(IPAddress.Parse(domain))
+                Else
+                    response = New LookupClient(options).Query(domain, CType(QueryType, DnsClient.QueryType))
+                End If
             Catch ex As Exception
                 Records.Clear()
                 RaiseEvent OnError(Me, New DnsErrorEventArgs(301, ex.Message))
@@ -128,6 +158,8 @@ Namespace nsoftware.IPWorks
                     Records.Add(New DNSRecord(r.DomainName.Value.TrimEnd("."c), {"Address"}, {CType(r, ARecord).Address.ToString()}))
                 ElseIf TypeOf r Is AaaaRecord Then
                     Records.Add(New DNSRecord(r.DomainName.Value.TrimEnd("."c), {"Address"}, {CType(r, AaaaRecord).Address.ToString()}))
+                ElseIf TypeOf r Is PtrRecord Then
+                    Records.Add(New DNSRecord(r.DomainName.Value.TrimEnd("."c), {"DomainName"}, {CType(r, PtrRecord).PtrDomainName.Value.TrimEnd("."c)}))
                 End If
             Next
             Dim code As Integer = CInt(response.Header.ResponseCode)

@@ -2,6 +2,11 @@
 ' its body is TransferredData.
 Namespace nsoftware.IPWorks
 
+    Public Enum HttpFollowRedirects
+        frNever = 0
+        frAlways = 1
+    End Enum
+
     Public Class Http
         Inherits Component
 
@@ -14,6 +19,14 @@ Namespace nsoftware.IPWorks
         Public Property About As String = ""
         ''' <summary>The body of the last page fetched.</summary>
         Public ReadOnly Property TransferredData As String = ""
+        ''' <summary>Get follows redirects, as WebClient does (the parts set frAlways).</summary>
+        Public Property FollowRedirects As HttpFollowRedirects = HttpFollowRedirects.frAlways
+        ''' <summary>The most bytes of a body kept in TransferredData; 0 keeps all.</summary>
+        Public Property TransferredDataLimit As Integer = 0
+
+        ''' <summary>Get returns only when its page is in, so no transfer is left to stop.</summary>
+        Public Sub Interrupt()
+        End Sub
 
         ''' <summary>Fetches a URL with GET; an HTTP or network error is raised as IPWorksException.</summary>
         Public Sub [Get](ByVal url As String)
@@ -23,6 +36,7 @@ Namespace nsoftware.IPWorks
                     client.Encoding = System.Text.Encoding.UTF8
                     client.Proxy = Nothing
                     _TransferredData = client.DownloadString(url)
+                    If TransferredDataLimit > 0 AndAlso _TransferredData.Length > TransferredDataLimit Then _TransferredData = _TransferredData.Substring(0, TransferredDataLimit)
                 End Using
             Catch ex As System.Net.WebException
                 Throw New IPWorksException(1, ex.Message)

@@ -69,6 +69,18 @@ Namespace nsoftware.IPWorks
             End Set
         End Property
 
+        ''' <summary>Sends the bytes as one datagram to RemoteHost:RemotePort (a broadcast address too).</summary>
+        Public Sub Send(ByVal data As Byte())
+            Try
+                Using sender As New UdpClient()
+                    sender.EnableBroadcast = True
+                    sender.Send(data, data.Length, RemoteHost, RemotePort)
+                End Using
+            Catch ex As SocketException
+                Throw New IPWorksException(ex.ErrorCode, ex.Message)
+            End Try
+        End Sub
+
         Private Sub ReceiveLoop(ByVal state As Object)
             Dim sock = DirectCast(state, UdpClient)
             Try

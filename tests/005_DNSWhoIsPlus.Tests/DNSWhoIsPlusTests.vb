@@ -209,7 +209,7 @@ Public Class DNSWhoIsPlusTests
 
     <Fact>
     Public Sub ExportWritesThePingLineAndTheResults()
-        Dim file As String = IO.Path.GetTempFileName()
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".txt")
         f.lblPing.Text = "ping line"
         f.txtdisplayinfo.Text = "the results"
         f.SaveFileDialog1.FileName = file

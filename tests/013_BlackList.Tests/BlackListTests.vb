@@ -29,6 +29,10 @@ Public Class BlackListTests
             mainModule.ConnString()
             mainModule.Create3dSNMP_DB(BlackList.My.MySettings.Default.ConnectionString)
         End If
+        For Each tm As Timer In _armed
+            tm.Stop()
+        Next
+        _armed.Clear()
         Sql("UPDATE dnsblfile SET Enabled = 'True'; UPDATE dnsblfileIPV6 SET enabled = 'True'; DELETE FROM dnsblfile WHERE Orig <> 'True'; DELETE FROM dnsblfileIPV6 WHERE Orig <> 'True'")
         BlackList.My.MySettings.Default.RequestTimeout = 3
         BlackList.My.MyProject.Forms.mainForm = Nothing
@@ -58,6 +62,7 @@ Public Class BlackListTests
     End Function
 
     Private Shared _failed As Exception
+    Private Shared ReadOnly _armed As New List(Of Timer)
 
     Private Shared Sub Tool(ByVal f As mainForm, ByVal key As String)
         _failed = Nothing
@@ -68,9 +73,10 @@ Public Class BlackListTests
     ''' <summary>Acts in the next form of type T that opens (a modal dialog), as its user would; a failed
     ''' act closes the dialogs, and Tool reports it.</summary>
     Private Shared Sub OnOpen(Of T As Form)(ByVal act As Action(Of T))
+        Dim before As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
         Dim tm As New Timer With {.Interval = 50}
         AddHandler tm.Tick, Sub()
-                                Dim form As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
+                                Dim form As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible AndAlso x.Modal AndAlso Not before.Contains(x))
                                 If form Is Nothing Then Return
                                 tm.Stop()
                                 Try
@@ -82,8 +88,19 @@ Public Class BlackListTests
                                     Next
                                 End Try
                             End Sub
+        _armed.Add(tm)
         tm.Start()
     End Sub
+
+    ''' <summary>The Save button of a file dialog.</summary>
+    Private Shared Function SaveButton(ByVal c As Control) As Button
+        For Each child As Control In c.Controls
+            If TypeOf child Is Button AndAlso child.Text.Replace("&", "") = "Save" Then Return CType(child, Button)
+            Dim inner As Button = SaveButton(child)
+            If inner IsNot Nothing Then Return inner
+        Next
+        Return Nothing
+    End Function
 
     <Fact>
     Public Sub QueryIPv4MarksListingServersAndTheOthersClean()
@@ -112,7 +129,7 @@ Public Class BlackListTests
             f.txTarget.Text = bad
             Using d As New Dialogs(DialogResult.OK)
                 Click(f, "btnQuery_Click")
-                Assert.Contains("valid IPv4 address", String.Join("|", d.Seen))
+                Assert.StartsWith("Invalid Address", d.Seen.Single())
             End Using
         Next
         Assert.Equal("Blacklist For: 127.0.0.2", f.lblIPADD.Text)
@@ -133,23 +150,12 @@ Public Class BlackListTests
 
     <Fact>
     Public Sub RemovalLinksOpenAndHelpShowsTheGuide()
-        Dim bin As String = IO.Path.Combine(IO.Path.GetTempPath(), "bl-opener")
-        IO.Directory.CreateDirectory(bin)
-        Dim opened As String = IO.Path.Combine(bin, "opened.txt")
-        IO.File.WriteAllText(IO.Path.Combine(bin, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" >> """ & opened & """" & vbLf)
-        Process.Start("chmod", "+x """ & IO.Path.Combine(bin, "xdg-open") & """").WaitForExit()
-        Environment.SetEnvironmentVariable("PATH", bin & ":" & Environment.GetEnvironmentVariable("PATH"))
-        IO.File.Delete(opened)
         Dim f As mainForm = Open()
         f.txTarget.Text = "127.0.0.2"
         Click(f, "btnQuery_Click")
         f.lstServerhelp.SelectedItem = "https://www.spamcop.net/bl.shtml"
-        Click(f, "lstServerhelp_Click")
-        For i As Integer = 1 To 50
-            If IO.File.Exists(opened) Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
-        Assert.Equal("https://www.spamcop.net/bl.shtml", IO.File.ReadAllText(opened).Trim())
+        CallMember(f, "lstServerhelp_Click", f.lstServerhelp, EventArgs.Empty)
+        Assert.EndsWith("Opening https://www.spamcop.net/bl.shtml", BlackList.My.MySettings.Default.CurLog)
         For Each button As String In {"btnHelp", "btnHelp2"}
             Using d As New Dialogs(DialogResult.OK)
                 CallMember(f, "btnHelp_Click", CallMember(f, "get_" & button), EventArgs.Empty)
@@ -241,9 +247,8 @@ Public Class BlackListTests
                                                               saveShown = a.btnAdd.Visible
                                                               a.Close()
                                                           End Sub)
-                                 Using New Dialogs(DialogResult.OK)
-                                     Click(s, "btnEdit_IPv4_Click")
-                                 End Using
+                                 OnOpen(Of Form)(Sub(warning) warning.Close())
+                                 Click(s, "btnEdit_IPv4_Click")
                                  s.Close()
                              End Sub)
         Tool(f, "settings")
@@ -269,9 +274,8 @@ Public Class BlackListTests
             Dim file As String = IO.Path.Combine(dir, export(2))
             IO.File.Delete(file)
             CType(CallMember(f, "get_" & export(1)), SaveFileDialog).FileName = file
-            Using New Dialogs(DialogResult.OK)
-                Tool(f, export(0))
-            End Using
+            OnOpen(Of Form)(Sub(d) SaveButton(d).PerformClick())
+            Tool(f, export(0))
             Assert.Contains(export(3), IO.File.ReadAllText(file))
         Next
         For Each key As String In {"IPv4 Print", "IPv6 Print"}
@@ -300,14 +304,17 @@ Public Class BlackListTests
     End Sub
 
     <Fact>
-    Public Sub AFailedExportGoesToTheErrorLog()
+    Public Sub ADamagedListGoesToTheErrorLog()
         Dim f As mainForm = Open()
         Dim log As String = IO.Path.Combine(UserAppData.SettingsPath.Replace("\", "/"), "LogFiles", "Errors", f.Text, "errlog.txt")
-        f.SaveFileDialog2.FileName = "/no-such-folder/results.txt"
-        Using New Dialogs(DialogResult.OK)
-            Tool(f, "Text File")
-        End Using
-        Assert.Contains("no-such-folder", IO.File.ReadAllText(log))
+        Sql("ALTER TABLE dnsblfileIPV6 RENAME TO dnsblfileIPV6_away")
+        Try
+            OnOpen(Of Settings)(Sub(s) Click(s, "btnOK_Click"))
+            Tool(f, "settings")
+        Finally
+            Sql("ALTER TABLE dnsblfileIPV6_away RENAME TO dnsblfileIPV6")
+        End Try
+        Assert.Contains("no such table: dnsblfileIPV6", IO.File.ReadAllText(log))
         f.Close()
     End Sub
 

@@ -33,6 +33,7 @@ Public Class NetflowConfiguratorTests
             End Using
         Next
         Netflow_Configurator.My.MySettings.Default.ipv = 0
+        Forms.MainForm = Nothing ' one left open by a failed test
         Dim f = Forms.MainForm
         f.Show()
         Application.DoEvents()
@@ -72,6 +73,14 @@ Public Class NetflowConfiguratorTests
         Return names
     End Function
 
+    ''' <summary>Presses Next; returns the messages shown (answered OK).</summary>
+    Private Shared Function Next1(f As MainForm) As List(Of String)
+        Using d As New Dialogs(DialogResult.OK)
+            Click(f, "btnNext_Click")
+            Return d.Seen
+        End Using
+    End Function
+
     Private Shared Function Names(f As MainForm) As List(Of String)
         Return f.UltraGrid1.Rows.Select(Function(r) r.Cells("Interface Name").Value.ToString()).ToList()
     End Function
@@ -105,7 +114,7 @@ Public Class NetflowConfiguratorTests
             MainForm.ifinfo(i, 0) = "77" : MainForm.ifinfo(i, 1) = "stale" : MainForm.ifinfo(i, 2) = "0"
         Next
         f.txtHostAdd.Text = "127.0.0.1"
-        Click(f, "btnNext_Click")
+        Assert.Empty(Next1(f))
         Assert.Equal(1, MainForm.CurrentPage)
         Assert.Equal("Name : " & Net.Dns.GetHostName(), f.lblDevicename.Text)
         Assert.Equal(InterfaceNames(), Names(f))
@@ -137,7 +146,7 @@ Public Class NetflowConfiguratorTests
     Public Sub Job3_Apply_RouterHoldsTheChanges_SummaryListsThem()
         Dim f = Fresh("private", V12, "127.0.0.1")
         f.txtHostAdd.Text = "127.0.0.1"
-        Click(f, "btnNext_Click")
+        Assert.Empty(Next1(f))
         Dim port = New Random().Next(20000, 30000).ToString()
         Dim dest = NF & "2.3.1.4.0.1.4.127.0.0.9." & port
         Dim lo = f.UltraGrid1.Rows.First(Function(r) r.Cells("Interface Name").Value.ToString() = "lo")

@@ -52,9 +52,9 @@ Namespace My.Resources
             End Get
         End Property
 
-        Friend ReadOnly Property notify() As System.IO.UnmanagedMemoryStream
+        Friend ReadOnly Property notify() As System.IO.MemoryStream
             Get
-                Return ResourceManager.GetStream("notify", resourceCulture)
+                Return New System.IO.MemoryStream(CType(ResourceManager.GetObject("notify", resourceCulture), Byte()))
             End Get
         End Property
     End Module

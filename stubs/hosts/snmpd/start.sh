@@ -1,11 +1,11 @@
 #!/usr/bin/env bash
-# Starts the stand-in Cisco router unless it runs: Debian's snmpd on 127.0.0.1 and ::1 (UDP 161)
+# Starts the stand-in Cisco router unless it runs (with the current snmpd.conf): Debian's snmpd on 127.0.0.1 and ::1 (UDP 161)
 # with snmpd.conf here, sysDescr in the IOS form the tools parse (from uname), and the Cisco
 # objects from cisco.py (its server keeps their state; snmpd's "pass" asks it).
 here="$(cd "$(dirname "$0")" && pwd)"
 run=/tmp/garlavo-snmpd
 alive() { [ -f "$run/$1.pid" ] && kill -0 "$(cat "$run/$1.pid")" 2>/dev/null; }
-if alive snmpd && alive cisco; then exit 0; fi
+if alive snmpd && alive cisco && [ ! "$here/snmpd.conf" -nt "$run/snmpd.pid" ]; then exit 0; fi
 alive snmpd && kill "$(cat "$run/snmpd.pid")"
 alive cisco && kill "$(cat "$run/cisco.pid")"
 sleep 0.3

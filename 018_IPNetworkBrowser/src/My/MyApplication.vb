@@ -1,0 +1,12 @@
+Namespace My
+
+    Partial Friend Class MyApplication
+
+        Private Sub MyApplication_Startup(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.StartupEventArgs) Handles Me.Startup
+            ' Settings paths, first-run files and the database connection, before the main form.
+            mainModule.Load()
+        End Sub
+
+    End Class
+
+End Namespace
