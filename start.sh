@@ -11,7 +11,7 @@ export LOCALAPPDATA="${LOCALAPPDATA:-$HOME/.local/share}"
 export APPDATA="${APPDATA:-$HOME/.config}"
 if [ -z "$DISPLAY" ]; then
   export DISPLAY=:99
-  pgrep -f "Xvfb :99" >/dev/null || { Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 & sleep 1; }
+  pgrep -f "Xvfb :99" >/dev/null || { Xvfb :99 -screen 0 1920x1200x24 >/dev/null 2>&1 & sleep 1; }
 fi
 bash "$here/install/link.sh"
 # Windows commands the tools run, as stand-ins (stubs/hosts/samba/bin: "net view").

@@ -761,9 +761,10 @@ Namespace Infragistics.Win.UltraWinGrid
 
         ''' <summary>A band the designer did not describe shows every field of the list.</summary>
         Private Sub AddListColumns(ByVal band As UltraGridBand)
-            If band.Columns.Count > 0 Then Return
+            ' A band with bound columns keeps them; columns inserted before binding (unbound) get the list's beside them.
+            If band.Columns.Cast(Of UltraGridColumn)().Any(Function(c) c.GridColumn.DataPropertyName <> "") Then Return
             For Each p As PropertyDescriptor In ListBindingHelper.GetListItemProperties(_list)
-                band.Columns.Add(p.Name)
+                If Not band.Columns.Exists(p.Name) Then band.Columns.Add(p.Name)
             Next
         End Sub
 

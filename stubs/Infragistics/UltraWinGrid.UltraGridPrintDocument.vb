@@ -33,6 +33,8 @@ Namespace Infragistics.Win.UltraWinGrid
         Public ReadOnly Property Appearance As New Infragistics.Win.Appearance
 
         Protected Overrides Sub OnBeginPrint(ByVal e As PrintEventArgs)
+            If previewed IsNot Nothing AndAlso PrintController Is previewed Then PrintController = New StandardPrintController()
+            previewed = Nothing
             MyBase.OnBeginPrint(e)
             lines = If(Grid Is Nothing, New List(Of String()) From {New String() {}}, GridText.Lines(Grid))
             nextLine = 1
@@ -40,15 +42,14 @@ Namespace Infragistics.Win.UltraWinGrid
 
         ''' <summary>
         ''' Mono's print preview leaves its own controller on the document, where .NET puts the
-        ''' document's back: it is taken off again, so a Print() after a preview reaches the printer.
+        ''' document's back: a Print() that finds the controller of a finished preview prints to the
+        ''' printer again.
         ''' </summary>
         Protected Overrides Sub OnEndPrint(ByVal e As PrintEventArgs)
             MyBase.OnEndPrint(e)
-            Dim shown = PrintController
-            If shown Is Nothing OrElse shown.GetType().Name <> "PrintControllerWithStatusDialog" OrElse Threading.SynchronizationContext.Current Is Nothing Then Return
-            ' Once the preview has its pages (after this Print returns).
-            Threading.SynchronizationContext.Current.Post(Sub(o) If PrintController Is shown Then PrintController = Nothing, Nothing)
+            If PrintController IsNot Nothing AndAlso PrintController.GetType().Name = "PrintControllerWithStatusDialog" Then previewed = PrintController
         End Sub
+        Private previewed As PrintController
 
         Protected Overrides Sub OnPrintPage(ByVal e As PrintPageEventArgs)
             MyBase.OnPrintPage(e)

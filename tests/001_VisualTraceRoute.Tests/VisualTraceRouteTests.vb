@@ -64,18 +64,25 @@ Public Class VisualTraceRouteTests
         Return f.UltraGrid1.Rows(row).Cells(key).Text
     End Function
 
-    ''' <summary>Answers the next file dialog as the user does: types the path and presses Save.</summary>
-    Private Shared Sub SaveAs(path As String)
+    ''' <summary>Runs the user's action on the next modal dialog that opens.</summary>
+    Private Shared Sub OnDialog(act As Action(Of Form))
+        Dim known = Application.OpenForms.Cast(Of Form)().ToList()
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
-                               Dim dlg = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Modal AndAlso x.AcceptButton IsNot Nothing)
+                               Dim dlg = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Modal AndAlso Not known.Contains(x))
                                If dlg Is Nothing Then Exit Sub
                                t.Dispose()
-                               Dim box = Descendants(dlg).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
-                               box.Text = path
-                               dlg.AcceptButton.PerformClick()
+                               act(dlg)
                            End Sub
         t.Start()
+    End Sub
+
+    ''' <summary>Answers the next file dialog as the user does: types the path and presses Save.</summary>
+    Private Shared Sub SaveAs(path As String)
+        OnDialog(Sub(dlg)
+                     Descendants(dlg).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                     dlg.AcceptButton.PerformClick()
+                 End Sub)
     End Sub
 
     Private Shared Function Descendants(c As Control) As IEnumerable(Of Control)
@@ -294,12 +301,17 @@ Public Class VisualTraceRouteTests
         f.UltraToolbarsManager1.PerformToolClick("PDF File")
         Assert.StartsWith("%PDF", IO.File.ReadAllText(dir & "/trace.pdf"))
         Dim jobs = IO.Directory.GetFiles("/tmp/garlavo-cups").Length
-        Using d As New Dialogs(DialogResult.OK, DialogResult.Cancel)
-            f.UltraToolbarsManager1.PerformToolClick("Print")
-            Console.WriteLine("SEEN: " & String.Join(" || ", d.Seen))
-        End Using
+        OnDialog(Sub(o)
+                     Dim options = CType(o, PrintOptForm)
+                     options.txtleftheader.Text = "NOC"
+                     options.txtcenterhead.Text = "Route to loopback"
+                     options.txtRighthead.Text = "page one"
+                     OnDialog(Sub(preview) preview.Close())
+                     options.DialogResult = DialogResult.OK
+                 End Sub)
+        f.UltraToolbarsManager1.PerformToolClick("Print")
         WaitFor(Function() IO.Directory.GetFiles("/tmp/garlavo-cups").Length > jobs)
-        Assert.Equal("Trace Route Plus", f.UltraGridPrintDocument1.Header.TextCenter)
+        Assert.Equal("NOC|Route to loopback|page one", f.UltraGridPrintDocument1.Header.TextLeft & "|" & f.UltraGridPrintDocument1.Header.TextCenter & "|" & f.UltraGridPrintDocument1.Header.TextRight)
         Assert.NotNull(f.UltraGridPrintDocument1.Header.Appearance.Image)
         f.Close()
     End Sub

@@ -19,6 +19,10 @@ Public Class ClientTests
     Private Form As frmMain
 
     Public Sub New()
+        ' Each test loads the main form, whose start-up version check leaves its web response open (the
+        ' program loads it once per run); Mono keeps such a connection busy, so past the default limit of
+        ' two per host a later load would wait out the 100 s request timeout.
+        ServicePointManager.DefaultConnectionLimit = 100
         Directory.CreateDirectory(Remote)
         File.WriteAllBytes(Path.Combine(Remote, "remote.txt"), Enumerable.Repeat(CByte(65), 1500).ToArray())
         File.WriteAllText(Path.Combine(Local, "mine.txt"), "upload me")

@@ -35,6 +35,7 @@ Public Class BlackListTests
         _armed.Clear()
         Sql("UPDATE dnsblfile SET Enabled = 'True'; UPDATE dnsblfileIPV6 SET enabled = 'True'; DELETE FROM dnsblfile WHERE Orig <> 'True'; DELETE FROM dnsblfileIPV6 WHERE Orig <> 'True'")
         BlackList.My.MySettings.Default.RequestTimeout = 3
+        BlackList.My.MySettings.Default.CurLog = ""
         BlackList.My.MyProject.Forms.mainForm = Nothing
         Dim f As mainForm = BlackList.My.MyProject.Forms.mainForm
         Using New Dialogs(DialogResult.OK)

@@ -36,7 +36,20 @@ Public Class BandwidthGaugesTests
         Return f
     End Function
 
+    ''' <summary>Pauses every gauge and waits until their monitors have seen it (a poll is 1 s apart).</summary>
+    Private Shared Sub StopMonitors(f As MainForm)
+        For Each g In Gauges(f).Where(Function(x) x.btnPause.Text = "Pause")
+            Click(g, "btnPause_Click")
+        Next
+        Dim t = Stopwatch.StartNew()
+        Do While t.ElapsedMilliseconds < 2500
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
     Private Shared Sub Done(f As MainForm)
+        StopMonitors(f)
         Using d As New Dialogs(DialogResult.No)
             f.Close()
         End Using
@@ -68,7 +81,7 @@ Public Class BandwidthGaugesTests
         AddHandler pages.Tick, Sub()
                                    For Each page In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso Not done.Contains(x)).ToList()
                                        done.Add(page)
-                                       If seen IsNot Nothing Then seen.Add(page.Name)
+                                       If seen IsNot Nothing AndAlso page IsNot f Then seen.Add(page.Name)
                                        ' Each page's button is pressed from the message loop, so this tick returns while the next page is modal.
                                        page.BeginInvoke(Sub() Answer(page, ifName, speed))
                                    Next
@@ -142,8 +155,8 @@ Public Class BandwidthGaugesTests
         Dim g = Gauges(f).Single()
         Assert.Equal("127.0.0.1 : " & Net.Dns.GetHostName() & " : lo", g.GrpbxMain.Text)
         Traffic()
-        Assert.True(WaitFor(Function() g.GroupbxIN.Text.StartsWith("Inbound Bandwith : ") AndAlso g.GroupbxOut.Text.StartsWith("Outbound Bandwith : ")))
-        Assert.Matches("[KMG]bps$", g.GroupbxIN.Text)
+        Assert.True(WaitFor(Function() Text.RegularExpressions.Regex.IsMatch(g.GroupbxIN.Text, "^Inbound Bandwith : [0-9.]+ [KMG]bps$")))
+        Assert.StartsWith("Outbound Bandwith : ", g.GroupbxOut.Text)
         Dim marker = DirectCast(g.GaugeInbound.Gauges(0), Infragistics.UltraGauge.Resources.RadialGauge).Scales(0).Markers(0)
         Assert.True(WaitFor(Function() marker.Value > 0))
         Done(f)
@@ -171,7 +184,7 @@ Public Class BandwidthGaugesTests
     Public Sub Rule_SpeedOfZeroOrAboveTwoGigabit_KeepsMonitoring()
         Dim f = Start()
         Wizard(f, "127.0.0.1", "lo", "0")
-        Wizard(f, "127.0.0.1", "eth0", "40000000000")
+        Wizard(f, "127.0.1.2", "lo", "40000000000")
         For Each g In Gauges(f)
             Dim first = ""
             Assert.True(WaitFor(Function() g.GroupbxIN.Text.StartsWith("Inbound")))
@@ -228,6 +241,7 @@ Public Class BandwidthGaugesTests
             f.Close()
         End Using
         Assert.True(f.Visible)
+        StopMonitors(f)
         Using d As New Dialogs(DialogResult.Yes)
             f.Close()
         End Using
@@ -267,10 +281,10 @@ Public Class BandwidthGaugesTests
         Click(s, "btnOK_Click")
         Assert.Equal(3, Settings.Gaugefreq)
         Assert.False(Settings.SNMPDiscover)
-        Settings.Reload()
-        Assert.Equal(3, Settings.Gaugefreq)
         f.UltraToolbarsManager1.PerformToolClick("Show Log Window")
         Assert.Contains("Settings saved: gauge frequency 3 s", Forms.LoggingForm.txtLog.Text)
+        Settings.Reload()
+        Assert.Equal(3, Settings.Gaugefreq)
         Using d As New Dialogs(DialogResult.OK)
             f.UltraToolbarsManager1.PerformToolClick("About")
             Assert.Single(d.Seen)

@@ -17,6 +17,10 @@ Public Class ServerTests
     Private Form As frmMain
 
     Public Sub New()
+        ' Each test loads the main form, whose start-up version check leaves its web response open (the
+        ' program loads it once per run); Mono keeps such a connection busy, so past the default limit of
+        ' two per host a later load would wait out the 100 s request timeout.
+        ServicePointManager.DefaultConnectionLimit = 100
         Directory.CreateDirectory(Root)
         File.WriteAllText(Path.Combine(Root, "hello.txt"), "hello tftp!")
         File.WriteAllBytes(Path.Combine(Root, "big.bin"), New Byte(1999) {})
