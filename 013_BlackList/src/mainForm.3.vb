@@ -55,7 +55,8 @@ Partial Public Class mainForm
     End Function
     Public Sub Read_Blackist_Server_FileIPv6()
         Try
-            Me.DnsblfileIPV6TableAdapter.Fill(Me.DNSblFileIPV6DataSet.dnsblfileIPV6) 'Load the NR4Blacklist Grid
+            Me.Dnsbl_Ipv6TableAdapter.Fill(Me.NR4Blacklist_IPV6.dnsbl_Ipv6) 'Load the NR4Blacklist Grid
+            Me.DnsblfileIPV6TableAdapter.Fill(Me.DNSblFileIPV6DataSet.dnsblfileIPV6)
             blacklistuniquecountipv6 = 0
             blipv6.number_of_records = 0
             blipv6.number_of_sites = 0

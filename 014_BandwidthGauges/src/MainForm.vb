@@ -697,12 +697,12 @@ Public Class MainForm
     ''' 2,147,483,647 (for example 10,000,000,000 on a 10 Gbit link) throws before this method runs,
     ''' and the caller's empty Catch skips that row.
     ''' </summary>
-    Public Sub addtoLoadSessioNDB(ByVal ipadd As String, ByVal CredRowIndex As String, ByVal InterFaceName As String, ByVal RouterName_IPAdd As String, ByVal IFspeedOut As Integer, ByVal IfspeedIN As Integer, ByVal GaugeIndex As Integer)
+    Public Sub addtoLoadSessioNDB(ByVal ipadd As String, ByVal CredRowIndex As String, ByVal InterFaceName As String, ByVal RouterName_IPAdd As String, ByVal IFspeedOut As Long, ByVal IfspeedIN As Long, ByVal GaugeIndex As Integer)
 
         Try
 
             Dim query As String = "" 'Will store the query string to be saved to build/query the local DB file
-            Dim insert As Boolean = False ' If no records are found insert set True other wise perform updates on the DB.
+            Dim insert As Boolean = True ' Set False when a saved row of this address holds the interface; that row is updated instead.
 
             'Query currently stored in DB to check for current Node record
             query = "Select * From BandwidthGauge_Save" & vbNewLine
@@ -713,9 +713,8 @@ Public Class MainForm
             'Execute Query
             Dim test As ArrayList = SNMPModule.sqlDoCommand(query)
 
-            ' An insert happens only when no row exists for this IP address. When rows exist,
-            ' every row whose interface column equals InterFaceName is updated, and nothing else
-            ' is written.
+            ' Every row of this IP address whose interface column equals InterFaceName is updated;
+            ' when none does, a new row is inserted.
             If test.Count > 0 Then
 
                 For i As Integer = 0 To test.Count - 1

@@ -20,7 +20,12 @@ Public Class EnhancedPingTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If Not f.IsDisposed AndAlso f.btnStart.Text = "Stop" Then Click(f, "UltraButton1_Click")
+        If Not f.IsDisposed AndAlso f.btnStart.Text = "Stop" Then
+            ' Start builds the run on its own thread (mainStart), which sets the run flag and ends with the
+            ' loss row; a Stop before that leaves the flag set, or the columns being rebuilt, under the next test.
+            WaitFor(Function() CBool(GetType(MainForm).GetField("runthread", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)) AndAlso f.UltraDataSource2.Rows.Count = 1)
+            Click(f, "UltraButton1_Click")
+        End If
     End Sub
 
     Private Shared Function WaitFor(ByVal done As Func(Of Boolean), Optional ByVal ms As Integer = 8000) As Boolean
@@ -104,24 +109,10 @@ Public Class EnhancedPingTests
     Public Sub StartPingsEveryHostEachRoundAndStopEndsIt()
         f.ListBox_IPorHostname.Items.AddRange({"127.0.0.1", "127.0.0.2"})
         Click(f, "UltraButton1_Click")
-        Assert.True(f.btnStart.Text = "Stop", "DIAG2 before")
+        Assert.Equal("Stop", f.btnStart.Text)
         Assert.False(f.btnAdd.Enabled)
         Assert.Equal(500, f.Timer1.Interval)
-        Dim okk = WaitFor(Function() f.UltraGrid1.Rows.Count >= 3 AndAlso f.UltraGrid1.Rows(1).Cells("127.0.0.2").Value IsNot Nothing AndAlso Not IsDBNull(f.UltraGrid1.Rows(1).Cells("127.0.0.2").Value))
-        If Not okk Then
-            Dim sb As New Text.StringBuilder("DIAG rows=" & f.UltraGrid1.Rows.Count & " run=" & CStr(GetType(MainForm).GetField("runthread", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
-            For i = 0 To Math.Min(f.UltraGrid1.Rows.Count, 6) - 1
-                sb.Append(" | ")
-                For Each h In {"127.0.0.1", "127.0.0.2"}
-                    Try
-                        sb.Append(h & "=" & If(f.UltraGrid1.Rows(i).Cells(h).Value, "null").ToString() & " ")
-                    Catch ex As Exception
-                        sb.Append(h & "!" & ex.GetType().Name & " ")
-                    End Try
-                Next
-            Next
-            Assert.True(False, sb.ToString())
-        End If
+        Assert.True(WaitFor(Function() f.UltraGrid1.Rows.Count >= 3 AndAlso f.UltraGrid1.Rows(1).Cells("127.0.0.2").Value IsNot Nothing AndAlso Not IsDBNull(f.UltraGrid1.Rows(1).Cells("127.0.0.2").Value)))
         Assert.True(f.UltraGroupBox1.Visible)
         Assert.IsType(Of Integer)(f.UltraGrid1.Rows(0).Cells("127.0.0.1").Value)
         Click(f, "UltraButton1_Click")

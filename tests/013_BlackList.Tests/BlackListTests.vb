@@ -27,8 +27,8 @@ Public Class BlackListTests
                 mainModule.CheckUserAppData()
             End Using
             mainModule.ConnString()
-            mainModule.Create3dSNMP_DB(BlackList.My.MySettings.Default.ConnectionString)
         End If
+        mainModule.Create3dSNMP_DB(BlackList.My.MySettings.Default.ConnectionString)
         For Each tm As Timer In _armed
             tm.Stop()
         Next
@@ -235,6 +235,31 @@ Public Class BlackListTests
         Assert.Equal("Renamed List", newName)
         Assert.Equal(0L, Sql("SELECT COUNT(*) FROM dnsblfile WHERE server = 'test.blacklist.test'"))
         Assert.Null(Row(f.UltraGrid_IPV4, "test.blacklist.test"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SettingsAddAnIPv6Server()
+        Dim f As mainForm = Open()
+        OnOpen(Of Settings)(Sub(s)
+                                 OnOpen(Of AddServerForm)(Sub(a)
+                                                              a.lblserverdomain.Text = "test.blacklist.test"
+                                                              a.lblserveraddress.Text = "http://removal.blacklist.test/"
+                                                              a.lblservername.Text = "Test IPv6 List"
+                                                              Dim r As UltraGridRow = a.UltraGrid1.DisplayLayout.Bands(0).AddNew()
+                                                              r.Cells("Response Address").Value = "127.0.0.2"
+                                                              r.Cells("Response Definition").Value = "Spam source"
+                                                              Click(a, "btnAdd_Click")
+                                                          End Sub)
+                                 Click(s, "btnadd_ipv6_Click")
+                                 Click(s, "btnOK_Click")
+                             End Sub)
+        Tool(f, "settings")
+        Assert.Equal(1L, Sql("SELECT COUNT(*) FROM dnsblfileIPV6 WHERE Server = 'test.blacklist.test'"))
+        f.txtarget2.Text = "::ffff:127.0.0.2"
+        Click(f, "btnQueryIPV6_Click")
+        Assert.Equal("Total Number of Servers Queried: 4", f.lbltotalqueryipv6.Text)
+        Assert.Equal("NO|{null}|Good|Done", Shown(Row(f.UltraGrid_IPV6, "test.blacklist.test")))
         f.Close()
     End Sub
 

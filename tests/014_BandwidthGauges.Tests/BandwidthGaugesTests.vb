@@ -235,8 +235,9 @@ Public Class BandwidthGaugesTests
     <Fact>
     Public Sub Job4_SessionSavedAtExit_OfferedAtTheNextStart()
         Dim f = Start()
+        ' Two interfaces of one device, one above 2 Gbit/s: both are saved.
         Wizard(f, "127.0.0.1", "lo")
-        Wizard(f, "127.0.1.2", "eth0")
+        Wizard(f, "127.0.0.1", "eth0", "10000000000")
         Using d As New Dialogs(DialogResult.Cancel)
             f.Close()
         End Using
@@ -253,13 +254,13 @@ Public Class BandwidthGaugesTests
         Assert.False(CBool(s.UltraGrid1.Rows(0).Cells("ChkEdit").Value))
         s.UltraGrid1.Rows(1).Cells("ChkEdit").Value = False
         s.UltraGrid1.Rows(0).Cells("ChkEdit").Value = True
-        Dim removed = s.UltraGrid1.Rows(0).Cells("IPaddress").Value.ToString
+        Dim removed = s.UltraGrid1.Rows(0).Cells("Interface").Value.ToString
         Click(s, "btnremove_Click")
         Assert.Equal(1, s.UltraGrid1.Rows.Count)
         Click(s, "btnSelectAll_Click")
         Click(s, "btnLoad_Click")
         Dim kept = Gauges(g).Single()
-        Assert.DoesNotContain(removed, kept.GrpbxMain.Text)
+        Assert.False(kept.GrpbxMain.Text.EndsWith(" : " & removed))
         Done(g)
         Dim h = Start(False)
         Dim s2 = Application.OpenForms.OfType(Of LoadSessionForm)().Single()
