@@ -17,11 +17,13 @@ Namespace queries.session
 End Namespace
 
 ''' <summary>
-''' This program's use of the database (the class is mainModule's): My.Settings.ConnectionString names
-''' database_file, and createPrefDataBase adds the tables that are missing (the suite's schema script).
+''' This program's use of the database (the class is mainModule's): createPrefDataBase makes the user's
+''' settings folder on the first run (as every tool's start does), points My.Settings.ConnectionString at
+''' database_file and adds the tables that are missing (the suite's schema script).
 ''' </summary>
 Partial Class Connection
     Public Sub createPrefDataBase()
+        mainModule.CheckUserAppData()
         mainModule.ConnString()
         mainModule.Create3dSNMP_DB(My.Settings.ConnectionString)
     End Sub

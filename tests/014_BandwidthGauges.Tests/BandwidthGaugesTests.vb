@@ -28,7 +28,9 @@ Public Class BandwidthGaugesTests
             Settings.Reset()
             Settings.Gaugefreq = 1
         End If
-        Verify.main(Nothing)
+        Using d As New Dialogs(DialogResult.OK)
+            Verify.main(Nothing)
+        End Using
         Forms.MainForm = Nothing
         Dim f = Forms.MainForm
         f.Show()
