@@ -292,6 +292,9 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Function IndexOf(ByVal column As UltraGridColumn) As Integer
             Return _list.IndexOf(column)
         End Function
+        Friend Sub Remove(ByVal column As UltraGridColumn)
+            _list.Remove(column)
+        End Sub
         Public Sub AddRange(ByVal columns As Object())
             For Each c As UltraGridColumn In columns
                 Insert(_list.Count, c)
@@ -657,6 +660,9 @@ Namespace Infragistics.Win.UltraWinGrid
         Private _dataSource As Object
         Private _dataMember As String = ""
         Private _list As IList
+        Private _watched As IBindingList
+        ''' <summary>The band's bound columns are the list's fields (AddListColumns made them).</summary>
+        Private _listBand As Boolean
         Private ReadOnly _looks As New Dictionary(Of Object, Dictionary(Of String, Infragistics.Win.Appearance))
         Private _bold As Font
 
@@ -736,6 +742,9 @@ Namespace Infragistics.Win.UltraWinGrid
             End If
             MyBase.DataSource = Nothing
             MyBase.DataSource = _list
+            If _watched IsNot Nothing Then RemoveHandler _watched.ListChanged, AddressOf ListSchemaChanged
+            _watched = TryCast(_list, IBindingList)
+            If _watched IsNot Nothing Then AddHandler _watched.ListChanged, AddressOf ListSchemaChanged
             If _list IsNot Nothing AndAlso DisplayLayout.Bands.Items.Count > 0 Then AddListColumns(Band)
         End Sub
 
@@ -752,6 +761,7 @@ Namespace Infragistics.Win.UltraWinGrid
             DisplayLayout.Bands.Items.Clear()
             DisplayLayout.Bands.Items.Add(band)
             MyBase.Columns.Clear()
+            _listBand = False
             Dim order = band.Columns.OrderBy(Function(c) If(c.Header.VisiblePosition < 0, Integer.MaxValue, c.Header.VisiblePosition)).ToList()
             For Each c As UltraGridColumn In order
                 MyBase.Columns.Add(c.GridColumn)
@@ -763,8 +773,34 @@ Namespace Infragistics.Win.UltraWinGrid
         Private Sub AddListColumns(ByVal band As UltraGridBand)
             ' A band with bound columns keeps them; columns inserted before binding (unbound) get the list's beside them.
             If band.Columns.Cast(Of UltraGridColumn)().Any(Function(c) c.GridColumn.DataPropertyName <> "") Then Return
+            _listBand = True
             For Each p As PropertyDescriptor In ListBindingHelper.GetListItemProperties(_list)
                 If Not band.Columns.Exists(p.Name) Then band.Columns.Add(p.Name)
+            Next
+        End Sub
+
+        ''' <summary>Fields added to or removed from the bound source after binding (from any thread) show in such a band.</summary>
+        Private Sub ListSchemaChanged(ByVal sender As Object, ByVal e As ListChangedEventArgs)
+            If e.ListChangedType < ListChangedType.PropertyDescriptorAdded OrElse e.ListChangedType > ListChangedType.PropertyDescriptorChanged Then Return
+            If Not InvokeRequired Then
+                FollowListColumns()
+            ElseIf IsHandleCreated Then
+                Try
+                    BeginInvoke(New Action(AddressOf FollowListColumns))
+                Catch ex As InvalidOperationException
+                End Try
+            End If
+        End Sub
+
+        Private Sub FollowListColumns()
+            If Not _listBand OrElse _list Is Nothing OrElse DisplayLayout.Bands.Items.Count = 0 Then Return
+            Dim fields = ListBindingHelper.GetListItemProperties(_list).Cast(Of PropertyDescriptor)().Select(Function(p) p.Name).ToList()
+            For Each c In Band.Columns.Where(Function(x) x.GridColumn.DataPropertyName <> "" AndAlso Not fields.Contains(x.Key, StringComparer.OrdinalIgnoreCase)).ToList()
+                Band.Columns.Remove(c)
+                MyBase.Columns.Remove(c.GridColumn)
+            Next
+            For Each f In fields.Where(Function(x) Not Band.Columns.Exists(x)).ToList()
+                Band.Columns.Add(f)
             Next
         End Sub
 

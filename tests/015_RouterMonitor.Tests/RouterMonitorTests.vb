@@ -86,7 +86,8 @@ Public Class RouterMonitorTests
             AddNode(f, 1, "::1")
         End Using
         AddNode(f, 2, "localhost")
-        RunUntil(Function() Cell(f, 2, "Node IP Address") <> "Resolving...", 10)
+        ' The resolving thread writes the address, then its type.
+        RunUntil(Function() Cell(f, 2, "Node IP Address") <> "Resolving..." AndAlso Cell(f, 2, "AddressType") <> "", 10)
         Assert.Equal("127.0.0.1|IPv4", Cell(f, 0, "Node IP Address") & "|" & Cell(f, 0, "AddressType"))
         Assert.Equal("::1|IPv6", Cell(f, 1, "Node IP Address") & "|" & Cell(f, 1, "AddressType"))
         Assert.Equal("127.0.0.1|localhost|IPv4", Cell(f, 2, "Node IP Address") & "|" & Cell(f, 2, "Node Name") & "|" & Cell(f, 2, "AddressType"))

@@ -70,7 +70,12 @@ Public Class NetflowConfiguratorTests
             names.Add(m.Objects(0).Value)
             m.SendGetNextRequest()
         Loop
-        Return names
+        Return Steady(names)
+    End Function
+
+    ''' <summary>Leaves out the links that 015's and 020's tests add and drop (pp0NNa) while this project runs beside them.</summary>
+    Private Shared Function Steady(names As IEnumerable(Of String)) As List(Of String)
+        Return names.Where(Function(n) Not n.StartsWith("pp0")).ToList()
     End Function
 
     ''' <summary>Presses Next; returns the messages shown (answered OK).</summary>
@@ -82,7 +87,7 @@ Public Class NetflowConfiguratorTests
     End Function
 
     Private Shared Function Names(f As MainForm) As List(Of String)
-        Return f.UltraGrid1.Rows.Select(Function(r) r.Cells("Interface Name").Value.ToString()).ToList()
+        Return Steady(f.UltraGrid1.Rows.Select(Function(r) r.Cells("Interface Name").Value.ToString()))
     End Function
 
     <Fact>

@@ -64,12 +64,17 @@ Public Class RouteTableViewerTests
     ''' <summary>This machine's IPv4 routes (/proc/net/route) as "destination mask interface", the way the grid shows them.</summary>
     Private Shared Function MachineRoutes() As List(Of String)
         Dim ip = Function(hex As String) New Net.IPAddress(Convert.ToInt64(hex, 16)).ToString()
-        Return IO.File.ReadAllLines("/proc/net/route").Skip(1).Select(Function(l) l.Split(ControlChars.Tab)).
-            Select(Function(c) ip(c(1)) & " " & ip(c(7)) & " " & c(0).Trim()).Distinct().OrderBy(Function(s) s).ToList()
+        Return Steady(IO.File.ReadAllLines("/proc/net/route").Skip(1).Select(Function(l) l.Split(ControlChars.Tab)).
+            Select(Function(c) ip(c(1)) & " " & ip(c(7)) & " " & c(0).Trim()).Distinct().OrderBy(Function(s) s))
+    End Function
+
+    ''' <summary>Leaves out the routes of the links that 015's and 020's tests add and drop (10.254.NN.0/30 on pp0NNa) while this project runs beside them.</summary>
+    Private Shared Function Steady(routes As IEnumerable(Of String)) As List(Of String)
+        Return routes.Where(Function(s) Not s.StartsWith("10.254.")).ToList()
     End Function
 
     Private Shared Function GridRoutes(f As MainForm) As List(Of String)
-        Return f.UltraGrid1.Rows.Select(Function(r) String.Join(" ", {"Destination", "Mask", "Interface"}.Select(Function(k) r.Cells(k).Value.ToString()))).OrderBy(Function(s) s).ToList()
+        Return Steady(f.UltraGrid1.Rows.Select(Function(r) String.Join(" ", {"Destination", "Mask", "Interface"}.Select(Function(k) r.Cells(k).Value.ToString()))).OrderBy(Function(s) s))
     End Function
 
     <Fact>
@@ -79,7 +84,7 @@ Public Class RouteTableViewerTests
         Assert.NotEmpty(GridRoutes(f))
         Assert.Equal(MachineRoutes(), GridRoutes(f))
         Assert.Contains("Using Community String : 127.0.0.1", Settings.CurLog)
-        Assert.Equal(GridRoutes(f).Count & " route(s) on 127.0.0.1", f.lblStatus.Text)
+        Assert.Equal(f.UltraGrid1.Rows.Count & " route(s) on 127.0.0.1", f.lblStatus.Text)
         f.Close()
     End Sub
 
