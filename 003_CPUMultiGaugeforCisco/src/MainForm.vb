@@ -53,6 +53,11 @@ Public Class MainForm
 
 	Public Sub SendWarn(ByVal Caption As String, ByVal Text As String)
 		Try
+			' The gauges' polling threads call this: the balloon (a window) is shown on the form's thread.
+			If InvokeRequired Then
+				BeginInvoke(New Action(Of String, String)(AddressOf SendWarn), Caption, Text)
+				Return
+			End If
 			' The checkbox reads "Disable CPU Warning", so a checked box suppresses the balloon.
 			' The balloon timeout is 2000 ms.
 			If Not (ChkShowDsktpAlrt.Checked) Then

@@ -14,6 +14,10 @@ Public Class ServerTests
     Private Const Key As String = "Software\TFTPServerPlus"
     Private ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "tftp023-" & Guid.NewGuid().ToString("N"))
     Private ReadOnly Port As Integer = FreePort()
+    ' Mono keeps the registry in ~/.mono/registry, shared by every process of the user: another run of these tests
+    ' (a second checkout, a CI run) would rewrite or delete the key mid-test. Each test holds a lock on this file
+    ' (fcntl, freed with the process too) while it uses the key.
+    Private ReadOnly RegistryLock As New FileStream(Path.Combine(Path.GetTempPath(), "tftp023-registry.lock"), FileMode.OpenOrCreate, FileAccess.ReadWrite, FileShare.ReadWrite)
     Private Form As frmMain
 
     Public Sub New()
@@ -21,6 +25,15 @@ Public Class ServerTests
         ' program loads it once per run); Mono keeps such a connection busy, so past the default limit of
         ' two per host a later load would wait out the 100 s request timeout.
         ServicePointManager.DefaultConnectionLimit = 100
+        Dim waited = Stopwatch.StartNew()
+        Do
+            Try
+                RegistryLock.Lock(0, 1)
+                Exit Do
+            Catch ex As IOException When waited.ElapsedMilliseconds < 120000
+                Threading.Thread.Sleep(100)
+            End Try
+        Loop
         Directory.CreateDirectory(Root)
         File.WriteAllText(Path.Combine(Root, "hello.txt"), "hello tftp!")
         File.WriteAllBytes(Path.Combine(Root, "big.bin"), New Byte(1999) {})
@@ -240,6 +253,7 @@ Public Class ServerTests
             Form.Dispose()
         End If
         Registry.CurrentUser.DeleteSubKeyTree(Key, False)
+        RegistryLock.Dispose()
         Try
             Directory.Delete(Root, True)
         Catch
