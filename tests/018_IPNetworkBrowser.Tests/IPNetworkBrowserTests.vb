@@ -25,6 +25,7 @@ Public Class IPNetworkBrowserTests
 
     ''' <summary>The main form as the program shows it, with its own first-run settings folder and database.</summary>
     Private Shared Function Fresh() As MainForm
+        Forms.MainForm = Nothing ' a form a failed test left behind
         Environment.CurrentDirectory = Here
         Environment.SetEnvironmentVariable("LOCALAPPDATA", IO.Path.Combine(IO.Path.GetTempPath(), "garlavo018-" & Guid.NewGuid().ToString("N")))
         UserAppData.Main_AppPath()
