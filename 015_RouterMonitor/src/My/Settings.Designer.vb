@@ -223,15 +223,6 @@ Namespace My
                 Me("sound") = value
             End Set
         End Property
-        
-        ' Mono writes a blank for each text setting not set since the start, and reads the blanks back
-        ' at the next start: every setting is set to its value first.
-        Public Overrides Sub Save()
-            For Each p As Global.System.Configuration.SettingsProperty In Me.Properties
-                Me(p.Name) = Me(p.Name)
-            Next
-            MyBase.Save()
-        End Sub
     End Class
 End Namespace
 
