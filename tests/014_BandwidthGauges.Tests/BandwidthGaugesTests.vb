@@ -26,6 +26,7 @@ Public Class BandwidthGaugesTests
         If fresh Then
             Environment.SetEnvironmentVariable("LOCALAPPDATA", IO.Path.Combine(IO.Path.GetTempPath(), "garlavo014-" & Guid.NewGuid().ToString("N")))
             Settings.Reset()
+            Settings.CurLog = "" ' the test hosts share one settings file, so the log left by earlier runs is cleared
             Settings.Gaugefreq = 1
         End If
         Using d As New Dialogs(DialogResult.OK)
