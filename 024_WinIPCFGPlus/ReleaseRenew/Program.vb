@@ -17,9 +17,9 @@ Module Program
         End If
         Dim adapters As NetworkInterface() = NetworkInterface.GetAllNetworkInterfaces()
         Dim chosen As IEnumerable(Of NetworkInterface)
-        If index < 0 Then
+        If parts(0).EndsWith("All") Then
             chosen = adapters.Where(Function(a) a.NetworkInterfaceType <> NetworkInterfaceType.Loopback)
-        ElseIf index < adapters.Length Then
+        ElseIf index >= 0 AndAlso index < adapters.Length Then
             chosen = {adapters(index)}
         Else
             Console.Error.WriteLine("No adapter has the index " & index & ".")

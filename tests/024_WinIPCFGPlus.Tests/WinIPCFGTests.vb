@@ -95,35 +95,43 @@ Public Class WinIPCFGTests
         Assert.False(f.chkBIOS.Checked)
     End Sub
 
+    <Runtime.InteropServices.DllImport("libc", SetLastError:=True)>
+    Private Shared Function setns(fd As Integer, nstype As Integer) As Integer
+    End Function
+
     <Fact>
     Public Sub ReleaseAndRenewRunTheHelperAgainstTheTestDhcpServer()
-        ' The helper runs inside the client namespace of dhcpns.sh: a WinIPCFG_Release_Renew.exe in
-        ' the working directory hands its argument on to the built one there.
-        Dim dir = Path.Combine(Path.GetTempPath(), "winipcfg-" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(dir)
-        Dim helper = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../bin/WinIPCFG_Release_Renew.exe"))
-        File.WriteAllText(Path.Combine(dir, "WinIPCFG_Release_Renew.exe"), "#!/bin/sh" & vbLf & "exec ip netns exec garlavo-dhcpc mono '" & helper & "' ""$@""" & vbLf)
-        Process.Start("chmod", "+x " & Path.Combine(dir, "WinIPCFG_Release_Renew.exe")).WaitForExit()
+        ' The program's Shell runs the helper that the build puts in bin/ (its working folder, as
+        ' start.sh sets it); this thread enters the client namespace of dhcpns.sh, and with it the
+        ' helper and the program's adapter list, where gdhc0 comes after lo.
         Dim net = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "dhcpns.sh")
         Dim before = Environment.CurrentDirectory
         Process.Start("bash", net & " up").WaitForExit()
-        Try
-            Environment.CurrentDirectory = dir
-            Dim address = Function() Run("ip netns exec garlavo-dhcpc ip -4 -o addr show dev gdhc0")
-            f.cmbNIC.SelectedIndex = 1   ' gdhc0 in the client namespace (lo is 0)
-            Click(f, "btnRenew_Click")
-            Assert.Matches("inet 10\.207\.0\.(5\d|60)/24", address())
-            Assert.Contains("dhcp-server-identifier 10.207.0.1", File.ReadAllText("/var/lib/dhcp/dhclient.gdhc0.leases"))
-            Click(f, "btnRelease_Click")
-            Assert.DoesNotContain("inet ", address())
-            Click(f, "btnRenewA_Click")
-            Assert.Contains("inet 10.207.0.", address())
-            Click(f, "btnReleaseA_Click")
-            Assert.DoesNotContain("inet ", address())
-        Finally
-            Environment.CurrentDirectory = before
-            Process.Start("bash", net & " down").WaitForExit()
-        End Try
+        Using home = File.OpenRead("/proc/thread-self/ns/net"), client = File.OpenRead("/var/run/netns/garlavo-dhcpc")
+            Try
+                Environment.CurrentDirectory = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../bin"))
+                Assert.Equal(0, setns(client.SafeFileHandle.DangerousGetHandle().ToInt32(), &H40000000))
+                Dim address = Function() Run("ip -4 -o addr show dev gdhc0")
+                f.cmbNIC.SelectedIndex = 1
+                Click(f, "btnRenew_Click")
+                Assert.Matches("inet 10\.207\.0\.(5\d|60)/24", address())
+                Assert.Contains("dhcp-server-identifier 10.207.0.1", File.ReadAllText("/var/lib/dhcp/dhclient.gdhc0.leases"))
+                f.cmbNIC.SelectedIndex = -1
+                Click(f, "btnRelease_Click")   ' Release_-1: no adapter chosen, none released
+                Assert.Contains("inet 10.207.0.", address())
+                f.cmbNIC.SelectedIndex = 1
+                Click(f, "btnRelease_Click")
+                Assert.DoesNotContain("inet ", address())
+                Click(f, "btnRenewA_Click")
+                Assert.Contains("inet 10.207.0.", address())
+                Click(f, "btnReleaseA_Click")
+                Assert.DoesNotContain("inet ", address())
+            Finally
+                setns(home.SafeFileHandle.DangerousGetHandle().ToInt32(), &H40000000)
+                Environment.CurrentDirectory = before
+                Process.Start("bash", net & " down").WaitForExit()
+            End Try
+        End Using
     End Sub
 
     Private Shared Function Run(command As String) As String
