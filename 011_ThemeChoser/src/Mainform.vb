@@ -18,6 +18,8 @@ Public Class Mainform
 
             'sets path for xml
             UserAppData.Main_AppPath()
+            ' The first-run setup that the other parts' starts do (settings folder, styles).
+            CheckUserAppData()
             Dim INI As New INI(UserAppData.SettingsPath + "\GlobalSettings\Settings.xml")
 
 

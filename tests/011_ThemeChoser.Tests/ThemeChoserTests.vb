@@ -1,8 +1,9 @@
 Imports Theme_Choser
 Imports Infragistics.Win.AppStyling
 
-' Each test gets its own settings folder, laid down by the suite's first-run code (mainModule.CheckUserAppData
-' copies the install's GlobalSettings and Styles), and opens the Theme Chooser on it as the launcher's tile does.
+' Each test opens the Theme Chooser on a new profile of its own, as the launcher's tile does; its start lays down
+' the settings folder through the suite's first-run code (mainModule.CheckUserAppData copies the install's
+' GlobalSettings and Styles).
 Public Class ThemeChoserTests
     Implements IDisposable
 
@@ -15,9 +16,8 @@ Public Class ThemeChoserTests
         UserAppData.Main_AppPath()
         settings = UserAppData.SettingsPath.Replace("\", "/")
         Using New Dialogs(DialogResult.OK)   ' the first-run notice
-            CheckUserAppData()
+            f = Open()
         End Using
-        f = Open()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -104,6 +104,37 @@ Public Class BlackListTests
     End Function
 
     <Fact>
+    Public Sub AStartOnANewProfileSavesTheDefaultAddresses()
+        ' bin/BlackList.exe started with its launch token on a new profile: its start saves the settings
+        ' (mainModule.ConnString) before the main form reads the addresses, and must keep their defaults.
+        Dim profile As String = IO.Path.Combine(IO.Path.GetTempPath(), "blacklist-" & Guid.NewGuid().ToString("N"))
+        Dim token As String = String.Concat(Security.Cryptography.MD5.Create().ComputeHash(
+            Text.Encoding.UTF8.GetBytes(Format(Now, "MM/dd/yyyy") & "v1.0BlackList")).Select(Function(b) b.ToString("x2")))
+        Dim start As New ProcessStartInfo("mono", "BlackList.exe " & token) With {.UseShellExecute = False,
+            .WorkingDirectory = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../bin"))}
+        For Each v In {"LOCALAPPDATA", "APPDATA", "XDG_DATA_HOME", "XDG_CONFIG_HOME"}
+            start.EnvironmentVariables(v) = IO.Directory.CreateDirectory(IO.Path.Combine(profile, v)).FullName
+        Next
+        Using program As Process = Process.Start(start)
+            Try
+                ' The first-run notice is answered as its user does.
+                Dim notice As Process = Process.Start(New ProcessStartInfo("bash", "-c ""xdotool key --window $(xdotool search --sync --name '^Configuring User Specific Settings$' | head -1) Return""") With {.UseShellExecute = False})
+                notice.WaitForExit(30000)
+                Dim config As String = Nothing
+                For i As Integer = 1 To 300
+                    config = IO.Directory.GetFiles(profile, "user.config", IO.SearchOption.AllDirectories).Select(Function(c) IO.File.ReadAllText(c)).FirstOrDefault(Function(c) c.Contains("ConnectionString"))
+                    If config IsNot Nothing Then Exit For
+                    Threading.Thread.Sleep(100)
+                Next
+                Assert.Matches("IPv4add""[^<]*<value>192\.168\.1\.1</value>", config)
+                Assert.Matches("IPv6add""[^<]*<value>::1</value>", config)
+            Finally
+                program.Kill()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub QueryIPv4MarksListingServersAndTheOthersClean()
         Dim f As mainForm = Open()
         f.txTarget.Text = "127.0.0.1"
