@@ -49,7 +49,12 @@ Partial Public Class MainForm
         End If
         Dim ip As String = Trim(cmbSingIPAdd.Text)
         Try
-            If detectIPversion(ip) = AddressType.Invalid Then ip = System.Net.Dns.GetHostAddresses(ip)(0).ToString
+            ' An empty name would resolve to this machine's own addresses.
+            If ip = "" Then Throw New FormatException()
+            Select Case detectIPversion(ip)
+                Case AddressType.Invalid, AddressType.Host
+                    ip = System.Net.Dns.GetHostAddresses(ip)(0).ToString
+            End Select
         Catch ex As Exception
             MessageBox.Show("Please enter a valid hostname or IP address.", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub

@@ -117,7 +117,7 @@ Public Class CPUSingleGaugeTests
         End Using
         SNMPLoadSaveModule.SaveDefaultSNMP("public")
         Using d As New Dialogs(DialogResult.OK)
-            Monitor(f, "127.0.0.2")
+            Monitor(f, "127.0.0.4")
             Assert.StartsWith("Invalide IP Address and/or SNMP Settings", d.Seen.Single())
         End Using
         Assert.Equal("Ready", f.lblStatus.Text)

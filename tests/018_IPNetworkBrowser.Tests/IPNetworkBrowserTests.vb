@@ -4,7 +4,8 @@ Imports Infragistics.Win.UltraWinTree
 ''' <summary>
 ''' 018 IP Network Browser on a fresh settings folder and database per test, scanning the stand-in
 ''' routers (stubs/hosts/snmpd on 127.0.0.1 and ::1, stubs/hosts/snmpd-lan on 127.0.1.1-3; no agent on
-''' 127.0.1.4 and up) and the stand-in file server (stubs/hosts/samba, listed by its "net view" stand-in).
+''' 127.0.1.4 and up) and the stand-in file server (stubs/hosts/samba, listed by its "net view" stand-in);
+''' this machine's neighbours include the sweep link's (stubs/hosts/sweep).
 ''' </summary>
 Public Class IPNetworkBrowserTests
     Private Shared ReadOnly Forms As IP_Network_Browser.My.MyProject.MyForms = IP_Network_Browser.My.MyProject.Forms
@@ -15,7 +16,7 @@ Public Class IPNetworkBrowserTests
         Do Until IO.Directory.Exists(IO.Path.Combine(dir.FullName, "stubs/hosts/samba"))
             dir = dir.Parent
         Loop
-        For Each host In {"snmpd-lan", "samba"}
+        For Each host In {"snmpd-lan", "samba", "sweep"}
             Using p = Process.Start(New ProcessStartInfo("bash", "stubs/hosts/" & host & "/start.sh") With {.WorkingDirectory = dir.FullName, .UseShellExecute = False})
                 p.WaitForExit()
             End Using
@@ -52,14 +53,22 @@ Public Class IPNetworkBrowserTests
         Click(f, "btnScanDevice_Click")
     End Sub
 
+    Private Shared Sub Neighbour(args As String)
+        Using p = Process.Start(New ProcessStartInfo("ip", "neigh " & args & " 10.206.0.9 dev gsw0") With {.UseShellExecute = False})
+            p.WaitForExit()
+        End Using
+    End Sub
+
     Private Shared Function Texts(n As UltraTreeNode) As List(Of String)
         Return n.Nodes.Select(Function(c) c.Text).ToList()
     End Function
 
     <Fact>
-    Public Sub Job1_ScanDevice_ShowsItsTablesAndShares_EachWalkEndsWithItsTable()
+    Public Sub Job1_ScanDeviceByName_ShowsItsTablesAndShares_EachWalkEndsWithItsTable()
         Dim f = Fresh()
-        ScanDevice(f, "127.0.0.1")
+        Neighbour("replace lladdr 8e:7f:66:f3:60:78 nud permanent")
+        ScanDevice(f, "localhost")
+        Neighbour("del")
         Dim dev = f.trvMain.Nodes(f.IPToLong("127.0.0.1").ToString)
         Assert.Equal("127.0.0.1 - " & Net.Dns.GetHostName(), dev.Text)
         Dim tables = Texts(dev)
@@ -75,6 +84,9 @@ Public Class IPNetworkBrowserTests
         Dim shares = dev.Nodes.First(Function(c) c.Text = "Shared")
         Assert.Equal({"Public - Public files"}, Texts(shares.Nodes.First(Function(c) c.Text = "Shared Folders")))
         Assert.Equal({"LaserJet - Office laser printer"}, Texts(shares.Nodes.First(Function(c) c.Text = "Shared Printers")))
+        ' MAC octets of 80 and above read as themselves.
+        Dim arp = dev.Nodes.First(Function(c) c.Text = "IPv4 Net To Media MIB").Nodes.SelectMany(Function(r) Texts(r))
+        Assert.Contains("The media-dependent physical address  :  8E:7F:66:F3:60:78:", arp)
         Done(f)
     End Sub
 
@@ -228,6 +240,11 @@ Public Class IPNetworkBrowserTests
     Public Sub Job7_AddressHistoryKeptBetweenStarts_AndAbout()
         Dim f = Fresh()
         ScanDevice(f, "127.0.1.9")
+        Using d As New Dialogs(DialogResult.OK)
+            ScanDevice(f, "")
+            Assert.Single(d.Seen)
+        End Using
+        Assert.Equal(1, f.cmbSingIPAdd.Items.Count)
         f.cmbSubnetAdd.Text = "127.0.1.8" : f.cmbSubnetMask.Text = "255.255.255.252"
         Click(f, "btnScanSubnet_Click")
         f.Close()
