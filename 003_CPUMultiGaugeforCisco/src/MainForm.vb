@@ -114,8 +114,8 @@ Public Class MainForm
 		' Index 2 is Hostname. The gauge is not added here; Ipinfo1_OnRequestComplete adds it
 		' later using the resolved address.
 		If optsetipv.CheckedIndex = 2 Then
-			Ipinfo1.HostName = txtRouterAdd.Text
 			Ipinfo1.InvokeThrough = Me
+			Ipinfo1.HostName = txtRouterAdd.Text
 		Else
 			AddGauge(txtRouterAdd.Text)
 		End If
