@@ -1,7 +1,9 @@
 #!/usr/bin/python3
 # Stand-in for the Cisco objects of the stand-in router: an snmpd "pass" script for .1.3.6.1.4.1.9
-# (pass, not pass_persist: snmpd 5.9 forwards sets that create rows only to pass) whose requests go
-# to "cisco.py serve", which keeps the state and answers from this machine's real state:
+# (pass: snmpd 5.9 forwards sets that create rows only to pass) and, as "cisco.py persist", a
+# "pass_persist" one for the CPU objects (snmpd keeps a pass script's answers for a while; these
+# change each reading), whose requests go to "cisco.py serve", which keeps the state and answers
+# from this machine's real state:
 #   CPU (OLD-CISCO-CPU) .2.1.56.0 busy % since the last reading (/proc/stat), .57.0 / .58.0 the
 #   1- and 5-minute load (/proc/loadavg) as % of the CPUs;
 #   ping table (CISCO-PING-MIB, .9.16.1.1.1.<col>.<serial>): rows made with RowStatus, and set
@@ -247,17 +249,41 @@ def serve(path):
             conn.sendall(answer(cmd, oid, text).encode('latin-1'))
 
 
+def ask(sock_path, cmd, oid, text=''):
+    """The server's answer to one request (get, getnext or set)."""
+    conn = socket.socket(socket.AF_UNIX, socket.SOCK_STREAM)
+    conn.connect(sock_path)
+    conn.sendall(('%s\n%s\n%s' % (cmd, oid, text)).encode('latin-1'))
+    conn.shutdown(socket.SHUT_WR)
+    return conn.makefile(encoding='latin-1').read()
+
+
+def persist(sock_path):
+    """snmpd "pass_persist" for the CPU objects: PING, then get/getnext/set with their OID lines."""
+    for line in sys.stdin:
+        cmd = line.strip()
+        if cmd == 'PING':
+            out = 'PONG'
+        elif cmd in ('get', 'getnext', 'set'):
+            oid = sys.stdin.readline().strip()
+            out = ask(sock_path, cmd, oid, sys.stdin.readline().strip() if cmd == 'set' else '')
+            if cmd != 'set' and not out.startswith('.%s.' % '.'.join(map(str, CPU))):
+                out = 'NONE'
+        else:
+            break
+        print(out, flush=True)
+
+
 def main():
-    """snmpd "pass": -g OID, -n OID or -s OID TYPE VALUE, handed to the server; "serve PATH" runs it."""
+    """snmpd "pass": -g OID, -n OID or -s OID TYPE VALUE, handed to the server; "serve" runs it;
+    "persist" answers as snmpd's "pass_persist"."""
     sock_path = os.path.join(os.environ.get('GARLAVO_SNMPD_RUN', '/tmp/garlavo-snmpd'), 'cisco.sock')
     if sys.argv[1] == 'serve':
         serve(sock_path)
+    if sys.argv[1] == 'persist':
+        return persist(sock_path)
     cmd = {'-g': 'get', '-n': 'getnext', '-s': 'set'}[sys.argv[1]]
-    conn = socket.socket(socket.AF_UNIX, socket.SOCK_STREAM)
-    conn.connect(sock_path)
-    conn.sendall(('%s\n%s\n%s' % (cmd, sys.argv[2], ' '.join(sys.argv[3:]))).encode('latin-1'))
-    conn.shutdown(socket.SHUT_WR)
-    out = conn.makefile(encoding='latin-1').read()
+    out = ask(sock_path, cmd, sys.argv[2], ' '.join(sys.argv[3:]))
     if out:
         print(out)
 
