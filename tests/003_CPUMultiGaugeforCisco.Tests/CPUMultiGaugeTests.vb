@@ -109,6 +109,19 @@ Public Class CPUMultiGaugeTests
     End Sub
 
     <Fact>
+    Public Sub Job1_HostNameAddedTenTimesInARow_EachGaugeReady()
+        ' Each start's first name lookup may answer before the Add handler returns.
+        For i = 1 To 10
+            Dim f = Fresh()
+            f.chkVerify.Checked = True
+            f.optsetipv.CheckedIndex = 2
+            Add(f, "localhost")
+            Assert.True(Until(Function() Headers(f).Length = 1 AndAlso Headers(f)(0).StartsWith("127.0.0.1 : ") AndAlso Headers(f)(0).EndsWith(" : Ready")), String.Join("|", Headers(f)))
+            f.Close()
+        Next
+    End Sub
+
+    <Fact>
     Public Sub Job2_StartsOneAndAll_NameAndLoadShown_StopsOneAndAll()
         Dim f = Fresh()
         Dim g = Add(f, "127.0.0.1")
