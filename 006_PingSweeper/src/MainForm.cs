@@ -725,10 +725,10 @@ namespace PingSweeper
             {
                 Ipinfo1 = new nsoftware.IPWorks.Ipinfo();
                 Ipinfo1.OnRequestComplete += new nsoftware.IPWorks.Ipinfo.OnRequestCompleteHandler(Ipinfo1_OnRequestComplete);
-                Ipinfo1.HostAddress = IPmac;
-
                 // InvokeThrough = this routes the OnRequestComplete event through the form.
                 Ipinfo1.InvokeThrough = this;
+
+                Ipinfo1.HostAddress = IPmac;
 
                 Ipinfo0 = new nsoftware.IPWorks.Ipinfo();
                 // The hardware address lookup comes from a separate Ipinfo instance, so the

@@ -51,7 +51,8 @@ namespace PingSweeperTests
             Assert.True(Ui.Until(() => Rows().Count(r => r[1] != "") == 3));
             Assert.Contains("lo2.sweep.test", Rows().Select(r => r[1]));
             Assert.Equal("Active IP Addresses: 3      Inactive IP Addresses: 0", f.lblSatus.Text);
-            Assert.Equal("Ready...", f.StatusBar1.Panels[0].Text);
+            // The sweep's thread shows "Start" on the button, then "Ready..." through the UI thread.
+            Assert.True(Ui.Until(() => f.StatusBar1.Panels[0].Text == "Ready..."));
         }
 
         [Fact]
@@ -90,7 +91,7 @@ namespace PingSweeperTests
             }
             Sweep("127.0.0.3", "127.0.0.1", 0);
             Assert.Empty(Rows());
-            Assert.Equal("Ready...", f.StatusBar1.Panels[0].Text);
+            Assert.True(Ui.Until(() => f.StatusBar1.Panels[0].Text == "Ready..."));
         }
 
         [Fact]
