@@ -745,7 +745,7 @@ Namespace Infragistics.Win.UltraWinGrid
             If _watched IsNot Nothing Then RemoveHandler _watched.ListChanged, AddressOf ListSchemaChanged
             _watched = TryCast(_list, IBindingList)
             If _watched IsNot Nothing Then AddHandler _watched.ListChanged, AddressOf ListSchemaChanged
-            If _list IsNot Nothing AndAlso DisplayLayout.Bands.Items.Count > 0 Then AddListColumns(Band)
+            If _list IsNot Nothing Then AddListColumns(Band)
         End Sub
 
         ''' <summary>The DataTable under the rows, if they come from one.</summary>

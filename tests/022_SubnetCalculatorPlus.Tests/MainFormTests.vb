@@ -119,6 +119,10 @@ Public Class MainFormTests
         Assert.Equal("Subnet Address: 10.1.2.0 Address Range: 10.1.2.1 - 10.1.2.6 Broadcast Address: 10.1.2.7", f.label33.Text)
         WaitFor(Function() Not MainForm.generatquick)
         Application.DoEvents()
+        ' The grid shows the source's columns and rows, as it was bound in the designer.
+        Dim shown As DataGridView = f.UltraGrid3
+        Assert.Equal({"IP Address", "Subnet Mask", "Description"}, shown.Columns.Cast(Of DataGridViewColumn)().Select(Function(c) c.HeaderText))
+        Assert.Equal("10.1.2.6", shown.Rows(5).Cells(0).Value)
         Assert.Equal({"10.1.2.1", "10.1.2.2", "10.1.2.3", "10.1.2.4", "10.1.2.5", "10.1.2.6"}, Column(f.UltraGrid3, "IP Address"))
         Assert.Equal("Generate", f.btnSubnetGenerate.Text)
         ' An empty address is refused before anything is listed.
