@@ -19,19 +19,19 @@ Namespace Infragistics.Win.UltraWinDataSource
 
     Public Class UltraDataColumnsCollection
         Private ReadOnly _table As DataTable
-        Friend Sub New(ByVal table As DataTable)
+        Private ReadOnly _rows As UltraDataRowsCollection
+        Friend Sub New(ByVal table As DataTable, ByVal rows As UltraDataRowsCollection)
             _table = table
+            _rows = rows
         End Sub
         Public Function Add(ByVal key As String, Optional ByVal dataType As Type = Nothing) As UltraDataColumn
             Dim c As New UltraDataColumn(key)
             If dataType IsNot Nothing Then c.DataType = dataType
-            _table.Columns.Add(key, c.DataType)
+            _rows.OnOwnThread(Sub() _table.Columns.Add(key, c.DataType))
             Return c
         End Function
         Public Sub Clear()
-            SyncLock _table
-                _table.Columns.Clear()
-            End SyncLock
+            _rows.OnOwnThread(Sub() _table.Columns.Clear())
         End Sub
         Public Sub AddRange(ByVal columns As Object())
             For Each c As UltraDataColumn In columns
@@ -64,8 +64,8 @@ Namespace Infragistics.Win.UltraWinDataSource
     End Class
 
     Public Class UltraDataBand
-        Friend Sub New(ByVal table As DataTable)
-            Columns = New UltraDataColumnsCollection(table)
+        Friend Sub New(ByVal table As DataTable, ByVal rows As UltraDataRowsCollection)
+            Columns = New UltraDataColumnsCollection(table, rows)
         End Sub
         Public ReadOnly Property Columns As UltraDataColumnsCollection
     End Class
@@ -77,9 +77,9 @@ Namespace Infragistics.Win.UltraWinDataSource
         End Sub
         ''' <summary>Adds a row holding these cell values, in column order.</summary>
         Public Function Add(ByVal cellValues As Object()) As DataRow
-            SyncLock _table
-                Return _table.Rows.Add(cellValues)
-            End SyncLock
+            Dim row As DataRow = Nothing
+            OnOwnThread(Sub() row = _table.Rows.Add(cellValues))
+            Return row
         End Function
         ''' <summary>Adds an empty row.</summary>
         Public Function Add() As DataRow
@@ -91,9 +91,7 @@ Namespace Infragistics.Win.UltraWinDataSource
             Next
         End Sub
         Public Sub Clear()
-            SyncLock _table
-                _table.Rows.Clear()
-            End SyncLock
+            OnOwnThread(Sub() _table.Rows.Clear())
         End Sub
         Public Sub RemoveAt(ByVal index As Integer)
             OnOwnThread(Sub() _table.Rows.RemoveAt(index))
@@ -103,7 +101,7 @@ Namespace Infragistics.Win.UltraWinDataSource
                 Return New UltraDataRow(Me, _table.Rows(index))
             End Get
         End Property
-        ''' <summary>The thread that made the source (its form's): bound grids follow its changes there.</summary>
+        ''' <summary>The thread that made the source (its form's): bound grids follow its rows and columns changing there.</summary>
         Friend Context As Threading.SynchronizationContext
         Friend OwnThread As Integer
         Friend Sub OnOwnThread(ByVal change As Action)
@@ -137,8 +135,8 @@ Namespace Infragistics.Win.UltraWinDataSource
         Private ReadOnly _table As New DataTable("Band 0")
 
         Public Sub New()
-            Band = New UltraDataBand(_table)
             Rows = New UltraDataRowsCollection(_table)
+            Band = New UltraDataBand(_table, Rows)
             Rows.Context = Threading.SynchronizationContext.Current
             Rows.OwnThread = Threading.Thread.CurrentThread.ManagedThreadId
         End Sub
