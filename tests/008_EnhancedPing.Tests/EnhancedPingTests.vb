@@ -125,6 +125,22 @@ Public Class EnhancedPingTests
     End Sub
 
     <Fact>
+    Public Sub StartAndStopInGridViewChangeTheGridOnItsOwnThread()
+        f.cmbChartType.SelectedIndex = f.cmbChartType.Items.Cast(Of Infragistics.Win.ValueListItem).ToList().FindIndex(Function(i) CInt(i.DataValue) = -1)
+        f.ListBox_IPorHostname.Items.AddRange({"127.0.0.1", "127.0.0.2"})
+        Dim offThread As New Concurrent.ConcurrentQueue(Of ComponentModel.ListChangedType)
+        AddHandler CType(CType(f.UltraGrid1, DataGridView).DataSource, ComponentModel.IBindingList).ListChanged,
+            Sub(o, e) If f.UltraGrid1.InvokeRequired Then offThread.Enqueue(e.ListChangedType)
+        For round = 1 To 3
+            Click(f, "UltraButton1_Click")
+            Assert.True(WaitFor(Function() f.UltraDataSource2.Rows.Count = 1 AndAlso f.UltraGrid1.Rows.Any(Function(r) Not IsDBNull(r.Cells("127.0.0.2").Value))), "round " & round & ": " & f.UltraGrid1.Rows.Count & " rows")
+            Assert.True(f.UltraGrid1.Visible)
+            Click(f, "UltraButton1_Click")
+        Next
+        Assert.Empty(offThread)
+    End Sub
+
+    <Fact>
     Public Sub StartWithAnEmptyListIsRefused()
         Using d As New Dialogs(DialogResult.OK)
             Click(f, "UltraButton1_Click")
