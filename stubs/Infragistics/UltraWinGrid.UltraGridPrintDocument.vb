@@ -51,12 +51,24 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
         Private previewed As PrintController
 
+        ''' <summary>Mono's printer graphics draws in points where it tells of hundredths of an inch (its PageUnit): a page's hundredths times this.</summary>
+        Private Const ToPoints As Single = 0.72F
+
         Protected Overrides Sub OnPrintPage(ByVal e As PrintPageEventArgs)
             MyBase.OnPrintPage(e)
+            If PrintController Is Nothing OrElse Not PrintController.IsPreview Then e.Graphics.ScaleTransform(ToPoints, ToPoints)
             Dim area As RectangleF = e.MarginBounds
             Dim look = Header.Appearance.FontData
             Dim style = If(look.Bold = DefaultableBoolean.True, FontStyle.Bold, FontStyle.Regular) Or If(look.Underline = DefaultableBoolean.True, FontStyle.Underline, FontStyle.Regular)
             Dim y As Single = area.Top
+            ' Mono's printer graphics draws nothing in a layout rectangle, so text is drawn at a point, cut here to the width of its box.
+            Dim put = Sub(text As String, f As Font, x As Single, width As Single, align As StringAlignment)
+                          Do While text.Length > 0 AndAlso e.Graphics.MeasureString(text, f).Width > width
+                              text = text.Substring(0, text.Length - 1)
+                          Loop
+                          x += If(align = StringAlignment.Center, width / 2, If(align = StringAlignment.Far, width, 0))
+                          e.Graphics.DrawString(text, f, Brushes.Black, New PointF(x, y), New StringFormat With {.Alignment = align})
+                      End Sub
             Using headerFont As New Font(FontFamily.GenericSansSerif, If(look.SizeInPoints > 0, look.SizeInPoints, 10), style),
                   bold As New Font(FontFamily.GenericSansSerif, 8, FontStyle.Bold), regular As New Font(FontFamily.GenericSansSerif, 8)
                 Dim picture = TryCast(Header.Appearance.Image, Image)
@@ -65,16 +77,15 @@ Namespace Infragistics.Win.UltraWinGrid
                     y += picture.Height
                 End If
                 If Header.TextCenter <> "" OrElse Header.TextLeft <> "" OrElse Header.TextRight <> "" Then
-                    Dim line As New RectangleF(area.Left, y, area.Width, headerFont.GetHeight(e.Graphics))
-                    e.Graphics.DrawString(Header.TextLeft, headerFont, Brushes.Black, line, New StringFormat With {.Alignment = StringAlignment.Near})
-                    e.Graphics.DrawString(Header.TextCenter, headerFont, Brushes.Black, line, New StringFormat With {.Alignment = StringAlignment.Center})
-                    e.Graphics.DrawString(Header.TextRight, headerFont, Brushes.Black, line, New StringFormat With {.Alignment = StringAlignment.Far})
+                    put(Header.TextLeft, headerFont, area.Left, area.Width, StringAlignment.Near)
+                    put(Header.TextCenter, headerFont, area.Left, area.Width, StringAlignment.Center)
+                    put(Header.TextRight, headerFont, area.Left, area.Width, StringAlignment.Far)
                     y += headerFont.GetHeight(e.Graphics) * 1.5F
                 End If
                 Dim width = area.Width / Math.Max(1, lines(0).Length)
                 Dim row = Sub(cells As String(), f As Font)
                               For c As Integer = 0 To cells.Length - 1
-                                  e.Graphics.DrawString(cells(c), f, Brushes.Black, New RectangleF(area.Left + c * width, y, width, f.GetHeight(e.Graphics)), New StringFormat With {.Trimming = StringTrimming.EllipsisCharacter, .FormatFlags = StringFormatFlags.NoWrap})
+                                  put(cells(c), f, area.Left + c * width, width, StringAlignment.Near)
                               Next
                               y += f.GetHeight(e.Graphics) * 1.3F
                           End Sub

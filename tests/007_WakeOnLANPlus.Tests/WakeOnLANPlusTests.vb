@@ -260,9 +260,11 @@ Public Class WakeOnLANPlusTests
 
     <Fact>
     Public Sub PrintSendsTheListToThePrinterAndPreviewShowsIt()
-        Dim jobs = If(IO.Directory.Exists("/tmp/garlavo-cups"), IO.Directory.GetFiles("/tmp/garlavo-cups").Length, 0)
+        Dim jobs = Printer.Jobs()
         Click(f, "PrintToolStripMenuItem_Click")
-        Assert.True(WaitFor(Function() IO.Directory.GetFiles("/tmp/garlavo-cups").Length > jobs))
+        Dim printed = Printer.JobText(jobs)
+        Assert.Contains("Wake On LAN", printed)
+        Assert.Contains("AA-BB-CC-DD-EE-FF", printed)
         ' The preview is closed once it has drawn its page.
         Dim shown As Date = Date.MaxValue
         Dim t As New Timer With {.Interval = 100}
