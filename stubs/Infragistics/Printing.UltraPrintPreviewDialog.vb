@@ -1,6 +1,7 @@
 ' Stand-in for Infragistics.Win.Printing.UltraPrintPreviewDialog: the Windows Forms print preview
-' dialog (Document, ShowDialog). Style only keeps its value. See README.md, stubs/Infragistics.
+' dialog (Document, ShowDialog), whose Print button prints. Style only keeps its value. See README.md, stubs/Infragistics.
 Imports System.ComponentModel
+Imports System.Linq
 
 Namespace Infragistics.Win.Printing
 
@@ -10,8 +11,13 @@ Namespace Infragistics.Win.Printing
         Public Property Style As Infragistics.Win.UltraWinToolbars.ToolbarStyle
 
         Public Sub New()
+            ' Mono's preview toolbar leaves its Print button undone; it prints the document, as .NET's does.
+            For Each bar As ToolBar In Controls.OfType(Of ToolBar)()
+                AddHandler bar.ButtonClick, Sub(sender, e) If bar.Buttons.IndexOf(e.Button) = 0 AndAlso Document IsNot Nothing Then Document.Print()
+            Next
         End Sub
         Public Sub New(ByVal container As IContainer)
+            Me.New()
             container.Add(Me)
         End Sub
     End Class

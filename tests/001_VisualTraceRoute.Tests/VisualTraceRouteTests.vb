@@ -300,7 +300,7 @@ Public Class VisualTraceRouteTests
         SaveAs(dir & "/trace.pdf")
         f.UltraToolbarsManager1.PerformToolClick("PDF File")
         Assert.StartsWith("%PDF", IO.File.ReadAllText(dir & "/trace.pdf"))
-        Dim jobs = IO.Directory.GetFiles("/tmp/garlavo-cups").Length
+        Dim jobs = Printer.Jobs()
         OnDialog(Sub(o)
                      Dim options = CType(o, PrintOptForm)
                      options.txtleftheader.Text = "NOC"
@@ -310,7 +310,9 @@ Public Class VisualTraceRouteTests
                      options.DialogResult = DialogResult.OK
                  End Sub)
         f.UltraToolbarsManager1.PerformToolClick("Print")
-        WaitFor(Function() IO.Directory.GetFiles("/tmp/garlavo-cups").Length > jobs)
+        Dim printed = Printer.JobText(jobs)
+        Assert.Contains("Route to loopback", printed)
+        Assert.Contains("localhost", printed)
         Assert.Equal("NOC|Route to loopback|page one", f.UltraGridPrintDocument1.Header.TextLeft & "|" & f.UltraGridPrintDocument1.Header.TextCenter & "|" & f.UltraGridPrintDocument1.Header.TextRight)
         Assert.NotNull(f.UltraGridPrintDocument1.Header.Appearance.Image)
         f.Close()

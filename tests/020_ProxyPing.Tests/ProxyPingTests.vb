@@ -258,10 +258,21 @@ Public Class ProxyPingTests
         Dim f = Fresh()
         f.UltraDataSource1.Rows.Add(New Object() {"127.0.0.1", "SNMP", "127.0.0.2", "2/2 100%", "1ms", "1ms", "1ms"})
         f.txtproxyIP.Text = "127.0.0.1"
-        Using d As New Dialogs(DialogResult.OK)
-            Tool(f, "Print")
-            Assert.Single(d.Seen)
-        End Using
+        ' The preview's Print button prints the page; then the preview is closed.
+        Dim jobs = Printer.Jobs()
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               If Not f.UltraPrintPreviewDialog1.Visible Then Exit Sub
+                               t.Dispose()
+                               Dim bar = f.UltraPrintPreviewDialog1.Controls.OfType(Of ToolBar)().First()
+                               CallMember(bar, "OnButtonClick", New ToolBarButtonClickEventArgs(bar.Buttons(0)))
+                               f.UltraPrintPreviewDialog1.Close()
+                           End Sub
+        t.Start()
+        Tool(f, "Print")
+        Dim printed = Printer.JobText(jobs)
+        Assert.Contains("Proxy Ping - 127.0.0.1", printed)
+        Assert.Contains("127.0.0.2", printed)
         Assert.Equal("Proxy Ping - 127.0.0.1|True", f.UltraGridPrintDocument1.Header.TextCenter & "|" & f.UltraGridPrintDocument1.DefaultPageSettings.Landscape)
         Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "garlavo020-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(dir)
