@@ -12,8 +12,13 @@ Namespace Infragistics.Win.Printing
 
         Public Sub New()
             ' Mono's preview toolbar leaves its Print button undone; it prints the document, as .NET's does.
+            ' Mono's preview also leaves its own preview controller on the document, so it is given a printer's first.
             For Each bar As ToolBar In Controls.OfType(Of ToolBar)()
-                AddHandler bar.ButtonClick, Sub(sender, e) If bar.Buttons.IndexOf(e.Button) = 0 AndAlso Document IsNot Nothing Then Document.Print()
+                AddHandler bar.ButtonClick, Sub(sender, e)
+                                                If bar.Buttons.IndexOf(e.Button) <> 0 OrElse Document Is Nothing Then Exit Sub
+                                                Document.PrintController = New System.Drawing.Printing.StandardPrintController()
+                                                Document.Print()
+                                            End Sub
             Next
         End Sub
         Public Sub New(ByVal container As IContainer)

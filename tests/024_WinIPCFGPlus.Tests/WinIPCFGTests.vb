@@ -177,19 +177,25 @@ Public Class WinIPCFGTests
     End Sub
 
     <Fact>
-    Public Sub PrintPreviewDrawsTheIPv4Page()
+    Public Sub PrintPreviewDrawsTheIPv4PageAndItsPrintButtonPrintsIt()
         f.cmbNIC.SelectedIndex = IndexOf("lo")
         Assert.True(Pump(Function() f.lblIP.Text = "127.0.0.1"))
         Dim current = Path.Combine(Application.UserAppDataPath, "print", "Current.txt")
         If File.Exists(current) Then File.Delete(current)
         Process.Start("bash", "../../../../../stubs/hosts/cups/start.sh").WaitForExit()
+        Dim jobs = Printer.Jobs()
         Dim stopAt = Now.AddSeconds(15)
         WithModal(Sub() Tool("IPv4_Print"), Function(d)
                                                  If Not File.Exists(current) AndAlso Now < stopAt Then Return False
+                                                 Dim bar = d.Controls.OfType(Of ToolBar)().First()
+                                                 CallMember(bar, "OnButtonClick", New ToolBarButtonClickEventArgs(bar.Buttons(0)))
                                                  d.Close()
                                                  Return True
                                              End Function)
         Assert.Contains(f.UltraLabel2.Text & " - 127.0.0.1", File.ReadAllText(current))
+        Dim printed = Printer.JobText(jobs)
+        Assert.Contains("IPv4 Configuration Info", printed)
+        Assert.Contains("127.0.0.1", printed)
     End Sub
 
     <Fact>
