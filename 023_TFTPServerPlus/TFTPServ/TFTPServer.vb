@@ -100,13 +100,15 @@ Namespace TFTPServ
         ''' <summary>Binds the listening port and answers requests until StopListener (run it on its own thread).</summary>
         Public Sub StartListener()
             Dim ep As New IPEndPoint(ListenerIPAddresses(0), ListenerPortNumber)
+            Dim listener As UdpClient = Nothing
             Try
-                _listener = New UdpClient(ep)
+                listener = New UdpClient(ep)
+                _listener = listener
                 _listening = True
                 Log("Config", "TFTP server listening on " & ep.ToString() & ", root " & Path)
-                Do While _listening
+                Do While _listening AndAlso _listener Is listener
                     Dim remote As New IPEndPoint(IPAddress.Any, 0)
-                    Dim data As Byte() = _listener.Receive(remote)
+                    Dim data As Byte() = listener.Receive(remote)
                     Try
                         Accept(data, remote)
                     Catch ex As Exception
@@ -116,7 +118,7 @@ Namespace TFTPServ
             Catch ex As Exception
                 If _listening OrElse _listener Is Nothing Then Log("Exception", "TFTP server on " & ep.ToString() & " stopped: " & ex.Message)
             Finally
-                _listening = False
+                If _listener Is listener Then _listening = False
             End Try
         End Sub
 
