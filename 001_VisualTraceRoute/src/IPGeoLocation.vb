@@ -129,9 +129,9 @@ Public Class IPGeoLocation
             Me.City_Info = zgetlatlon(Me.IP_Address, "GEOIO")
             If Me.City_Info.Found Then
                 Me.City_Info.Description = IP_Address
-                If Not (Me.City_Info.Longitude = 0 And Me.City_Info.Latitude = 0) Then Me.City_Info.Found = True
+                Me.City_Info.Found = Not (Me.City_Info.Longitude = 0 And Me.City_Info.Latitude = 0)
                 Me.City_Info.Description = "Hop#" & Str(Me.Hop_Index) & " - " & Me.City_Info.IPAdd
-                Send_IPaddress_To_Server_To_Add_Record_To_Database()
+                If Me.City_Info.Found Then Send_IPaddress_To_Server_To_Add_Record_To_Database()
                 Resolve_IP_Address_To_Lat_Long_ByServer_GEOIO = Me.City_Info.Found
                 If Me.City_Info.Found Then Me.City_Info.Resolve_Method = "Geo Srv"
             End If
@@ -146,9 +146,9 @@ Public Class IPGeoLocation
             Me.City_Info = zgetlatlon(Me.IP_Address, "OURS")
             If Me.City_Info.Found Then
                 Me.City_Info.Description = IP_Address
-                If Not (Me.City_Info.Longitude = 0 And Me.City_Info.Latitude = 0) Then Me.City_Info.Found = True
+                Me.City_Info.Found = Not (Me.City_Info.Longitude = 0 And Me.City_Info.Latitude = 0)
                 Me.City_Info.Description = "Hop#" & Str(Me.Hop_Index) & " - " & Me.City_Info.IPAdd
-                Send_IPaddress_To_Server_To_Add_Record_To_Database()
+                If Me.City_Info.Found Then Send_IPaddress_To_Server_To_Add_Record_To_Database()
                 Resolve_IP_Address_To_Lat_Long_ByServer_GARLAVO = Me.City_Info.Found
                 If Me.City_Info.Found Then Me.City_Info.Resolve_Method = "garlaVo Srv"
             End If
@@ -187,11 +187,10 @@ Public Class IPGeoLocation
             WebForm1.AddFormVar("LATITUDE", Me.City_Info.Latitude)
 
             WebForm1.SubmitTo("http://geo.garlavo.com/geoupdate2.aspx")
-
-            AddtoLocalDatabase()
-        Catch
-
+        Catch ex As Exception
+            Errors.WriteToErrorLog(ex, False)
         End Try
+        AddtoLocalDatabase()
     End Sub
 
     Private Sub AddtoLocalDatabase()
@@ -233,6 +232,9 @@ Public Class IPGeoLocation
             dbrows.Add(dbcol)
         End While
 
+        reader.Close()
+        command.Dispose()
+        sqlcon.Close()
         Return dbrows
     End Function
 
@@ -258,6 +260,9 @@ Public Class IPGeoLocation
             dbrows.Add(dbcol)
         End While
 
+        reader.Close()
+        command.Dispose()
+        sqlcon.Close()
         Return dbrows
     End Function
 
@@ -415,6 +420,7 @@ Public Class IPGeoLocation
             Me.Cities_ALL_COUNT = idx
         Next book
 
+        myFileStream.Close()
         myFileStream = Nothing
         bookList = Nothing
 
