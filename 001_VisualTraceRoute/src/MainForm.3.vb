@@ -415,6 +415,8 @@ Partial Public Class MainForm
                 prevdia.ShowDialog()
 
             End If
+            optionsdia.Dispose()
+            prevdia.Dispose()
         Catch ex As Exception
             Errors.WriteToErrorLog(ex, False)
         End Try
