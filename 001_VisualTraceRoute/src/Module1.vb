@@ -20,6 +20,8 @@ Module Module1
     End Function
     Function acos(ByVal rad)
         Dim ret
+        If rad > 1 Then rad = 1
+        If rad < -1 Then rad = -1
         If Math.Abs(rad) <> 1 Then
             ret = pi / 2 - Math.Atan(rad / Math.Sqrt(1 - rad * rad))
         ElseIf rad = -1 Then
