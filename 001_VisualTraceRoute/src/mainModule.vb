@@ -33,7 +33,7 @@ Module mainModule
                     '''' THIS IS JUST ONE OF MANY OF THE WAYS TO DO IT.
                     Case "RubberBlack.isl"
                         MainForm.BackColor = Color.Black
-                    Case "NR4Blue.isl"
+                    Case "NR4Blue(default).isl"
                         MainForm.BackColor = Color.CornflowerBlue
                     Case "RedPlanet.isl"
                         MainForm.BackColor = Color.DarkRed
@@ -112,9 +112,8 @@ Module mainModule
                 System.IO.Directory.CreateDirectory(TheInitializer & "\Traceroute\googlemap")
                 System.IO.Directory.CreateDirectory(TheInitializer & "\Traceroute\microsoftvisualearth")
 
-                ' The marker is written before any copying, so if a later copy throws, the marker
-                ' already exists and setup is not repeated on the next run.
-                System.IO.File.Create(TheInitializer & "\" & CheckFile.ToString & ".txt")
+                ' The marker is written after all copying, so if a copy throws, the marker
+                ' is not created and setup is repeated on the next run.
                 '''''' COPY FILES HERE.
                 System.IO.File.Copy(InstallLoc & "\GlobalSettings\Apsstyle.xml", TheInitializer & "\GlobalSettings\Apsstyle.xml", True)
                 System.IO.File.Copy(InstallLoc & "\GlobalSettings\Settings.xml", TheInitializer & "\GlobalSettings\Settings.xml", True)
@@ -148,6 +147,7 @@ Module mainModule
                 System.IO.File.Copy(InstallLoc & "\Traceroute\microsoftvisualearth\MVE_FORMLOAD.html", TheInitializer & "\Traceroute\microsoftvisualearth\MVE_FORMLOAD.html", True)
                 System.IO.File.Copy(InstallLoc & "\Traceroute\microsoftvisualearth\MVE_Start.html", TheInitializer & "\Traceroute\microsoftvisualearth\MVE_Start.html", True)
                 System.IO.File.Copy(InstallLoc & "\Traceroute\microsoftvisualearth\MVEMapBase.txt", TheInitializer & "\Traceroute\microsoftvisualearth\MVEMapBase.txt", True)
+                System.IO.File.Create(TheInitializer & "\" & CheckFile.ToString & ".txt").Close()
 
             End If
         Catch ex As Exception
@@ -188,18 +188,21 @@ Module mainModule
             End Using
 
             Dim conn As New System.Data.SQLite.SQLiteConnection()
-            conn.ConnectionString = ConnectionString
-            conn.Open()
+            Dim sqlcmd As System.Data.SQLite.SQLiteCommand = Nothing
+            Try
+                conn.ConnectionString = ConnectionString
+                conn.Open()
 
-            Dim sqlcmd As System.Data.SQLite.SQLiteCommand
-            sqlcmd = conn.CreateCommand()
-            'Use previously read sql text for creating the sqlite database
-            sqlcmd.CommandText = Sql
-            ' The whole script runs as one command text; opening the connection creates the
-            ' database file if it does not exist.
-            result = sqlcmd.ExecuteNonQuery()
-            sqlcmd.Dispose()
-            conn.Close()
+                sqlcmd = conn.CreateCommand()
+                'Use previously read sql text for creating the sqlite database
+                sqlcmd.CommandText = Sql
+                ' The whole script runs as one command text; opening the connection creates the
+                ' database file if it does not exist.
+                result = sqlcmd.ExecuteNonQuery()
+            Finally
+                If sqlcmd IsNot Nothing Then sqlcmd.Dispose()
+                conn.Close()
+            End Try
 
         Catch ex As Exception
             ' Errors are only logged, so callers continue as if the database had been created.
@@ -228,7 +231,7 @@ Module mainModule
         ' alone.
         Const regexIPv6_2 As String = "\A((?:[0-9A-Fa-f]{1,4}(?::[0-9A-Fa-f]{1,4})*)?)::((?:[0-9A-Fa-f]{1,4}(?::[0-9A-Fa-f]{1,4})*)?)\z"
         Const regexIPv6_3 As String = "\A((?:[0-9A-Fa-f]{1,4}:){6,6})(25[0-5]|2[0-4]\d|[0-1]?\d?\d)(\.(25[0-5]|2[0-4]\d|[0-1]?\d?\d)){3}\z"
-        Const regexIPv6_4 As String = "\A((?:[0-9A-Fa-f]{1,4}(?::[0-9A-Fa-f]{1,4})*)?) ::((?:[0-9A-Fa-f]{1,4}:)*)(25[0-5]|2[0-4]\d|[0-1]?\d?\d)(\.(25[0-5]|2[0-4]\d|[0-1]?\d?\d)){3}\z"
+        Const regexIPv6_4 As String = "\A((?:[0-9A-Fa-f]{1,4}(?::[0-9A-Fa-f]{1,4})*)?)::((?:[0-9A-Fa-f]{1,4}:)*)(25[0-5]|2[0-4]\d|[0-1]?\d?\d)(\.(25[0-5]|2[0-4]\d|[0-1]?\d?\d)){3}\z"
 
         Try
             ' Strip % and everything after if it exists
@@ -301,7 +304,7 @@ Module mainModule
     End Sub
     Public Sub CheckVersion(ByVal CurVersion As String)
         Dim myWebRequest As System.Net.WebRequest
-        Dim myWebResponse As System.Net.WebResponse
+        Dim myWebResponse As System.Net.WebResponse = Nothing
         Dim myStream As System.IO.Stream
         Dim ReadBuffer() As [Byte]
         Dim sb As System.Text.StringBuilder
@@ -326,6 +329,8 @@ Module mainModule
                 sb.Append(Text.Encoding.ASCII.GetString(ReadBuffer, 0, count))
                 count = myStream.Read(ReadBuffer, 0, 128)
             End While
+            myStream.Close()
+            myWebResponse.Close()
             Current = Split(CurVersion, ".")
             NewVersion = Split(sb.ToString, ".")
             Success = True
@@ -334,6 +339,9 @@ Module mainModule
             For i As Integer = 0 To 3
                 If CInt(Trim(Current(i).ToString)) < CInt(Trim(NewVersion(i).ToString)) Then
                     Success = False
+                    Exit For
+                ElseIf CInt(Trim(Current(i).ToString)) > CInt(Trim(NewVersion(i).ToString)) Then
+                    Exit For
                 End If
             Next
             If Success = False Then
@@ -342,6 +350,8 @@ Module mainModule
                 End If
             End If
         Catch ex As Exception
+        Finally
+            If myWebResponse IsNot Nothing Then myWebResponse.Close()
         End Try
     End Sub
 End Module
