@@ -59,7 +59,7 @@ Public Class Mainform
                 If Version = "" Or Version = Nothing Then
                     Version = "Standard"
                     versionnum = "?.?"
-                    If MessageBox.Show("This Applet must be loaded from the StartMenu or a shortcut created by the Installer. Due to this error the application launcher has reverted to Standard Edition. If this error persists please contact garlaVo. Press Yes to submit a bug report now, or No to continue without submitting a bug report.", "Invalid Parameter Error!", MessageBoxButtons.YesNo, MessageBoxIcon.Error) = Windows.Forms.DialogResult.OK Then
+                    If MessageBox.Show("This Applet must be loaded from the StartMenu or a shortcut created by the Installer. Due to this error the application launcher has reverted to Standard Edition. If this error persists please contact garlaVo. Press Yes to submit a bug report now, or No to continue without submitting a bug report.", "Invalid Parameter Error!", MessageBoxButtons.YesNo, MessageBoxIcon.Error) = Windows.Forms.DialogResult.Yes Then
                         Process.Start("www.garlavo.example/fb/fb.asp?P=ApplicationLauncherLight&V=NoParameter")
 
                     End If
