@@ -15,6 +15,7 @@ Public Class Add_Cred
     ''' unchanged entry is not reported as a duplicate of itself.
     ''' </summary>
     Dim currentcom As String
+    Dim addrecordfailed As Boolean
     Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged
         Try
             If RadioButton1.Checked = False Then
@@ -85,7 +86,7 @@ Public Class Add_Cred
             If cmbAuth.SelectedIndex = -1 Then cmbAuth.SelectedIndex = 0
             If cmbEncrypt.SelectedIndex = -1 Then cmbEncrypt.SelectedIndex = 0
             If cmbAuth.SelectedIndex = 0 Then
-                cmbEncrypt.Enabled = False
+                txtAuthPass.Enabled = False
             End If
             If cmbEncrypt.SelectedIndex = 0 Then
                 txtEncryptPass.Enabled = False
@@ -114,21 +115,21 @@ Public Class Add_Cred
     End Sub
     ''' <summary>
     ''' DataToSend is spliced in as the whole VALUES list. Its order must match the credentials
-    ''' table's column order. Any failure is logged and swallowed, so btnOK_Click still closes the
-    ''' dialog with OK.
+    ''' table's column order. Any failure is logged and sets addrecordfailed, so btnOK_Click keeps
+    ''' the dialog open.
     ''' </summary>
     Sub addrecord(ByVal DataToSend As String)
         Dim result As Object
         Dim FirstPredata As String
         Dim PostData As String
         Dim Table As String
+        Dim objConn As SQLiteConnection = Nothing
+        Dim command As SQLiteCommand = Nothing
         Try
             LoggingForm.LogData("SNMP Credential Form : Adding Record")
-            Dim objConn As SQLiteConnection
             objConn = New SQLiteConnection()
             objConn.ConnectionString = My.Settings.ConnectionString
             objConn.Open()
-            Dim command As SQLiteCommand
             command = objConn.CreateCommand
             Table = "credentials"
             FirstPredata = """"
@@ -142,6 +143,14 @@ Public Class Add_Cred
         Catch ex As Exception
             LoggingForm.LogData("SNMP Credential Form : Error adding record  error = " & ex.Message)
             Errors.WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
+            addrecordfailed = True
+        Finally
+            If command IsNot Nothing Then
+                command.Dispose()
+            End If
+            If objConn IsNot Nothing Then
+                objConn.Dispose()
+            End If
         End Try
     End Sub
     ''' <summary>
@@ -156,6 +165,7 @@ Public Class Add_Cred
     End Function
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Try
+            addrecordfailed = False
             If editmodebool = False Then
                 Dim InsertData As String
                 InsertData = ""
@@ -237,6 +247,10 @@ Public Class Add_Cred
                        
 
                     End If
+                    If verifyuniqe(txtScriptedTelnetIdent.Text) = False Then
+                        MessageBox.Show("Please enter a unique Telnet Login indetifier. """ & txtScriptedTelnetIdent.Text.ToString & """ is alread in use.", "Telnet Login Indentifier already in use", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
+                    End If
                     If txt_scripted_telnet_password.Text = "" Then
                         MessageBox.Show("Please enter a valid telnet password (and username if configured).", "Telnet Configuration", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Exit Sub
@@ -295,11 +309,33 @@ Public Class Add_Cred
                     End If
                 End If
 
+                If scripted_telnet_RadioButton3.Checked = True Then
+                    If txtScriptedTelnetIdent.Text = "" Then
+                        MessageBox.Show("Please enter a unique Telnet Login indetifier.", "Telnet Login Indentifier Required", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
+                    End If
+                    If txt_scripted_telnet_password.Text = "" Then
+                        MessageBox.Show("Please enter a valid telnet password (and username if configured).", "Telnet Configuration", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
+                    End If
+                    If lsbxIpAddresses.Items.Count = 0 Then
+                        MessageBox.Show("Please add atleast one IP Address to the Associated IP Addresses List and try again", "No Associated IP Addresses", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
+                    End If
+                    If zzzverifyuniqe(txtScriptedTelnetIdent.Text) = False Then
+                        MessageBox.Show("Please enter a unique Telnet Login indetifier. """ & txtScriptedTelnetIdent.Text.ToString & """ is alread in use.", "Telnet Login Indentifier already in use", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
+                    End If
+                End If
+
 
             End If
 
 
             ' Reached only when no check above exited early.
+            If addrecordfailed Then
+                Exit Sub
+            End If
             Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
         Catch ex As Exception
