@@ -37,6 +37,7 @@ Module Errors
             sr.Close()
             fs.Close()
             fs2 = New FileStream(UserAppData.SettingsPath & "\LogFiles\Errors\" & MainForm.Text & "\errlog.txt", FileMode.Append, FileAccess.Write)
+            Try
             sr2 = New StreamWriter(fs2)
             ' Each entry is four labelled lines and a separator line, each ending in CRLF.
             sr2.Write("Title: " & title & vbCrLf)
@@ -45,7 +46,9 @@ Module Errors
             sr2.Write("Date/Time: " & Date.Now.ToString & vbCrLf)
             sr2.Write("================================================" & vbCrLf)
             sr2.Close()
+            Finally
             fs2.Close()
+            End Try
             If NotifyUser Then
                 res = MessageBox.Show("An error occurred. Would you like to open your web browser to report this error anonymously" & vbCrLf & "Error: " & vbCrLf & msg, "garlaVo N.E.T. Error", MessageBoxButtons.YesNo, MessageBoxIcon.Error)
                 If res = vbYes Then
