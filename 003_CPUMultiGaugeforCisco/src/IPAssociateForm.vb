@@ -63,10 +63,10 @@ Public Class IPAssociateForm
         'Check if it already exists with another Credential Set.
         Dim anArray As String()
         For i As Integer = 0 To SNMPCredForm.UltraGrid22.Rows.Count - 1
-            ' Entries are matched whole and case-sensitively, so a stored list like "a, b" holds "
-            ' b", which will not match "b".
+            ' Entries are trimmed and matched case-insensitively, so a stored list like "a, b" still
+            ' matches "b".
             anArray = Split(SNMPCredForm.UltraGrid22.Rows.Item(i).Cells.Item("AssociatedIPAdress").Value.ToString, ",")
-            Dim pos As Integer = Array.IndexOf(anArray, txtIPaddress.Text)
+            Dim pos As Integer = Array.FindIndex(anArray, Function(s As String) String.Equals(s.Trim(), txtIPaddress.Text, StringComparison.OrdinalIgnoreCase))
             If pos <> -1 Then
                 MessageBox.Show("It appears that " & txtIPaddress.Text & " is in " & Chr(34) & SNMPCredForm.UltraGrid22.Rows.Item(i).Cells.Item("Credential").Value.ToString & Chr(34) & " Credential Set. Please remove " & txtIPaddress.Text & " from " & Chr(34) & SNMPCredForm.UltraGrid22.Rows.Item(i).Cells.Item("Credential").Value.ToString & Chr(34) & " and try again", "IP Address already associated", MessageBoxButtons.OK)
                 Exit Sub
