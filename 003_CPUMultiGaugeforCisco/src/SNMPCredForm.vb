@@ -176,7 +176,7 @@ Public Class SNMPCredForm
     End Sub
     ''' <summary>
     ''' Each column is written by its own UPDATE on its own connection, with no transaction around
-    ''' them. An exception partway leaves the earlier columns already changed.
+    ''' them. A failed UPDATE is logged and the rest still run, so some columns may be changed and others not.
     ''' </summary>
     Sub updateCredentialSet(ByVal tmp As Add_Cred, ByVal t As Integer)
         Dim tmpipaddress As String = ""
@@ -228,7 +228,7 @@ Public Class SNMPCredForm
         End If
         Call RefreshDeflt()
         ' With no sets left, a blank label makes Save & Close store an empty default.
-        lblSNMP.Text = ""
+        If UltraGrid22.Rows.Count = 0 Then lblSNMP.Text = ""
     End Sub
 
     Private Sub btnRemove_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRemove.Click
@@ -246,71 +246,86 @@ Public Class SNMPCredForm
     End Sub
 
     Sub editrecord(ByVal CellToChange As String, ByVal CellValue As String, ByVal key As String)
-        Dim cmd As SQLiteCommand
+        Dim cmd As SQLiteCommand = Nothing
         Dim myConnection As New SQLiteConnection
-
-        myConnection.ConnectionString = My.Settings.ConnectionString ' connect to the database
-        myConnection.Open() 'open the connection to the database
-        cmd = myConnection.CreateCommand 'Create a command to go through the database
-        Dim tablename As String = "credentials"
-        Dim TextString As String = ""
-        TextString = """"
-        Dim countt As Object
-        ' update the database where the key is a specific value
-        Dim strSQL As String = "UPDATE " & tablename & " SET " & TextString & CellToChange & TextString & " = @CellValue WHERE Key = @Key"
-        cmd.CommandText = strSQL 'create command with sql in it
-        cmd.Parameters.AddWithValue("@CellValue", CellValue)
-        cmd.Parameters.AddWithValue("@Key", key)
-        countt = cmd.ExecuteNonQuery() 'Execute command
-        cmd.Dispose() 'dispose of the sqlitecommand
-        myConnection.Close() 'close connection to database
+        Try
+            myConnection.ConnectionString = My.Settings.ConnectionString ' connect to the database
+            myConnection.Open() 'open the connection to the database
+            cmd = myConnection.CreateCommand 'Create a command to go through the database
+            Dim tablename As String = "credentials"
+            Dim TextString As String = ""
+            TextString = """"
+            Dim countt As Object
+            ' update the database where the key is a specific value
+            Dim strSQL As String = "UPDATE " & tablename & " SET " & TextString & CellToChange & TextString & " = @CellValue WHERE Key = @Key"
+            cmd.CommandText = strSQL 'create command with sql in it
+            cmd.Parameters.AddWithValue("@CellValue", CellValue)
+            cmd.Parameters.AddWithValue("@Key", key)
+            countt = cmd.ExecuteNonQuery() 'Execute command
+            cmd.Dispose() 'dispose of the sqlitecommand
+            myConnection.Close() 'close connection to database
+        Catch ex As Exception
+            Errors.WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True) 'write the error to the error log
+        Finally
+            If cmd IsNot Nothing Then cmd.Dispose()
+            myConnection.Dispose()
+        End Try
 
     End Sub
     Sub Delete_A_Row(ByVal Column_Value As String, Optional ByVal Column_Name As String = "Key", Optional ByVal tablename As String = "credentials")
-        Dim cmd As SQLiteCommand
+        Dim cmd As SQLiteCommand = Nothing
 
         Dim myConnection As New SQLiteConnection
+        Try
+            myConnection.ConnectionString = My.Settings.ConnectionString ' connect to the database
+            myConnection.Open() 'open database connection
+            cmd = myConnection.CreateCommand 'create a new command
 
-        myConnection.ConnectionString = My.Settings.ConnectionString ' connect to the database
-        myConnection.Open() 'open database connection
-        cmd = myConnection.CreateCommand 'create a new command
+            'delete from table   where column name = column value
 
-        'delete from table   where column name = column value
-
-        Dim strSQL As String = "DELETE FROM " & tablename & " where " & Column_Name & "=@value"
-        cmd.CommandText = strSQL 'add sql to command
-        Dim numericValue As Long
-        ' Keys that parse as integers are bound as Long, and all others as text.
-        If Long.TryParse(Column_Value, numericValue) Then
-            cmd.Parameters.AddWithValue("@value", numericValue)
-        Else
-            cmd.Parameters.AddWithValue("@value", Column_Value)
-        End If
-        cmd.ExecuteNonQuery() 'execute command
-        cmd.Dispose() 'dispose of command
-        myConnection.Close() 'close database connection
+            Dim strSQL As String = "DELETE FROM " & tablename & " where " & Column_Name & "=@value"
+            cmd.CommandText = strSQL 'add sql to command
+            Dim numericValue As Long
+            ' Keys that parse as integers are bound as Long, and all others as text.
+            If Long.TryParse(Column_Value, numericValue) Then
+                cmd.Parameters.AddWithValue("@value", numericValue)
+            Else
+                cmd.Parameters.AddWithValue("@value", Column_Value)
+            End If
+            cmd.ExecuteNonQuery() 'execute command
+            cmd.Dispose() 'dispose of command
+            myConnection.Close() 'close database connection
+        Finally
+            If cmd IsNot Nothing Then cmd.Dispose()
+            myConnection.Dispose()
+        End Try
     End Sub
 
     Sub addrecord(ByVal tablename As String, ByVal DataToSend As String)
-        Dim cmd As SQLiteCommand
+        Dim cmd As SQLiteCommand = Nothing
         Dim myConnection As New SQLiteConnection
         Dim value As Object
-        myConnection.ConnectionString = My.Settings.ConnectionString ' connect to the database
-        myConnection.Open() 'open database 
-        cmd = myConnection.CreateCommand ' create command
-        Dim TextString As String = """"
-        ' DataToSend is used verbatim as the VALUES list, so it must be complete SQL literals in
-        ' the table's column order.
-        Dim strSQL As String = "Insert into " & tablename & " values (" & DataToSend & ")"
-        cmd.CommandText = strSQL 'add sql to it 
-        value = cmd.ExecuteNonQuery() ' execute command
-        cmd.Dispose() ' dispose command
-        myConnection.Close() 'close database connection
+        Try
+            myConnection.ConnectionString = My.Settings.ConnectionString ' connect to the database
+            myConnection.Open() 'open database 
+            cmd = myConnection.CreateCommand ' create command
+            Dim TextString As String = """"
+            ' DataToSend is used verbatim as the VALUES list, so it must be complete SQL literals in
+            ' the table's column order.
+            Dim strSQL As String = "Insert into " & tablename & " values (" & DataToSend & ")"
+            cmd.CommandText = strSQL 'add sql to it 
+            value = cmd.ExecuteNonQuery() ' execute command
+            cmd.Dispose() ' dispose command
+            myConnection.Close() 'close database connection
+        Finally
+            If cmd IsNot Nothing Then cmd.Dispose()
+            myConnection.Dispose()
+        End Try
     End Sub
 
     Sub addrecord(ByVal DataToSend As String)
-        Dim cmd As SQLiteCommand
-        Dim myConnection As SQLiteConnection
+        Dim cmd As SQLiteCommand = Nothing
+        Dim myConnection As SQLiteConnection = Nothing
         Dim value As Object
         Try
             myConnection = New SQLiteConnection
@@ -327,6 +342,9 @@ Public Class SNMPCredForm
         Catch ex As Exception
             ' The error is logged and not rethrown, so the caller cannot tell the insert failed.
             Errors.WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True) 'write the error to the error log
+        Finally
+            If cmd IsNot Nothing Then cmd.Dispose()
+            If myConnection IsNot Nothing Then myConnection.Dispose()
         End Try
     End Sub
 
