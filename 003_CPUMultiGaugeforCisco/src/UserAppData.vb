@@ -10,7 +10,7 @@ Public Class UserAppData
         ' /// is then
         '/// uses that to read and write to settings files located in the same directory
 
-        AppPath = System.Environment.CurrentDirectory '// put the current directory path in a string
+        AppPath = System.AppDomain.CurrentDomain.BaseDirectory.TrimEnd(System.IO.Path.DirectorySeparatorChar) '// put the application directory path in a string
 
         '/// Added fix here to switch the SettingsPath from the platform running toolkit (32bit vs64bit) to a
         ' platform free path that stores in a same location
