@@ -56,7 +56,7 @@ Module mainModule
                     Select Case stylenameload
                         Case "RubberBlack.isl"
                             .BackColor = Color.Black
-                        Case "NR4Blue.isl"
+                        Case "NR4Blue.isl", "NR4Blue(default).isl"
                             .BackColor = Color.CornflowerBlue
                         Case "RedPlanet.isl"
                             .BackColor = Color.DarkRed
@@ -137,7 +137,7 @@ Module mainModule
                 System.IO.Directory.CreateDirectory(SPath & "\Traceroute\googlemap")
                 System.IO.Directory.CreateDirectory(SPath & "\Traceroute\microsoftvisualearth")
                 '- Create a txt file so we don't run this routine again.
-                System.IO.File.Create(SPath & "\" & AppDataMark.ToString & ".txt")
+                System.IO.File.Create(SPath & "\" & AppDataMark.ToString & ".txt").Close()
                 '-- Copy default GlobalSettings Folder To SettingsPath.
                 '- Copy Apsstyle.xml
                 System.IO.File.Copy(STAPath & "\GlobalSettings\Apsstyle.xml", SPath & "\GlobalSettings\Apsstyle.xml", True)
@@ -206,7 +206,7 @@ Module mainModule
             Using TextReader As System.IO.StreamReader = New System.IO.StreamReader("garlavo_bck.sql")
                 SchemaSQL = (TextReader.ReadToEnd())
             End Using
-            Dim SQLiteConnection As System.Data.SQLite.SQLiteConnection = New System.Data.SQLite.SQLiteConnection()
+            Using SQLiteConnection As System.Data.SQLite.SQLiteConnection = New System.Data.SQLite.SQLiteConnection()
             SQLiteConnection.ConnectionString = ConnectionString
             SQLiteConnection.Open()
             Dim SQLiteCommand As System.Data.SQLite.SQLiteCommand = SQLiteConnection.CreateCommand()
@@ -215,6 +215,7 @@ Module mainModule
             Dim rowsUpdated As Integer = SQLiteCommand.ExecuteNonQuery()
             SQLiteCommand.Dispose()
             SQLiteConnection.Close()
+            End Using
         Catch ex As Exception
             Errors.WriteToErrorLog(ex, False)
         End Try
@@ -322,6 +323,8 @@ Module mainModule
                 builder.Append(Encoding.ASCII.GetString(buffer, 0, byteCount))
                 byteCount = bin.Read(buffer, 0, buffSize)
             End While
+            bin.Close()
+            respS.Close()
 
             ' Both strings need at least four dot-separated numeric parts. Trim lets a trailing
             ' newline in the server text through. Fewer parts or non-numeric text throw, and the
@@ -330,10 +333,13 @@ Module mainModule
             Dim NewArray As Array = Split(builder.ToString, ".")
             Dim IsTrue As Boolean = True
             For i As Integer = 0 To 3
-                ' IsTrue becomes False as soon as any one part is lower locally than on the
-                ' server.
+                ' IsTrue becomes False when the first part that differs is lower locally than on
+                ' the server.
                 If CInt(Trim(CurArray(i).ToString)) < CInt(Trim(NewArray(i).ToString)) Then
                     IsTrue = False
+                    Exit For
+                ElseIf CInt(Trim(CurArray(i).ToString)) > CInt(Trim(NewArray(i).ToString)) Then
+                    Exit For
                 End If
             Next
             If IsTrue = False Then
