@@ -89,6 +89,7 @@ Public Class MainForm
                     End If
                     Application.DoEvents()
             End Select
+            If txtHostname.Text = "" Then Exit Sub
 
             btnAdressLkup.Text = "Stop"
 
@@ -373,7 +374,7 @@ Public Class MainForm
             If lowercase.Contains("www.") Then
                 Dim hostArray() As String
                 hostArray = Split(lowercase, ".")
-                Host = hostArray(1) + "." + hostArray(2)
+                Host = String.Join(".", hostArray, 1, hostArray.Length - 1)
 
             Else
                 Host = lowercase
@@ -383,11 +384,11 @@ Public Class MainForm
                 HostCheckout = Host
                 Exit Sub
 
-            ElseIf Host.Contains(".co") Then
+            ElseIf Host.EndsWith(".co") Then
                 HostCheckout = Host + "m"
                 Exit Sub
 
-            ElseIf Host.Contains(".c") Then
+            ElseIf Host.EndsWith(".c") Then
                 HostCheckout = Host + "om"
                 Exit Sub
 
@@ -395,11 +396,11 @@ Public Class MainForm
                 HostCheckout = Host
                 Exit Sub
 
-            ElseIf Host.Contains(".ne") Then
+            ElseIf Host.EndsWith(".ne") Then
                 HostCheckout = Host + "t"
                 Exit Sub
 
-            ElseIf Host.Contains(".n") Then
+            ElseIf Host.EndsWith(".n") Then
                 HostCheckout = Host + "et"
                 Exit Sub
 
@@ -407,11 +408,11 @@ Public Class MainForm
                 HostCheckout = Host
                 Exit Sub
 
-            ElseIf Host.Contains(".ed") Then
+            ElseIf Host.EndsWith(".ed") Then
                 HostCheckout = Host + "u"
                 Exit Sub
 
-            ElseIf Host.Contains(".e") Then
+            ElseIf Host.EndsWith(".e") Then
                 HostCheckout = Host + "du"
                 Exit Sub
 
@@ -419,11 +420,11 @@ Public Class MainForm
                 HostCheckout = Host
                 Exit Sub
 
-            ElseIf Host.Contains(".or") Then
+            ElseIf Host.EndsWith(".or") Then
                 HostCheckout = Host + "g"
                 Exit Sub
 
-            ElseIf Host.Contains(".o") Then
+            ElseIf Host.EndsWith(".o") Then
                 HostCheckout = Host + "rg"
                 Exit Sub
 
@@ -431,19 +432,19 @@ Public Class MainForm
                 HostCheckout = Host
                 Exit Sub
 
-            ElseIf Host.Contains(".co.u") Then
+            ElseIf Host.EndsWith(".co.u") Then
                 HostCheckout = Host + "k"
                 Exit Sub
 
-            ElseIf Host.Contains(".co.") Then
+            ElseIf Host.EndsWith(".co.") Then
                 HostCheckout = Host + "uk"
                 Exit Sub
 
-            ElseIf Host.Contains(".co") Then
+            ElseIf Host.EndsWith(".co") Then
                 HostCheckout = Host + ".uk"
                 Exit Sub
 
-            ElseIf Host.Contains(".c") Then
+            ElseIf Host.EndsWith(".c") Then
                 HostCheckout = Host + "o.uk"
                 Exit Sub
 
@@ -451,15 +452,15 @@ Public Class MainForm
                 HostCheckout = Host
                 Exit Sub
 
-            ElseIf Host.Contains(".inf") Then
+            ElseIf Host.EndsWith(".inf") Then
                 HostCheckout = Host + "o"
                 Exit Sub
 
-            ElseIf Host.Contains(".in") Then
+            ElseIf Host.EndsWith(".in") Then
                 HostCheckout = Host + "fo"
                 Exit Sub
 
-            ElseIf Host.Contains(".i") Then
+            ElseIf Host.EndsWith(".i") Then
                 HostCheckout = Host + "nfo"
                 Exit Sub
 
@@ -467,7 +468,7 @@ Public Class MainForm
                 HostCheckout = Host
                 Exit Sub
 
-            ElseIf Host.Contains(".u") Then
+            ElseIf Host.EndsWith(".u") Then
                 HostCheckout = Host + "s"
                 Exit Sub
 
@@ -475,11 +476,11 @@ Public Class MainForm
                 HostCheckout = Host
                 Exit Sub
 
-            ElseIf Host.Contains(".bi") Then
+            ElseIf Host.EndsWith(".bi") Then
                 HostCheckout = Host + "z"
                 Exit Sub
 
-            ElseIf Host.Contains(".b") Then
+            ElseIf Host.EndsWith(".b") Then
                 HostCheckout = Host + "iz"
                 Exit Sub
 
@@ -487,7 +488,7 @@ Public Class MainForm
                 HostCheckout = Host
                 Exit Sub
 
-            ElseIf Host.Contains(".u") Then
+            ElseIf Host.EndsWith(".u") Then
                 HostCheckout = Host + "k"
                 Exit Sub
 
@@ -495,7 +496,7 @@ Public Class MainForm
                 HostCheckout = Host
                 Exit Sub
 
-            ElseIf Host.Contains(".t") Then
+            ElseIf Host.EndsWith(".t") Then
                 HostCheckout = Host + "o"
                 Exit Sub
 
@@ -783,6 +784,7 @@ Public Class MainForm
                     HostCheckout = Host
                     Exit Sub
                 End If
+                HostCheckout = Host
             Else
                 ' No dot at all: "example" becomes "example.com".
                 Host = Host & ".com"
@@ -1025,7 +1027,7 @@ Public Class MainForm
             End If
 
             Dim fs As New FileStream(Application.UserAppDataPath & "\print\Current.txt", _
-                                      FileMode.OpenOrCreate, FileAccess.ReadWrite)
+                                      FileMode.Create, FileAccess.ReadWrite)
 
             Dim m_streamWriter As New StreamWriter(fs)
             PrtStr = ""
@@ -1057,6 +1059,10 @@ Public Class MainForm
             e.Graphics.DrawString(HText, font1, System.Drawing.Brushes.Black, 300, 0)
             e.Graphics.DrawString(MainText, font0, System.Drawing.Brushes.Black, 80, 80)
             e.Graphics.DrawString(FText, font0, System.Drawing.Brushes.Black, 0, 0)
+            font0.Dispose()
+            font1.Dispose()
+            Boarder.Dispose()
+            Header.Dispose()
 
         Catch ex As Exception
             Errors.WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
@@ -1112,7 +1118,7 @@ Public Class MainForm
 
                 IPv6 = Hex(ConvDecToHex)
                 v4One = Mid(IPv6, 1, 4)
-                v4Two = Mid(IPv6, 4, 4)
+                v4Two = Mid(IPv6, 5, 4)
                 IPv6Text = v4One & ":" & v4Two
             End If
         Catch ex As Exception
@@ -1355,6 +1361,7 @@ Public Class MainForm
     ''' </summary>
     Private Sub cmbDNSWhoisServer_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbDNSWhoisServer.ValueChanged
         btnDeletDNS.Visible = False
+        If cmbDNSWhoisServer.SelectedItem Is Nothing Then Exit Sub
         If cmbDNSWhoisServer.SelectedItem.ToString = "Add Whois Server..." Then
 
             Dim ServerAdd As String = InputBox("Please enter the address of the whois server." & vbCrLf & _
@@ -1457,7 +1464,8 @@ Public Class MainForm
     Private Sub btnCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopy.Click
         'copy to clipboard
         Clipboard.Clear()
-        ' Clipboard.SetText rejects an empty string, so this throws when there are no results.
+        ' Clipboard.SetText rejects an empty string, so nothing is copied when there are no results.
+        If txtdisplayinfo.Text = "" Then Exit Sub
         Clipboard.SetText(txtdisplayinfo.Text)
         MessageBox.Show("Query results successfully copied to clipboard.", "Query Results Copied", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
