@@ -7,6 +7,7 @@ Imports nsoftware.IPWorks
 
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
+    Private lastWakeFailed As Boolean
 
     Private Sub setcontroltext(ByVal control As Windows.Forms.Control, ByVal value As String)
         ' Invoke blocks the calling thread until the UI thread has set the text.
@@ -44,7 +45,7 @@ Partial Public Class MainForm
             For i As Int32 = 0 To 15
                 MacAddress.CopyTo(udpMagicPacket, 6 + (i * MacAddress.Length))
             Next
-            Dim udp As New Udpport
+            Using udp As New Udpport
             ' Callers pass broad here, not the host's own IP. Port 9 is the discard port, commonly
             ' used for Wake-on-LAN.
             udp.RemoteHost = Subnet
@@ -52,11 +53,14 @@ Partial Public Class MainForm
 
             udp.Active = True
             udp.Send(udpMagicPacket)
+            udp.Active = False
+            End Using
             ' Writes to the TextBox directly, so WakeUp must run on the UI thread.
             txtStatusBox.AppendText("Wake packet successfully sent for: " & IPAddress & " - " & HostName & vbCrLf)
         Catch ex As Exception
-            ' Failures are only logged, so a failed send leaves no status line and the caller
-            ' still shows its success message.
+            ' Failures are logged and flagged, so a failed send leaves no status line and the
+            ' caller skips its success message.
+            lastWakeFailed = True
             Errors.WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
         End Try
         
@@ -121,7 +125,7 @@ Partial Public Class MainForm
                     Else
                         wakee(selrow)
                         ' One message box appears per woken row.
-                        MessageBox.Show("A WakeOnLAN packet has been sent to desired device. The device should wake up if WakeOnLAN is enabled on that device", "WakeOnLAN Packet Sent Succesfully", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        If Not lastWakeFailed Then MessageBox.Show("A WakeOnLAN packet has been sent to desired device. The device should wake up if WakeOnLAN is enabled on that device", "WakeOnLAN Packet Sent Succesfully", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
 
                 End If
@@ -136,8 +140,9 @@ Partial Public Class MainForm
 
     Public Sub wakee(ByVal Selectedrow As Integer)
         Try
-            ' The bar restarts at zero on every call and gains 2 * percent_average per row, so it
-            ' shows only the current row's share: 100 with one checked row, 32 with three.
+            ' The bar is set below to the share of checked rows already woken and ends at the
+            ' share including this row, so it reaches 100 after the last checked row.
+            lastWakeFailed = True
             wake_prog.Value = 0
             Dim row As Integer
             Dim Mac_Oct_1, Mac_Oct_2, Mac_Oct_3, Mac_Oct_4, Mac_Oct_5, Mac_Oct_6 As Byte
@@ -158,10 +163,12 @@ Partial Public Class MainForm
             Dim val_num As Integer
             Dim percent_val As Integer
             Dim percent_average As Integer
+            Dim done_rows As Integer
 
             For row = UltraGrid1.Rows.Count - 1 To 0 Step -1
                 If checkselec(row) Then
                     total_rows += 1
+                    If row > Selectedrow Then done_rows += 1
                 End If
             Next
 
@@ -171,6 +178,7 @@ Partial Public Class MainForm
             ' Catch logs it and no packet is sent.
             percent_val = 100 / Val(total_rows)
             percent_average = Val(percent_val) / 2
+            wake_prog.Value = done_rows * 100 \ total_rows
 
 
             row = Selectedrow
@@ -220,12 +228,13 @@ Partial Public Class MainForm
             ' The packet goes to whatever broad holds when WakeUp runs. ip_add and dns_name only
             ' label the status line.
             Broadcast(bip, magicP)
+            lastWakeFailed = False
             WakeUp(M_Mac_Adress, broad, ip_add, dns_name)
             wake_prog.Value += (percent_average - 1)
             ' Blocks the UI thread for 200 ms before the ping, once for each woken row.
             Thread.Sleep(200)
             PingHost()
-            wake_prog.Value += 1
+            wake_prog.Value = (done_rows + 1) * 100 \ total_rows
 
 
         Catch ex As Exception
@@ -312,6 +321,7 @@ Partial Public Class MainForm
             hasmac = False
             hasip = False
             hassn = False
+            lastWakeFailed = False
             For i As Integer = UltraGrid1.Rows.Count - 1 To 0 Step -1
                 UltraGrid1.ActiveCell = UltraGrid1.Rows(i).Cells(col_mac)
                 allmac = UltraGrid1.ActiveCell.Text.ToString
@@ -373,8 +383,8 @@ Partial Public Class MainForm
             If Statusbx = True Then
                 txtStatusBox.AppendText(buff2)
             End If
-            ' Shown after every run, even if no row was woken or every send failed.
-            MessageBox.Show("All WakeOnLAN packet have been sent. The device's should wake up if WakeOnLAN is enabled on the device", "WakeOnLAN Packet's Sent Succesfully", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            ' Shown after every run in which no send failed, even if no row was woken.
+            If Not lastWakeFailed Then MessageBox.Show("All WakeOnLAN packet have been sent. The device's should wake up if WakeOnLAN is enabled on the device", "WakeOnLAN Packet's Sent Succesfully", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
             Errors.WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
         End Try
@@ -395,7 +405,7 @@ Partial Public Class MainForm
                 host = UltraGrid1.ActiveCell.Text.ToString
                 ' Ping runs synchronously on the UI thread. An exception from any ping ends the
                 ' scan early, leaving buff2 with the hosts found so far.
-                Dim result As Boolean = My.Computer.Network.Ping(host)
+                Dim result As Boolean = host.Length > 0 AndAlso My.Computer.Network.Ping(host)
                 If result = True Then
                     UltraGrid1.ActiveCell = UltraGrid1.Rows(y).Cells(row_col_dns)
                     winname = UltraGrid1.ActiveCell.Text.ToString
