@@ -93,7 +93,7 @@ Partial Public Class MainForm
         Try
 
             Dim cmd As SQLiteCommand
-            Dim con = New SQLiteConnection
+            Using con As New SQLiteConnection
             con.ConnectionString = My.Settings.ConnectionString
             con.Open()
 
@@ -116,6 +116,7 @@ Partial Public Class MainForm
             Result = cmd.ExecuteNonQuery
             cmd.Dispose()
             con.Close()
+            End Using
         Catch ex As Exception
             Errors.WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
         End Try
@@ -171,7 +172,7 @@ Partial Public Class MainForm
             Dim i As Integer
             ' This also needs an active row. Only a successful reply is reported; a failed ping
             ' writes nothing to the status box.
-            i = CInt(Me.UltraGrid1.ActiveRow.ListIndex.ToString)
+            i = Me.UltraGrid1.ActiveRow.Index
             UltraGrid1.ActiveCell = Me.UltraGrid1.Rows(i).Cells(1)
             Dim host As String
 
@@ -375,10 +376,10 @@ Partial Public Class MainForm
 
             ' The whole text is built before the dialog opens; cancelling writes nothing.
             If SaveFileDialog2.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                Dim WriteFileApp As StreamWriter
-                WriteFileApp = New StreamWriter(SaveFileDialog2.FileName)
+                Using WriteFileApp As New StreamWriter(SaveFileDialog2.FileName)
                 WriteFileApp.Write(myStr)
                 WriteFileApp.Close()
+                End Using
             End If
         Catch ex As Exception
             Errors.WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
@@ -413,10 +414,10 @@ Partial Public Class MainForm
             SaveFileDialog1.RestoreDirectory = True
 
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                Dim WriteFileApp As StreamWriter
-                WriteFileApp = New StreamWriter(SaveFileDialog1.FileName)
+                Using WriteFileApp As New StreamWriter(SaveFileDialog1.FileName)
                 WriteFileApp.Write(myStr)
                 WriteFileApp.Close()
+                End Using
             End If
         Catch ex As Exception
             Errors.WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
@@ -444,7 +445,7 @@ Partial Public Class MainForm
         Try
 
 
-            Dim printprev As New Windows.Forms.PrintPreviewDialog
+            Using printprev As New Windows.Forms.PrintPreviewDialog
 
             UltraGridPrintDocument1.Grid = UltraGrid1
 
@@ -454,6 +455,7 @@ Partial Public Class MainForm
             printprev.Document = UltraGridPrintDocument1
 
             printprev.ShowDialog()
+            End Using
         Catch ex As Exception
             Errors.WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
         End Try
@@ -548,11 +550,12 @@ Partial Public Class MainForm
     Public Sub Delete_A_Row(ByVal tablename As String, ByVal Column_Name As String, ByVal Column_Value As String)
 
         Dim cmd As SQLiteCommand
-        Dim con = New SQLiteConnection
+        Using con As New SQLiteConnection
         con.ConnectionString = My.Settings.ConnectionString
         con.Open()
 
         cmd = con.CreateCommand
+        Using cmd
         Dim Stmt As String
         ' Only the value is a parameter. The table and column names are joined into the text, so
         ' they must be plain identifiers. Exceptions here are not caught in this method and reach
@@ -563,6 +566,8 @@ Partial Public Class MainForm
         cmd.ExecuteNonQuery()
         cmd.Dispose()
         con.Close()
+        End Using
+        End Using
     End Sub
 
     Private Sub UltraGrid1_BeforeRowsDeleted(sender As Object, e As BeforeRowsDeletedEventArgs) Handles UltraGrid1.BeforeRowsDeleted
