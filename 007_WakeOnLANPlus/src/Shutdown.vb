@@ -9,7 +9,7 @@ Public Class Shutdown
     ''' strings. Callers pass the timeout as text and the flags as Boolean, so VB converts them:
     ''' non-numeric timeout text throws, True becomes -1 and False 0.
     ''' </summary>
-    Public Declare Function InitiateSystemShutdown Lib "advapi32.dll" Alias "InitiateSystemShutdownA" (ByVal lpMachineName As String, ByVal lpMessage As String, ByVal dwTimeout As Long, ByVal bForceAppsClosed As Long, ByVal bRebootAfterShutdown As Long) As Long
+    Public Declare Function InitiateSystemShutdown Lib "advapi32.dll" Alias "InitiateSystemShutdownA" (ByVal lpMachineName As String, ByVal lpMessage As String, ByVal dwTimeout As Integer, ByVal bForceAppsClosed As Integer, ByVal bRebootAfterShutdown As Integer) As Integer
     Private Sub Shutdown_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LstIPadds.Items.Clear()
         txttimeout.Text = My.Settings.timeouttext
@@ -105,14 +105,20 @@ Public Class Shutdown
                 Exit Sub
             ElseIf txtmessage.Text = "" Then
                 txtmessage.Text = " "
-                InitiateSystemShutdown(ipaddress, message, timeout, force, restart)
-                MessageBox.Show("Remote Shutdown has sent a shutdown packet for " & ipaddress, "Remote Shutdown", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                If InitiateSystemShutdown(ipaddress, message, timeout, force, restart) <> 0 Then
+                    MessageBox.Show("Remote Shutdown has sent a shutdown packet for " & ipaddress, "Remote Shutdown", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Else
+                    MessageBox.Show("Remote Shutdown could not send a shutdown packet for " & ipaddress & ": " & New System.ComponentModel.Win32Exception().Message, "Remote Shutdown", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                End If
             Else
                 Try
-                    InitiateSystemShutdown(ipaddress, message, timeout, force, restart)
-                    MessageBox.Show("Remote Shutdown has sent a shutdown packet for " & ipaddress, "Remote Shutdown", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    If InitiateSystemShutdown(ipaddress, message, timeout, force, restart) <> 0 Then
+                        MessageBox.Show("Remote Shutdown has sent a shutdown packet for " & ipaddress, "Remote Shutdown", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    Else
+                        MessageBox.Show("Remote Shutdown could not send a shutdown packet for " & ipaddress & ": " & New System.ComponentModel.Win32Exception().Message, "Remote Shutdown", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    End If
                 Catch ex As Exception
-                    MsgBox(ex)
+                    MsgBox(ex.Message)
 
                 End Try
             End If
@@ -128,6 +134,7 @@ Public Class Shutdown
             Dim force As Boolean = chkforce.Checked
             Dim restart As Boolean = chkrestart.Checked
             Dim completed = ""
+            Dim failed = ""
             Dim loopcount As Integer
 
             ' Walks the list from last to first, so the summary shows the addresses in reverse
@@ -138,18 +145,23 @@ Public Class Shutdown
                     MessageBox.Show("Please indicate the packet timeout", "Packet Timeout Error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Exit Sub
                 Else
-                    completed = completed & LstIPadds.Items(loopcount).ToString & vbNewLine
+                    Dim sent As Boolean = False
                     If txtmessage.Text = "" Then
                         txtmessage.Text = " "
                         Dim sdIPAddress = LstIPadds.Items(loopcount).ToString
-                        InitiateSystemShutdown(sdIPAddress, message, timeout, force, restart)
+                        sent = InitiateSystemShutdown(sdIPAddress, message, timeout, force, restart) <> 0
                     Else
                         Dim sdIPAddress = LstIPadds.Items(loopcount).ToString
-                        InitiateSystemShutdown(sdIPAddress, message, timeout, force, restart)
+                        sent = InitiateSystemShutdown(sdIPAddress, message, timeout, force, restart) <> 0
+                    End If
+                    If sent Then
+                        completed = completed & LstIPadds.Items(loopcount).ToString & vbNewLine
+                    Else
+                        failed = failed & LstIPadds.Items(loopcount).ToString & vbNewLine
                     End If
                 End If
             Next
-            MessageBox.Show("Remote Shutdown has sent a shutdown packet for: " & vbNewLine & completed, "Remote Shutdown", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Remote Shutdown has sent a shutdown packet for: " & vbNewLine & completed & If(failed <> "", vbNewLine & "Remote Shutdown could not send a shutdown packet for: " & vbNewLine & failed, ""), "Remote Shutdown", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
         Catch ex As Exception
             Errors.WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
