@@ -29,16 +29,18 @@ Public Class SettingsForm
 
     Private Sub UltraButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click
         Try
-            My.Settings.timeout = txtpingTimeout.Text
             ' The CInt round trip makes a non-numeric delay throw, so Save is skipped and the
             ' dialog stays open.
-            My.Settings.Pingdelay = CStr(CInt(txtpingdelay.Text))
+            Dim delayValue As String = CStr(CInt(txtpingdelay.Text))
+            ' A model style must be selected: an index of -1 throws here and nothing is saved.
+            Dim styleValue As String = cmbColorRange.Items(cmbColorRange.SelectedIndex).ToString()
+            My.Settings.timeout = txtpingTimeout.Text
+            My.Settings.Pingdelay = delayValue
             My.Settings.color1 = UltraColorPicker1.Color
             My.Settings.color2 = UltraColorPicker2.Color
             My.Settings.BeginColor = UltraColorPicker3.Color
             My.Settings.EndColor = UltraColorPicker4.Color
-            ' A model style must be selected: an index of -1 throws here and nothing is saved.
-            My.Settings.ModelStyle = cmbColorRange.Items(cmbColorRange.SelectedIndex).ToString()
+            My.Settings.ModelStyle = styleValue
             My.Settings.Save()
             MainForm.applySettings()
             ' Setting DialogResult closes the modal dialog, so this is reached only after every
