@@ -1,15 +1,16 @@
+Imports System.Linq
 Imports System.Net.NetworkInformation
 Module DetectIPv6
     Public Function detect() As Boolean
         Try
             Dim properties As IPInterfaceProperties
-            ' Only the first adapter listed is checked. If there are none, the index throws, the
+            ' Every adapter listed but the loopback is checked for IPv6. If there are none, the index throws, the
             ' error is logged and False is returned.
             Dim adapter As NetworkInterface = NetworkInterface.GetAllNetworkInterfaces()(0)
 
             properties = adapter.GetIPProperties()
 
-            Dim ipv6Exists As Boolean = adapter.Supports(NetworkInterfaceComponent.IPv6)
+            Dim ipv6Exists As Boolean = NetworkInterface.GetAllNetworkInterfaces().Any(Function(n) n.NetworkInterfaceType <> NetworkInterfaceType.Loopback AndAlso n.Supports(NetworkInterfaceComponent.IPv6))
             If ipv6Exists = False Then
                 Ipv6_Error.ShowDialog()
                 Return False
