@@ -90,10 +90,15 @@ Public Class LoggingForm
         SaveFileDialog.DefaultExt = "Text File|*.txt"
         SaveFileDialog.FilterIndex = 0
         If SaveFileDialog.ShowDialog() = DialogResult.OK Then
-            Dim dSOut As StreamWriter = New StreamWriter(SaveFileDialog.FileName)
-            dSOut.Write(txtLog.Text)
-            dSOut.Close()
-            dSOut.Dispose()
+            Try
+                Using dSOut As StreamWriter = New StreamWriter(SaveFileDialog.FileName)
+                    dSOut.Write(txtLog.Text)
+                    dSOut.Close()
+                    dSOut.Dispose()
+                End Using
+            Catch ex As IOException
+                MessageBox.Show(ex.Message, "Save Log", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End Try
         End If
     End Sub
 
