@@ -81,26 +81,31 @@ Partial Public Class mainForm
             txtarget2.Text = My.Settings.IPv6add
 
             Try
-                ' Each Fill has its own empty catch, so one failing table does not stop the
-                ' others. A failed table leaves its grid bound to an empty table with no log
-                ' entry.
+                ' Each Fill has its own catch, so one failing table does not stop the
+                ' others. A failed table leaves its grid bound to an empty table and the
+                ' error is logged.
                 Try
                     Me.DnsblfileIPV6TableAdapter.Fill(Me.DNSblFileIPV6DataSet.dnsblfileIPV6)
-                Catch
+                Catch ex As Exception
+                    WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
                 End Try
                 Try
                     Me.DnsblfileTableAdapter.Fill(Me.DNSBLFileDataSet.dnsblfile)
-                Catch
+                Catch ex As Exception
+                    WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
                 End Try
                 Try
                     Me.Dnsbl_Ipv6TableAdapter.Fill(Me.NR4Blacklist_IPV6.dnsbl_Ipv6)
-                Catch
+                Catch ex As Exception
+                    WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
                 End Try
                 Try
                     Me.DnsblTableAdapter.Fill(Me.NR4DataSet.dnsbl)
-                Catch
+                Catch ex As Exception
+                    WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
                 End Try
-            Catch
+            Catch ex As Exception
+                WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
             End Try
 
             ' Any exception from here on skips the remaining steps, including reading the server
