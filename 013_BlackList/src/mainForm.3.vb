@@ -51,6 +51,8 @@ Partial Public Class mainForm
             Next
             anArray.Add(temp)
         End While
+        reader.Close()
+        sqlitedb.Close()
         Return anArray
     End Function
     Public Sub Read_Blackist_Server_FileIPv6()
@@ -158,7 +160,7 @@ Partial Public Class mainForm
         ResponseWorking = ResponseWorking + 1
         Try
             Dim thd As Thread = System.Threading.Thread.CurrentThread()
-            thd.Name = "Dns1_OnResponse"
+            If thd.Name Is Nothing Then thd.Name = "Dns1_OnResponse"
             MasterThreadList.Add(thd)
             count = count + 1
             Dim rowindex As Integer = -1
@@ -259,12 +261,17 @@ Partial Public Class mainForm
             Application.DoEvents()
         Catch ex As Exception
             Errors.WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
+        Finally
+            ResponseWorking = ResponseWorking - 1
         End Try
-        ResponseWorking = ResponseWorking - 1
 
     End Sub
     Public Sub populategrid(ByVal index As Integer)
         Try
+            If UltraGrid_IPV4.InvokeRequired Then
+                Me.Invoke(New Action(Of Integer)(AddressOf populategrid), index)
+                Return
+            End If
             Dim bl_name As String = threadinfo(index, 0)
             Dim output As String = threadinfo(index, 1)
             Dim lookupaddress As String = threadinfo(index, 2)
@@ -301,6 +308,7 @@ Partial Public Class mainForm
             ' Only rows still marked "NO" are flipped, so a list is counted once even if it
             ' returns several records.
             If cv = "NO" Then
+                If found = True AndAlso quering Then UltraGrid_IPV4.Rows(rowindex).Cells("Black Listed").Value = "YES"
                 ' Looks up the description by list name (column 0) and return code (column 5),
                 ' keeping the last match. The blacklist array needs at least 1001 rows or this
                 ' throws and the update is skipped.
@@ -316,6 +324,7 @@ Partial Public Class mainForm
                 Next
                 If found = True Then
                     If quering = False Then
+                        UltraGrid_IPV4.Rows(rowindex).Cells("Black Listed").Value = "NO"
                         Return
                     End If
                     Application.DoEvents()
