@@ -75,7 +75,7 @@ Module mainModule
 
                             .BackColor = Color.Black
 
-                        Case "NR4Blue.isl"
+                        Case "NR4Blue(default).isl"
 
                             .BackColor = Color.CornflowerBlue
 
@@ -202,8 +202,8 @@ Module mainModule
                 ' file copied below.
                 progrfiles += "\GARLAVO\Network Engineers Toolkit\TempAppData\GARLAVO\NetworkEngineersToolkit"
 
-                ' The marker file is created before any copy. If a later copy fails, the error is
-                ' logged and the next start does not run setup again.
+                ' The marker file is created after every copy. If a copy fails, the error is
+                ' logged and the next start runs setup again.
                 Call IO.Directory.CreateDirectory(userappdatafolder)
 
                 Call IO.Directory.CreateDirectory(userappdatafolder + "\GlobalSettings")
@@ -215,10 +215,6 @@ Module mainModule
                 Call IO.Directory.CreateDirectory(userappdatafolder + "\Traceroute\googleearth")
                 Call IO.Directory.CreateDirectory(userappdatafolder + "\Traceroute\googlemap")
                 Call IO.Directory.CreateDirectory(userappdatafolder + "\Traceroute\microsoftvisualearth")
-
-                'Version File
-                Call File.Create(userappdatafolder + "\" + strUserAppData.ToString + ".txt")
-
 
                 'Global Settings Files
                 Call File.Copy(progrfiles + "\GlobalSettings\Apsstyle.xml", userappdatafolder + "\GlobalSettings\Apsstyle.xml", True)
@@ -254,6 +250,9 @@ Module mainModule
                 Call File.Copy(progrfiles + "\Traceroute\microsoftvisualearth\MVE_FORMLOAD.html", userappdatafolder + "\Traceroute\microsoftvisualearth\MVE_FORMLOAD.html", True)
                 Call File.Copy(progrfiles + "\Traceroute\microsoftvisualearth\MVE_Start.html", userappdatafolder + "\Traceroute\microsoftvisualearth\MVE_Start.html", True)
                 Call File.Copy(progrfiles + "\Traceroute\microsoftvisualearth\MVEMapBase.txt", userappdatafolder + "\Traceroute\microsoftvisualearth\MVEMapBase.txt", True)
+
+                'Version File
+                File.Create(userappdatafolder + "\" + strUserAppData.ToString + ".txt").Close()
 
             End If
 
@@ -323,20 +322,20 @@ Module mainModule
 
             End Using
 
-            Dim cn As SQLite.SQLiteConnection
-            cn = New SQLite.SQLiteConnection()
-            cn.ConnectionString = ConnectionString
-            cn.Open()
+            Using cn As SQLite.SQLiteConnection = New SQLite.SQLiteConnection()
+                cn.ConnectionString = ConnectionString
+                cn.Open()
 
-            Dim cmd As SQLite.SQLiteCommand
-            cmd = cn.CreateCommand
+                Using cmd As SQLite.SQLiteCommand = cn.CreateCommand
 
-            cmd.CommandText = strSQL
-            ' The whole script is sent as one command, and the provider runs its statements in
-            ' turn.
-            rowsAffected = cmd.ExecuteNonQuery()
-            cmd.Dispose()
-            cn.Close()
+                    cmd.CommandText = strSQL
+                    ' The whole script is sent as one command, and the provider runs its statements in
+                    ' turn.
+                    rowsAffected = cmd.ExecuteNonQuery()
+                    cmd.Dispose()
+                End Using
+                cn.Close()
+            End Using
 
         Catch ex As Exception
 
@@ -480,18 +479,20 @@ Module mainModule
         Try
             Dim request As WebRequest = WebRequest.Create("http://www.garlavo.example/downloads/NETStandardVersion.txt")
 
-            Dim response As WebResponse = request.GetResponse()
-            Dim count As Integer = 0
-            Dim buffer(127) As Byte
-            Dim readStream As Stream = response.GetResponseStream
-            ' Reads the response in 128-byte chunks and decodes it as ASCII.
-            count = readStream.Read(buffer, 0, buffer.Length)
             Dim ver As New System.Text.StringBuilder("")
+            Using response As WebResponse = request.GetResponse()
+                Dim count As Integer = 0
+                Dim buffer(127) As Byte
+                Using readStream As Stream = response.GetResponseStream
+                    ' Reads the response in 128-byte chunks and decodes it as ASCII.
+                    count = readStream.Read(buffer, 0, buffer.Length)
 
-            Do While Not (count = 0)
-                ver.Append(System.Text.Encoding.ASCII.GetString(buffer, 0, count))
-                count = readStream.Read(buffer, 0, buffer.Length)
-            Loop
+                    Do While Not (count = 0)
+                        ver.Append(System.Text.Encoding.ASCII.GetString(buffer, 0, count))
+                        count = readStream.Read(buffer, 0, buffer.Length)
+                    Loop
+                End Using
+            End Using
 
             Dim ArrVar1() As String
             ArrVar1 = Split(CurVersion, ".")
@@ -501,9 +502,13 @@ Module mainModule
 
             ' Both version strings need at least four parts, each a whole number. Otherwise the
             ' conversion throws and no prompt is shown.
+            Dim blnDecided As Boolean = False
             For i As Integer = 0 To 3
-                If CInt(Trim(ArrVar1(i).ToString)) < CInt(Trim(ArrVar2(i).ToString)) Then
-                    blnCurVersion = False
+                Dim intCur As Integer = CInt(Trim(ArrVar1(i).ToString))
+                Dim intNew As Integer = CInt(Trim(ArrVar2(i).ToString))
+                If Not blnDecided AndAlso intCur <> intNew Then
+                    blnCurVersion = intCur > intNew
+                    blnDecided = True
                 End If
             Next
 
