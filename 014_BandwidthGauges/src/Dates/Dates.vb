@@ -13,8 +13,8 @@ Namespace Global.Dates
 
             Dim cultureInfo As CultureInfo
             cultureInfo = Thread.CurrentThread.CurrentCulture
-            ' This relies on the first culture pattern having at least three parts separated by
-            ' "-". For "MM-dd-yyyy" it gives {"MM", "dd", "yyyy"}.
+            ' This splits the first culture pattern on "-". For "MM-dd-yyyy" it gives
+            ' {"MM", "dd", "yyyy"}; a pattern without "-" gives a single part.
             Dim specDatePattern As String() = cultureInfo.DateTimeFormat.GetAllDateTimePatterns()(0).Split("-"c) ' month, day, Year, Time Pattern
             Return specDatePattern
         End Function
@@ -24,9 +24,8 @@ Namespace Global.Dates
         ''' </summary>
         Public Function GetCurrentDate() As String
             Dim specDatePattern As String() = GetCultureDateFormats()
-            ' Swaps the first two parts, so "MM-dd-yyyy" becomes "dd-MM-yyyy". With fewer than
-            ' three parts, the indexing throws.
-            Dim ReturnDate As String = DateTime.Now.ToString(specDatePattern(1) + "-" + specDatePattern(0) + "-" + specDatePattern(2))
+            ' Rejoins the parts in their original order, so "MM-dd-yyyy" stays "MM-dd-yyyy".
+            Dim ReturnDate As String = DateTime.Now.ToString(String.Join("-", specDatePattern))
             Return ReturnDate
         End Function
     End Module
