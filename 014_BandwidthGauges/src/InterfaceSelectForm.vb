@@ -98,8 +98,8 @@ Public Class InterfaceSelectForm
             'checks if there are any inteface to process
             If snmpManager.Objects.Item(0).Value.ToString = "" Then
                 LoggingForm.LogData("No interfaces foun on " + IPAddress.ToString)
-                ' This returns before check, so no message is shown and the form stays open with
-                ' an empty list.
+                ' The list is still empty here, so check shows the message and closes the form.
+                check(IPAddress)
                 Exit Sub
             End If
             Dim totalinterface As Integer = snmpManager.Objects.Item(0).Value.ToString
@@ -126,6 +126,8 @@ Public Class InterfaceSelectForm
                     snmpManager.SendGetNextRequest()
                 Catch ex As Exception
                     'INCASE OF A TIMED OUT ERROR
+                    Errors.WriteToErrorLog(ex, False)
+                    Exit For
                 End Try
                 Dim ct As Integer = 0
                 Do
