@@ -165,7 +165,7 @@ Public Class LoadSessionForm
     ''' </summary>
     Public Function getIfIndex(ByVal IPAddress As String, ByVal IntDescrip As String) As Integer
         Dim numInterfaces As Integer
-        Dim snmp As New Snmpmgr
+        Using snmp As New Snmpmgr
         Dim counter As Integer
         Dim ifIndex As Integer
 
@@ -241,9 +241,10 @@ Public Class LoadSessionForm
         LoggingForm.LogData("Retrieving Interface information")
         For x As Integer = 1 To numInterfaces 'get interface names
             Try
-                ' A failed request is ignored, so that pass re-reads the previous row's values.
+                ' A failed request ends the walk as a communication failure.
                 snmp.SendGetNextRequest()
             Catch ex As Exception
+                Return -1
             End Try
             Dim connStatus As String = ""
             Select Case snmp.Objects(1).Value 'Interface Status (1 = Up, 2 = Down, 3 = Testing, 4 = Unknown, 5 = Dormant, 6 = NotPresent, 7 = LowerLayerDown)
@@ -281,6 +282,7 @@ Public Class LoadSessionForm
         Next
 
         Return -1
+        End Using
     End Function
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
