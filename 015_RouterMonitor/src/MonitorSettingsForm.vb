@@ -162,6 +162,9 @@ Public Class MonitorSettingsForm
                 ' 100" rather than "100".
                 sv = Str(axis.EndValue)
             End If
+            If Not IsNumeric(sv) Then
+                sv = CStr(Int(Val(sv)))
+            End If
             ' Assigning the text raises ValueChanged again. The clamped value passes both checks,
             ' so the second pass changes nothing further.
             TemptextBox.Text = sv
@@ -290,12 +293,12 @@ Public Class MonitorSettingsForm
             My.Settings.chkSNMP = chkuseSNMP.Checked
             My.Settings.chkWarn = chkWarn.Checked
             My.Settings.chkDesktop = MainForm.chkDesktopNote.Checked
-            ' If any text fails to convert, the settings already assigned stay in memory, but Save
-            ' is skipped. The dialog still closes with OK.
-            My.Settings.MonFreq = CType(txtMonFreq.Text.ToString, Integer)
-            My.Settings.MonitorAttempts = CType(txtMonAttempts.Text.ToString, Integer)
-            My.Settings.MonitorTimout = CType(txtMonitorTimout.Text.ToString, Integer)
-            My.Settings.SNMPTimeOut = CType(txtSNMPTimeout.Text.ToString, Integer)
+            ' Val reads only the leading number in each box, so trailing letters do not stop the
+            ' save.
+            My.Settings.MonFreq = CInt(Val(txtMonFreq.Text.ToString))
+            My.Settings.MonitorAttempts = CInt(Val(txtMonAttempts.Text.ToString))
+            My.Settings.MonitorTimout = CInt(Val(txtMonitorTimout.Text.ToString))
+            My.Settings.SNMPTimeOut = CInt(Val(txtSNMPTimeout.Text.ToString))
             My.Settings.Save()
         Catch ex As Exception
             WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
