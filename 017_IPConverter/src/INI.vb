@@ -28,6 +28,7 @@ Public Class INI
                 If DS.Tables(Category).Columns.Contains(Field) = True Then
                     DS.Tables(Category).Columns.Remove(Field)
                     DS.WriteXml(mXmlFile, XmlWriteMode.WriteSchema)
+                    Return True
                 End If
             End If
         Catch ex As Exception
@@ -53,6 +54,7 @@ Public Class INI
                 DS.Tables(Category).Rows(0)(Field) = Value
             End If
             DS.WriteXml(mXmlFile, XmlWriteMode.WriteSchema)
+            Return True
         Catch ex As Exception
             WriteToErrorLog(ex)
         End Try
@@ -64,8 +66,8 @@ Public Class INI
             If CType(Dir(XmlFile, FileAttribute.Normal), String) = "" Then
                 DS.WriteXml(XmlFile, XmlWriteMode.WriteSchema)
             End If
-            mXmlFile = XmlFile
             DS.ReadXml(XmlFile, XmlReadMode.ReadSchema)
+            mXmlFile = XmlFile
         Catch ex As Exception
             WriteToErrorLog(ex)
         End Try
