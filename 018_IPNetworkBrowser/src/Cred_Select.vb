@@ -99,9 +99,9 @@ Replace(UltraGrid111.Rows(RI).Cells("Encryption Key").Text, """", """""") & _
 
     End Sub
     Public Sub Delete_A_Row(ByVal tablename As String, ByVal Column_Name As String, ByVal Column_Value As String)
+        Dim sqlite_conn As SQLiteConnection = Nothing
+        Dim sqlite_cmd As SQLiteCommand = Nothing
         Try
-            Dim sqlite_conn As SQLiteConnection
-            Dim sqlite_cmd As SQLiteCommand
             Dim iNumOfRecs As Integer
             Dim query As String
 
@@ -121,14 +121,17 @@ Replace(UltraGrid111.Rows(RI).Cells("Encryption Key").Text, """", """""") & _
             sqlite_conn.Close()
         Catch ex As Exception
             WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
+        Finally
+            If sqlite_cmd IsNot Nothing Then sqlite_cmd.Dispose()
+            If sqlite_conn IsNot Nothing Then sqlite_conn.Close()
         End Try
 
 
     End Sub
 
     Public Sub addrecord(ByVal tablename As String, ByVal DataToSend As String)
-        Dim sqlite_conn As SQLiteConnection
-        Dim sqlite_cmd As SQLiteCommand
+        Dim sqlite_conn As SQLiteConnection = Nothing
+        Dim sqlite_cmd As SQLiteCommand = Nothing
         Dim query As String
         Dim iNumOfRecs
         Dim TmpX As String
@@ -148,8 +151,9 @@ Replace(UltraGrid111.Rows(RI).Cells("Encryption Key").Text, """", """""") & _
             iNumOfRecs = sqlite_cmd.ExecuteNonQuery()
             sqlite_cmd.Dispose()
             sqlite_conn.Close()
-        Catch ex As Exception
-            WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
+        Finally
+            If sqlite_cmd IsNot Nothing Then sqlite_cmd.Dispose()
+            If sqlite_conn IsNot Nothing Then sqlite_conn.Close()
         End Try
 
 
