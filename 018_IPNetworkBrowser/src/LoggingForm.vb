@@ -32,7 +32,6 @@ Public Class LoggingForm
     Public Sub LogData(ByVal InfotoLog As String)
 
 
-        logmainformdata(InfotoLog)
         Application.DoEvents()
 
         Dim t_LogDataCallback As LogDataCallback
@@ -44,6 +43,7 @@ Public Class LoggingForm
         Else
             My.Settings.CurLog &= Chr(13) + Chr(10) & InfotoLog
         End If
+        logmainformdata(InfotoLog)
         Application.DoEvents()
         Try
             ' Off the UI thread this goes through LogData2, not LogData, so the entry is appended
@@ -76,7 +76,7 @@ Public Class LoggingForm
 
         'Log data to main form log
 
-        If MainForm.txtLog.InvokeRequired = True Then
+        If Me.InvokeRequired = True Then
             t_LogDataCallback = New LogDataCallback(AddressOf logmainformdata)
             Me.Invoke(t_LogDataCallback, New Object() {infotolog})
         Else
@@ -142,9 +142,12 @@ Public Class LoggingForm
 
             ' Writes the text as shown and overwrites an existing file.
             writer = New System.IO.StreamWriter(SaveDialog.FileName)
-            writer.Write(txtLog.Text)
-            writer.Close()
-            writer.Dispose()
+            Try
+                writer.Write(txtLog.Text)
+            Finally
+                writer.Close()
+                writer.Dispose()
+            End Try
 
 
         End If
