@@ -19,6 +19,7 @@ Partial Public Class MainForm
     ''' already be in trvMain under the key IPToLong(IPAddress), or the first Add throws.
     ''' </summary>
     Public Sub GetSnapShotRoutingMib(ByVal IPAddress As String)
+        Dim snmpmgr As nsoftware.IPWorksSSNMP.Snmpmgr = Nothing
         Try
             Dim vartext As String
             Dim varnode As String
@@ -32,7 +33,7 @@ Partial Public Class MainForm
             Dim parentconfig As Boolean = False
             Dim parentactive As Boolean = False
             Dim parentnode As String
-            Dim snmpmgr As New nsoftware.IPWorksSSNMP.Snmpmgr
+            snmpmgr = New nsoftware.IPWorksSSNMP.Snmpmgr
 
             Call setipv(snmpmgr)
             SNMPCredForm.FillTableAdapter()
@@ -337,6 +338,10 @@ Partial Public Class MainForm
             ' includes a missing device node under parentnode, a missing object index, or a
             ' repeated tree key. Nodes added before the failure stay in the tree.
             WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, False)
+        Finally
+            If snmpmgr IsNot Nothing Then
+                snmpmgr.Dispose()
+            End If
         End Try
     End Sub
 
