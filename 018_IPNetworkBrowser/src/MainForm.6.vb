@@ -402,8 +402,7 @@ Partial Public Class MainForm
                         SharedFiles.Folders.Add(fol)
                         SharedFiles.FoldersDescrip.Add(folpath)
 
-                    End If
-                    If line.Contains("Print") Then
+                    ElseIf line.Contains("Print") Then
                         Dim print As String = ""
                         Dim printpath As String = ""
                         Dim num As Integer
@@ -418,6 +417,8 @@ Partial Public Class MainForm
                     End If
                 End If
             Loop Until objproc.StandardOutput.EndOfStream
+            objproc.WaitForExit()
+            objproc.Dispose()
 
             Dim m As String
             m = IPToLong(Ipadd)
@@ -434,7 +435,7 @@ Partial Public Class MainForm
                         If SharedFiles.Printers(p).ToString <> "" Then
                             If SharedFiles.PrintersDescrip(p).ToString <> "" Then
                                 ' Child keys take the form m_sharename. trvMain_MouseDoubleClick
-                                ' splits a key at its last underscore to get back the address and
+                                ' splits a key at its first underscore to get back the address and
                                 ' the share name, and it relies on the parent keys containing
                                 ' "Shared", "Printers" and "Folders".
                                 trvMain.Nodes(m).Nodes(m & "Shared").Nodes(m & "SharedPrinters").Nodes.Add(m & "_" & SharedFiles.Printers(p).ToString, SharedFiles.Printers(p).ToString & " - " & SharedFiles.PrintersDescrip(p).ToString)
@@ -480,7 +481,7 @@ Partial Public Class MainForm
                 If par.Contains("Shared") Then
                     Dim KeyItem As String = trvMain.ActiveNode.Key.ToString()
                     Dim locof As Integer
-                    locof = InStrRev(KeyItem, "_")
+                    locof = InStr(KeyItem, "_")
 
                     ' For a key such as "m_Users", Ip becomes "m" and update becomes "Users".
                     ' LongToIP then turns the number back into an address for the UNC path.
