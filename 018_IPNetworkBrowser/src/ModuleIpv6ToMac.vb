@@ -261,8 +261,8 @@ Module ModuleIpv6ToMac
         Dim IPArray As Array = Split(IPv6Add, ":")
         Dim Mac As String = ""
         For count As Integer = 0 To IPArray.Length - 1
-            ' Groups are expanded, zone-stripped and zero-padded only when the address has fewer
-            ' than eight groups.
+            ' Groups are expanded and zone-stripped only when the address has fewer than eight
+            ' groups; every group is zero-padded.
             If IPArray.Length < 8 Then
                 If IPArray(count) = "" Then
                     ' The empty element from "::" stands for 9 - Length groups. Example:
@@ -294,6 +294,12 @@ Module ModuleIpv6ToMac
                         End If
                     End If
                 End If
+            Else
+                If IPArray(count).ToString.Length < 4 Then
+                    For count2 As Integer = 1 To 4 - IPArray(count).ToString.Length
+                        IPArray(count) = "0" + IPArray(count).ToString
+                    Next
+                End If
             End If
             Mac = Mac + IPArray(count).ToString + ":"
         Next
@@ -322,10 +328,12 @@ Module ModuleIpv6ToMac
                             splite = ""
                         End Try
                         splitewithzero = Mid(firstbin, firstbin.Length)
-                        ' Clears bit 0x02, the universal/local bit that EUI-64 inverts, so the
-                        ' returned first octet always has it 0. Example: "a2" is 10100010, becomes
-                        ' 10100000, giving "a0".
-                        addzero = splite + "0" + splitewithzero
+                        ' Inverts bit 0x02, the universal/local bit that EUI-64 inverts, so the
+                        ' returned first octet has its original value. Example: "a2" is 10100010,
+                        ' becomes 10100000, giving "a0".
+                        Dim ulbit As String = "1"
+                        If firstbin.Length >= 2 AndAlso Mid(firstbin, firstbin.Length - 1, 1) = "1" Then ulbit = "0"
+                        addzero = splite + ulbit + splitewithzero
                         Dim treft As String = bin2hex(addzero)
                         ' bin2hex drops leading zeros, so a "0" is prefixed and the last two
                         ' characters are kept to give two digits. Example: "0" becomes "00".
