@@ -33,6 +33,7 @@ Public Class INI
             Then Exit Function
             DS.Tables(Category).Columns.Remove(Field)
             DS.WriteXml(mXmlFile, XmlWriteMode.WriteSchema)
+            Return True
         Catch ex As Exception
             WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source)
         End Try
@@ -64,6 +65,7 @@ Public Class INI
             End If
             ' WriteSchema keeps column types so the ReadSchema load in New restores them.
             DS.WriteXml(mXmlFile, XmlWriteMode.WriteSchema)
+            Return True
         Catch ex As Exception
             WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source)
         End Try
