@@ -1408,7 +1408,7 @@ Partial Class MainForm
     Me.lbltimeformat.Name = "lbltimeformat"
     Me.lbltimeformat.Size = New System.Drawing.Size(94, 21)
     Me.lbltimeformat.TabIndex = 0
-    Me.lbltimeformat.Text = "mm:hh:ss tt"
+    Me.lbltimeformat.Text = "hh:mm:ss tt"
     '
     'UltraLabel8
     '
