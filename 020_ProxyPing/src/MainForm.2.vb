@@ -51,6 +51,7 @@ Partial Public Class MainForm
             needleMarker.Value = TextBoxValue
             scroll.Value = TextBoxValue
         Catch ex As Exception
+            Errors.WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
         End Try
     End Sub
 
@@ -217,15 +218,15 @@ Partial Public Class MainForm
 
     Private Sub UltraButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPing.Click
 
-        ' Both addresses are checked before the toggle below. An invalid address stops even the
-        ' Stop action.
-        If detectIPversion(txtproxyIP.Text) = AddressType.Invalid Then
+        ' Both addresses are checked before the toggle below, only when starting. The Stop
+        ' action is not blocked by an invalid address.
+        If doping = False AndAlso detectIPversion(txtproxyIP.Text) = AddressType.Invalid Then
 
             MessageBox.Show("The Proxy Router IP Address seems to be invalid, please verify the IP Address and try gain.", "Invalid IP Address", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
 
-        If detectIPversion(txtdesthost.Text) = AddressType.Invalid Then
+        If doping = False AndAlso detectIPversion(txtdesthost.Text) = AddressType.Invalid Then
 
             MessageBox.Show("The Target IP Address seems to be invalid, please verify the IP Address and try gain.", "Invalid IP Address", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
