@@ -84,7 +84,7 @@ Partial Public Class MainForm
                 zTelnet_Script.zTelnet_Run_Script("proxyping")
             Else
                 'call snmp function to ensure snmp properties are set correctly
-                Dim mgr As New Snmpmgr
+                Using mgr As New Snmpmgr
                 SetSNMP(mgr, txtproxyIP.Text, CredRowIndex)
                 mgr.Objects.Clear()
                 mgr.Objects.Add(New SNMPObject("1.3.6.1.2.1.1.5.0"))
@@ -230,6 +230,7 @@ Partial Public Class MainForm
                 Next
                 If targetDeviceIPAddress = Nothing Then
                     targetDeviceIPAddress = txtdesthost.Text
+                    arrByte = IPAddress.Parse(targetDeviceIPAddress).GetAddressBytes()
                 End If
                 mgr.Objects.Clear()
                 ' The address goes out as raw bytes in an octet string, not as dotted text, so no
@@ -464,11 +465,14 @@ Partial Public Class MainForm
                 doping = False
                 Application.DoEvents()
 
+                End Using
             End If
         Catch ex As Exception
-            ' Unexpected errors, such as a failed DNS lookup, are only written to the error log.
+            ' Unexpected errors, such as a failed DNS lookup, are written to the error log and end the run.
             ' No dialog is shown.
             Errors.WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
+            doping = False
+            resetPrxyPingbtn()
         End Try
     End Sub
     ''' <summary>
