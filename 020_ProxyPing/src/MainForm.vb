@@ -163,8 +163,12 @@ Partial Public Class MainForm
             ' About 11% of the gauge width on each side is treated as margin outside the scale.
             Dim xoffset As Integer = Int(TempGauge.Width * 0.11)
             ''need to calculate the value associate w/ a mouse click
-            Dim newvalue As Integer = Int((e.X - xoffset) * (m_gaugeScale.EndValue / (TempGauge.Width - (xoffset * 2))))
-            ' Clicks in the left margin give zero or a negative value, so they are raised to 1.
+            Dim newvalue As Integer = Int(m_gaugeScale.StartValue + (e.X - xoffset) * ((m_gaugeScale.EndValue - m_gaugeScale.StartValue) / (TempGauge.Width - (xoffset * 2))))
+            ' Clicks in the left margin give a value below the axis start, so they are raised to
+            ' the start, and to at least 1.
+            If newvalue < m_gaugeScale.StartValue Then
+                newvalue = m_gaugeScale.StartValue
+            End If
             If newvalue <= 0 Then
                 newvalue = 1
             End If
