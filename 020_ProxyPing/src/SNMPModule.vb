@@ -13,6 +13,13 @@ Module SNMPModule
             'Determine if a credential is associated with the IP Address assign to rowindex
             Dim rowindex As Integer
             rowindex = GetSNMPcredRowIndex(Ipadd)
+            If rowindex <> -1 Then
+                Select Case CStr(SNMPCredForm.UltraGrid22.Rows.Item(rowindex).Cells.Item("Type").Value)
+                    Case "SNMP v1&2 (Community String)", "SNMP Version 3"
+                    Case Else
+                        rowindex = -1
+                End Select
+            End If
 
             'Find default SNMP Credential if there is no custom credential set associated with Ipadd
             If rowindex = -1 Then
@@ -40,7 +47,7 @@ Module SNMPModule
             LoggingForm.LogData("Configuring SNMP settings for " & Ipadd.ToString)
 
 
-            ' Any other Type, such as a Telnet row returned by GetSNMPcredRowIndex, leaves
+            ' Any other Type, such as a Telnet row resolved as the default, leaves
             ' VersionNumb at 0 when it is assigned below.
             Select Case CStr(SNMPCredForm.UltraGrid22.Rows.Item(rowindex).Cells.Item("Type").Value)
                 Case "SNMP v1&2 (Community String)"
@@ -149,14 +156,14 @@ Module SNMPModule
     Public Function sqlDoCommand(ByVal sqlcmd As String) As ArrayList
 
         'Create data connection
-        Dim sqlCon As New SQLiteConnection
+        Using sqlCon As New SQLiteConnection
         sqlCon.ConnectionString = My.Settings.ConnectionString
         sqlCon.Open()
 
         'Send SQLite command
-        Dim Command As SQLiteCommand = sqlCon.CreateCommand
+        Using Command As SQLiteCommand = sqlCon.CreateCommand
         Command.CommandText = sqlcmd
-        Dim Data As SQLiteDataReader = Command.ExecuteReader(CommandBehavior.Default)
+        Using Data As SQLiteDataReader = Command.ExecuteReader(CommandBehavior.Default)
         Dim nestedArray As New ArrayList
 
         'Read Sql Data and Assign it to nestedArray
@@ -173,6 +180,9 @@ Module SNMPModule
         Loop
 
         Return nestedArray
+        End Using
+        End Using
+        End Using
     End Function
     ''' <summary>
     ''' Rows of every Type are searched, Telnet rows included, and the first match wins; -1 means no
