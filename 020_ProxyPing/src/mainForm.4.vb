@@ -59,9 +59,9 @@ Partial Public Class MainForm
                     If dialog.ShowDialog = Windows.Forms.DialogResult.OK Then
                         Dim zstring As String
                         ' Mid is 1-based, so starting at Length - 3 yields the last four
-                        ' characters, e.g. "C:\r.pdf" (8 chars) gives ".pdf". The Contains checks
-                        ' are case-sensitive, and a name ending in anything else exports nothing.
-                        zstring = Mid(dialog.FileName, dialog.FileName.Length - 3)
+                        ' characters, e.g. "C:\r.pdf" (8 chars) gives ".pdf". They are lowercased
+                        ' before the Contains checks, and a name ending in anything else exports nothing.
+                        zstring = Mid(dialog.FileName, dialog.FileName.Length - 3).ToLowerInvariant()
                         If zstring.Contains("xps") Then
                             UltraGridDocumentExporter1.Export(UltraGrid1, dialog.FileName, Infragistics.Win.UltraWinGrid.DocumentExport.GridExportFileFormat.XPS)
                         ElseIf zstring.Contains("pdf") Then
