@@ -214,9 +214,9 @@ Partial Public Class MainForm
                     Me.lbladdinfo.Text = "Class B - 10nnnnnn.nnnnnnnn.hhhhhhhh.hhhhhhhh"
                 ElseIf CType(classvalue, Double) <= 223 Then
                     Me.lbladdinfo.Text = "Class C - 110nnnnn.nnnnnnnn.nnnnnnnn.hhhhhhhh"
-                ElseIf CType(classvalue, Double) <= 247 Then
+                ElseIf CType(classvalue, Double) <= 239 Then
                     Me.lbladdinfo.Text = "Class D - Multicast Address"
-                ElseIf CType(classvalue, Double) <= 254 Then
+                ElseIf CType(classvalue, Double) <= 255 Then
                     Me.lbladdinfo.Text = "Class E - Reserved Address"
                 End If
 
