@@ -266,9 +266,9 @@ Partial Public Class MainForm
             Check_Input_Fields_To_Be_Valid()
             subnetbits = cmbClassfulSubnetBits.Text
 
-            ' The confirmation prompt appears only when the subnet-bits value exceeds 3000.
+            ' The confirmation prompt appears only when the number of subnets (2 ^ subnet bits) exceeds 3000.
             If Not subnetbits = "N/A" Then
-                If CDbl(subnetbits) > 3000 Then
+                If 2 ^ CDbl(subnetbits) > 3000 Then
                     If (MessageBox.Show("Are you Sure you want to Generate " & txtnumsubnets.Text & "?", "Generate Subnets", MessageBoxButtons.YesNo, MessageBoxIcon.Question)) = System.Windows.Forms.DialogResult.No Then
                         Exit Sub
                     End If
