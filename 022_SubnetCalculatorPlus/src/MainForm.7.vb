@@ -77,6 +77,7 @@ Partial Public Class MainForm
                     ' The ^ operator yields a Double, which is converted to Integer on assignment.
                     ' For example, HostbitsofSubnet = 2 gives 4.
                     NumberOfSubnet = 2 ^ (HostbitsofSubnet)
+                    NumberHostsInSubnet = 2 ^ (8 - HostbitsofSubnet)
 
                     ' Every nested loop re-checks the flag, so a stop takes effect before the next
                     ' row rather than after a whole block of 255.
@@ -99,7 +100,7 @@ Partial Public Class MainForm
                             ip1 = ipoctets(0) & "." & intoctet1.ToString & "." & intOctet3 & ".0"
                             AddClassfulRow2(subnetmask, ip1)
 
-                            For intoctet4 = 1 To NumberOfSubnet
+                            For intoctet4 = 2 To NumberOfSubnet
                                 If generatsubnets = False Then
                                     SetbtnText("Generate Subnets", btnClassfulGenerate)
                                     Exit Sub
@@ -112,7 +113,7 @@ Partial Public Class MainForm
                                     AddClassfulRow2(subnetmask, ip1)
 
                                 Else
-                                    increments_number_of_hosts_in_subnet = NumberHostsInSubnet * intoctet4
+                                    increments_number_of_hosts_in_subnet = NumberHostsInSubnet * (intoctet4 - 1)
 
                                     'Next subnet
                                     ip1 = ipoctets(0) & "." & intoctet1.ToString & "." & intOctet3 & "." & increments_number_of_hosts_in_subnet.ToString
@@ -127,6 +128,7 @@ Partial Public Class MainForm
                     HostbitsofSubnet = subnetbits - 8
 
                     NumberOfSubnet = 2 ^ (HostbitsofSubnet)
+                    NumberHostsInSubnet = 2 ^ (8 - HostbitsofSubnet)
 
                     For intOctet3 = 1 To 255
                         If generatsubnets = False Then
@@ -137,7 +139,7 @@ Partial Public Class MainForm
                         ip1 = ipoctets(0) & "." & ipoctets(1) & "." & intOctet3.ToString & "." & "0"
                         AddClassfulRow2(subnetmask, ip1)
 
-                        For intoctet1 = 1 To NumberOfSubnet
+                        For intoctet1 = 2 To NumberOfSubnet
                             If generatsubnets = False Then
                                 SetbtnText("Generate Subnets", btnClassfulGenerate)
                                 Exit Sub
@@ -150,7 +152,7 @@ Partial Public Class MainForm
                                 AddClassfulRow2(subnetmask, ip1)
 
                             Else
-                                increments_number_of_hosts_in_subnet = NumberOfSubnet * intoctet1
+                                increments_number_of_hosts_in_subnet = NumberHostsInSubnet * (intoctet1 - 1)
 
                                 'Next subnet
                                 ip1 = ipoctets(0) & "." & ipoctets(1) & "." & intOctet3.ToString & "." & increments_number_of_hosts_in_subnet.ToString
@@ -179,7 +181,7 @@ Partial Public Class MainForm
                             AddClassfulRow2(subnetmask, ip1)
 
                         Else
-                            increments_number_of_hosts_in_subnet = NumberOfSubnet * (intoctet1 - 1)
+                            increments_number_of_hosts_in_subnet = NumberHostsInSubnet * (intoctet1 - 1)
 
                             'Next subnet
                             ip1 = ipoctets(0) & "." & ipoctets(1) & "." & ipoctets(2) & "." & increments_number_of_hosts_in_subnet.ToString
@@ -196,6 +198,7 @@ Partial Public Class MainForm
 
                     HostbitsofSubnet = subnetbits - 16
                     NumberOfSubnet = 2 ^ (HostbitsofSubnet)
+                    NumberHostsInSubnet = 2 ^ (8 - HostbitsofSubnet)
 
                     For intoctet1 = 1 To 255
                         If generatsubnets = False Then
@@ -219,7 +222,7 @@ Partial Public Class MainForm
 
                             AddClassfulRow2(subnetmask, ip1)
 
-                            For intoctet4 = 1 To NumberOfSubnet
+                            For intoctet4 = 2 To NumberOfSubnet
                                 If generatsubnets = False Then
                                     SetbtnText("Generate Subnets", btnClassfulGenerate)
                                     Exit Sub
@@ -235,7 +238,7 @@ Partial Public Class MainForm
 
                                 Else
 
-                                    increments_number_of_hosts_in_subnet = NumberOfSubnet * intoctet4
+                                    increments_number_of_hosts_in_subnet = NumberHostsInSubnet * (intoctet4 - 1)
                                     'Next subnet
                                     ip1 = ipoctets(0) & "." & intoctet1.ToString & "." & intOctet3 & "." & increments_number_of_hosts_in_subnet.ToString
                                     AddClassfulRow2(subnetmask, ip1)
@@ -254,6 +257,7 @@ Partial Public Class MainForm
                     HostbitsofSubnet = subnetbits - 8
 
                     NumberOfSubnet = 2 ^ (HostbitsofSubnet)
+                    NumberHostsInSubnet = 2 ^ (8 - HostbitsofSubnet)
 
                     For intOctet3 = 1 To 255
                         If generatsubnets = False Then
@@ -266,7 +270,7 @@ Partial Public Class MainForm
 
                         AddClassfulRow2(subnetmask, ip1)
 
-                        For intoctet1 = 1 To NumberOfSubnet
+                        For intoctet1 = 2 To NumberOfSubnet
                             If generatsubnets = False Then
                                 SetbtnText("Generate Subnets", btnClassfulGenerate)
                                 Exit Sub
@@ -281,7 +285,7 @@ Partial Public Class MainForm
 
                             Else
 
-                                increments_number_of_hosts_in_subnet = NumberOfSubnet * intoctet1
+                                increments_number_of_hosts_in_subnet = NumberHostsInSubnet * (intoctet1 - 1)
                                 'Next subnet
                                 ip1 = ipoctets(0) & "." & ipoctets(1) & "." & intOctet3.ToString & "." & increments_number_of_hosts_in_subnet.ToString
                                 AddClassfulRow2(subnetmask, ip1)
@@ -335,6 +339,7 @@ Partial Public Class MainForm
                     'IF subnetbits are greater than 16 (increment 2nd octet)
                     HostbitsofSubnet = subnetbits - 16
                     NumberOfSubnet = 2 ^ (HostbitsofSubnet)
+                    NumberHostsInSubnet = 2 ^ (8 - HostbitsofSubnet)
 
                     For intoctet2 = 1 To 255
                         ip1 = ipoctets(0) & "." & intoctet2.ToString & ".0.0"
@@ -350,7 +355,7 @@ Partial Public Class MainForm
                             ip1 = ipoctets(0) & "." & intoctet2.ToString & "." & intOctet3 & ".0"
                             AddClassfulRow2(subnetmask, ip1)
 
-                            For intoctet4 = 1 To NumberOfSubnet
+                            For intoctet4 = 2 To NumberOfSubnet
                                 If generatsubnets = False Then
                                     SetbtnText("Generate Subnets", btnClassfulGenerate)
                                     Exit Sub
@@ -364,7 +369,7 @@ Partial Public Class MainForm
 
                                 Else
 
-                                    increments_number_of_hosts_in_subnet = NumberOfSubnet * intoctet4
+                                    increments_number_of_hosts_in_subnet = NumberHostsInSubnet * (intoctet4 - 1)
                                     'Next subnet
                                     ip1 = ipoctets(0) & "." & intoctet2.ToString & "." & intOctet3 & "." & increments_number_of_hosts_in_subnet.ToString
                                     AddClassfulRow2(subnetmask, ip1)
@@ -378,6 +383,7 @@ Partial Public Class MainForm
                     'IF subnetbits are greater than 8 (increment 2nd octet)
                     HostbitsofSubnet = subnetbits - 8
                     NumberOfSubnet = 2 ^ (HostbitsofSubnet)
+                    NumberHostsInSubnet = 2 ^ (8 - HostbitsofSubnet)
 
                     For intOctet3 = 1 To 255
                         If generatsubnets = False Then
@@ -390,7 +396,7 @@ Partial Public Class MainForm
                         AddClassfulRow2(subnetmask, ip1)
 
 
-                        For intoctet1 = 1 To NumberOfSubnet
+                        For intoctet1 = 2 To NumberOfSubnet
 
                             If generatsubnets = False Then
                                 SetbtnText("Generate Subnets", btnClassfulGenerate)
@@ -411,7 +417,7 @@ Partial Public Class MainForm
 
                             Else
 
-                                increments_number_of_hosts_in_subnet = NumberOfSubnet * intoctet1
+                                increments_number_of_hosts_in_subnet = NumberHostsInSubnet * (intoctet1 - 1)
                                 'Next subnet
                                 ip1 = ipoctets(0) & "." & intOctet3.ToString & "." & increments_number_of_hosts_in_subnet.ToString & ".0"
                                 AddClassfulRow2(subnetmask, ip1)
@@ -594,7 +600,7 @@ Partial Public Class MainForm
                     Exit Sub
                 End If
                 Dim d As New AddClassfulRowcallback(AddressOf AddClassfulRowDordevan)
-                Me.Invoke(d, New Object() {New Object})
+                Me.Invoke(d, New Object() {Nothing, Nothing})
 
             Else
 
