@@ -177,7 +177,7 @@ Partial Public Class MainForm
 
             ' The loop bound is inclusive, hence the - 1. For example, 256 areas run from 0 to
             ' 255.
-            If Val(IP6_Num_Areas.Text) < maximum_numbers_to_display Then maximum_numbers_to_display = Val(IP6_Num_Areas.Text) - 1
+            If Val(IP6_Num_Areas.Text) <= maximum_numbers_to_display Then maximum_numbers_to_display = Val(IP6_Num_Areas.Text) - 1
 
             ' When saving, the display cap does not apply and every area is written.
             If Save_To_Disk = True Then maximum_numbers_to_display = Val(IP6_Num_Areas.Text) - 1
@@ -191,6 +191,8 @@ Partial Public Class MainForm
                 If Not MainForm.zzCurrently_Doing_A_Calculation Then
                     IP6_areas.Items.Add("Cancelled")
                     Me.ip6_end_calc()
+                    If Save_To_Disk Then MyWorkSheet.Close()
+                    z6_Save_Areas_To_Disk = False
                     Exit Sub
 
                 End If
@@ -263,6 +265,11 @@ Partial Public Class MainForm
         Dim a As String
         Dim Save_To_Disk As Boolean
 
+        If zzCurrently_Doing_A_Calculation Then
+            Me.z6_Save_Subnets_To_Disk = False
+            Exit Sub
+        End If
+
         Dim SaveFileDialog1 As New SaveFileDialog
 
         temp_str_ = Me.IP6_areas.SelectedItem
@@ -313,7 +320,7 @@ Partial Public Class MainForm
         End If
 
 
-        If Val(IP6_Num_subnets.Text) < maximum_numbers_to_display Then maximum_numbers_to_display = Val(IP6_Num_subnets.Text) - 1
+        If Val(IP6_Num_subnets.Text) <= maximum_numbers_to_display Then maximum_numbers_to_display = Val(IP6_Num_subnets.Text) - 1
 
         If Save_To_Disk = True Then maximum_numbers_to_display = Val(IP6_Num_subnets.Text) - 1
 
@@ -326,6 +333,8 @@ Partial Public Class MainForm
                 ' If its been cancelled by the user
                 IP6_Subnets_list.Items.Add("Cancelled")
                 Me.ip6_end_calc()
+                If Save_To_Disk Then MyWorkSheet.Close()
+                Me.z6_Save_Subnets_To_Disk = False
                 Exit Sub
             End If
             Windows.Forms.Application.DoEvents()
@@ -516,7 +525,10 @@ Partial Public Class MainForm
                     myG.DrawLine(Pens.Red, 1, z, z, 255)
                 Next
 
-                Subnet_PictureBox.Image = MyChart
+                myG.Dispose()
+                sb_10.Dispose()
+                myfontchart0.Dispose()
+                Set_Subnet_Chart(MyChart)
                 Return
 
         End Select
@@ -567,7 +579,14 @@ Partial Public Class MainForm
             End If
         Next
 
-        Subnet_PictureBox.Image = MyChart
+        myG.Dispose()
+        Set_Subnet_Chart(MyChart)
+    End Sub
+
+    Private Sub Set_Subnet_Chart(ByVal newChart As Image)
+        Dim oldChart As Image = Subnet_PictureBox.Image
+        Subnet_PictureBox.Image = newChart
+        If oldChart IsNot Nothing AndAlso oldChart IsNot newChart Then oldChart.Dispose()
     End Sub
 
     Private Sub txtnumsubnets_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtnumsubnets.ValueChanged
