@@ -130,7 +130,7 @@ Friend Class frmMain
             End If
 
             GC.Collect()
-            notifyIcon1.Visible = False
+            If Not e.Cancel Then notifyIcon1.Visible = False
         Catch ex As Exception
             WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source)
             lbLog.Items.Add("Error Log Location - " & UserAppData.AppPath & "\Errors\" & My.Application.ToString & "\")
@@ -755,7 +755,7 @@ breakhere:
                 End If
             Else
                 If Not Me.Disposing AndAlso Not Me.IsDisposed Then
-                    Me.Text = text
+                    MessageBox.Show(Me, text)
                 End If
             End If
         Catch ex As Exception
@@ -1016,7 +1016,7 @@ breakhere:
                 Case Is = "ViewLog"
                     ViewLog_Click()
                 Case Is = "Exit"
-                    End
+                    Me.Close()
                 Case Is = "About"
                     About_Click()
                 Case Is = "Events"
