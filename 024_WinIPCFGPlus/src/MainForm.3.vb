@@ -36,8 +36,6 @@ Partial Public Class MainForm
                 cmbNIC.Items.Add(Ipinfo2.AdapterDescription)
             Next i
 
-            cmbNIC.SelectedIndex = 0
-
             If cmbNIC.Items.Count > 0 Then
                 cmbNIC.SelectedIndex = 0
                 Me.BeginInvoke(New MethodInvoker(AddressOf IpGetIPv4))
