@@ -172,6 +172,19 @@ Public Class VisualTraceRouteTests
     End Sub
 
     <Fact>
+    Public Sub Job3_AServerAnswerOfZeroZeroIsNotAFoundLocation()
+        Fresh().Close()
+        Using w As New Net.WebClient()
+            w.DownloadString("http://geo.garlavo.com/geoupdate2.aspx?IPADDRESS=3325256711&CITY=Nowhere&ISP=Unknown&LATITUDE=0&LONGITUDE=0")
+        End Using
+        Dim geo As New IPGeoLocation With {.IP_Address = "198.51.100.7"}
+        geo.Resolve_IP_Address_To_Lattitude_Longitude_All_Sources()
+        Assert.False(geo.City_Info.Found)
+        Dim again As New IPGeoLocation With {.IP_Address = "198.51.100.7"}
+        Assert.False(again.Resolve_Lat_Long_FindCityByDatabase_Local())
+    End Sub
+
+    <Fact>
     Public Sub Job4_SnmpReadsEachHopsSystemGroupAfterTheTrace()
         Run("stubs/hosts/snmpd/start.sh")
         Dim f = Fresh(snmp:=True)
