@@ -351,4 +351,12 @@ Public Class VisualTraceRouteTests
         Assert.Equal("127.0.0.9", again.txtHostname.Text)
         again.Close()
     End Sub
+
+    <Fact>
+    Public Sub Start_ARunningVersionNewerThanThePublishedOneIsNotOfferedTheDownload()
+        Using d As New Dialogs(DialogResult.No)
+            mainModule.CheckVersion("1.1.0.0")
+            Assert.Empty(d.Seen)
+        End Using
+    End Sub
 End Class
