@@ -63,18 +63,21 @@ Module Errors
                 ' Append keeps earlier entries; each entry is four lines followed by a separator
                 ' row.
                 oFile = New System.IO.FileStream(UserAppData.SettingsPath & "\LogFiles\Errors\" & Mainform.Text & "\errlog.txt", FileMode.Append, FileAccess.Write)
-                oWrite = New System.IO.StreamWriter(oFile)
+                Try
+                    oWrite = New System.IO.StreamWriter(oFile)
 
-                oWrite.Write("Title: " & title & vbNewLine)
-                oWrite.Write("Message: " & msg & vbNewLine)
-                oWrite.Write("StackTrace: " & stkTrace & vbNewLine)
-                ' DateTime.Now.ToString uses the current culture, so the timestamp format varies
-                ' by locale.
-                oWrite.Write("Date/Time: " & DateTime.Now.ToString & vbNewLine)
-                oWrite.Write("================================================" & vbNewLine)
+                    oWrite.Write("Title: " & title & vbNewLine)
+                    oWrite.Write("Message: " & msg & vbNewLine)
+                    oWrite.Write("StackTrace: " & stkTrace & vbNewLine)
+                    ' DateTime.Now.ToString uses the current culture, so the timestamp format varies
+                    ' by locale.
+                    oWrite.Write("Date/Time: " & DateTime.Now.ToString & vbNewLine)
+                    oWrite.Write("================================================" & vbNewLine)
 
-                oWrite.Close()
-                oFile.Close()
+                    oWrite.Close()
+                Finally
+                    oFile.Close()
+                End Try
 
                 If NotifyUser = True Then
                     Dim ry As Integer
