@@ -36,16 +36,16 @@ Module Errors
                 Dim w As New IO.StreamWriter(fs)
                 w.Close()
                 fs.Close()
-                Dim fstream As New IO.FileStream(SettingsPath & "\LogFiles\Errors\" & mainForm.Text & "\errlog.txt", IO.FileMode.Append, IO.FileAccess.Write)
-                Dim writer As New IO.StreamWriter(fstream)
-                ' Each entry is five lines, the last a separator, added after any earlier entries.
-                writer.Write("Title: " & title & vbCrLf)
-                writer.Write("Message: " & msg & vbCrLf)
-                writer.Write("StackTrace: " & stkTrace & vbCrLf)
-                writer.Write("Date/Time: " & DateTime.Now.ToString() & vbCrLf)
-                writer.Write("================================================" & vbCrLf)
-                writer.Close()
-                fstream.Close()
+                Using fstream As New IO.FileStream(SettingsPath & "\LogFiles\Errors\" & mainForm.Text & "\errlog.txt", IO.FileMode.Append, IO.FileAccess.Write)
+                    Dim writer As New IO.StreamWriter(fstream)
+                    ' Each entry is five lines, the last a separator, added after any earlier entries.
+                    writer.Write("Title: " & title & vbCrLf)
+                    writer.Write("Message: " & msg & vbCrLf)
+                    writer.Write("StackTrace: " & stkTrace & vbCrLf)
+                    writer.Write("Date/Time: " & DateTime.Now.ToString() & vbCrLf)
+                    writer.Write("================================================" & vbCrLf)
+                    writer.Close()
+                End Using
                 If NotifyUser = True Then
                     somethingWrongEventLog = MessageBox.Show("An error occurred. Would you like to open your web browser to report this error anonymously" & vbNewLine & "Error: " & vbNewLine & msg, "garlaVo N.E.T. Error", MessageBoxButtons.YesNo, MessageBoxIcon.Error)
                     If somethingWrongEventLog = vbYes Then
