@@ -43,15 +43,15 @@ Module Errors
                 m_streamWriter.Close()
                 fs.Close()
                 ' Create a file to write to.
-                Dim fs2 As New System.IO.FileStream(SettingsPath & "\LogFiles\Errors\" & MainForm.Text & "\errlog.txt", System.IO.FileMode.Append, System.IO.FileAccess.Write)
-                Dim sw As New System.IO.StreamWriter(fs2)
-                sw.Write("Title: " & title & vbNewLine)
-                sw.Write("Message: " & msg & vbNewLine)
-                sw.Write("StackTrace: " & stkTrace & vbNewLine)
-                sw.Write("Date/Time: " & Date.Now.ToString & vbNewLine)
-                sw.Write("================================================" & vbNewLine)
-                sw.Close()
-                fs2.Close()
+                Using fs2 As New System.IO.FileStream(SettingsPath & "\LogFiles\Errors\" & MainForm.Text & "\errlog.txt", System.IO.FileMode.Append, System.IO.FileAccess.Write)
+                    Dim sw As New System.IO.StreamWriter(fs2)
+                    sw.Write("Title: " & title & vbNewLine)
+                    sw.Write("Message: " & msg & vbNewLine)
+                    sw.Write("StackTrace: " & stkTrace & vbNewLine)
+                    sw.Write("Date/Time: " & Date.Now.ToString & vbNewLine)
+                    sw.Write("================================================" & vbNewLine)
+                    sw.Close()
+                End Using
                 If NotifyUser = True Then
                     Dim AskMebox As Integer = MessageBox.Show("An error occurred. Would you like to open your web browser to report this error anonymously" & vbNewLine & "Error: " & vbNewLine & msg, "garlaVo N.E.T. Error", MessageBoxButtons.YesNo, MessageBoxIcon.Error)
                     If AskMebox = 6 Then
