@@ -33,15 +33,15 @@ Module Errors
                 f.Close()
                 fs.Close()
                 ' Each entry is five lines, ending with a separator line.
-                Dim st As New System.IO.FileStream(UserAppData.SettingsPath & "\LogFiles\Errors\" & MainForm.Text & "\errlog.txt", FileMode.Append, FileAccess.Write)
-                Dim sw As New System.IO.StreamWriter(st)
-                sw.Write("Title: " & title & vbCrLf)
-                sw.Write("Message: " & msg & vbCrLf)
-                sw.Write("StackTrace: " & stkTrace & vbCrLf)
-                sw.Write("Date/Time: " & System.DateTime.Now.ToString & vbCrLf)
-                sw.Write("================================================" & vbCrLf)
-                sw.Close()
-                st.Close()
+                Using st As New System.IO.FileStream(UserAppData.SettingsPath & "\LogFiles\Errors\" & MainForm.Text & "\errlog.txt", FileMode.Append, FileAccess.Write)
+                    Dim sw As New System.IO.StreamWriter(st)
+                    sw.Write("Title: " & title & vbCrLf)
+                    sw.Write("Message: " & msg & vbCrLf)
+                    sw.Write("StackTrace: " & stkTrace & vbCrLf)
+                    sw.Write("Date/Time: " & System.DateTime.Now.ToString & vbCrLf)
+                    sw.Write("================================================" & vbCrLf)
+                    sw.Close()
+                End Using
                 If NotifyUser Then
 
                     Dim cont As Integer = MessageBox.Show("An error occurred. Would you like to open your web browser to report this error anonymously" & vbCrLf & "Error: " & vbCrLf & msg, "garlaVo N.E.T. Error", MessageBoxButtons.YesNo, MessageBoxIcon.Error)
