@@ -46,16 +46,16 @@ Module Errors
             fsFileCreator.Close()
 
             'Now open our error log and give Error Info.
-            Dim fs As New FileStream(UserAppData.SettingsPath & "\LogFiles\Errors\" & MainForm.Text & "\errlog.txt", FileMode.Append, FileAccess.Write)
-            Dim stwWriter As New StreamWriter(fs)
+            Using fs As New FileStream(UserAppData.SettingsPath & "\LogFiles\Errors\" & MainForm.Text & "\errlog.txt", FileMode.Append, FileAccess.Write)
+                Dim stwWriter As New StreamWriter(fs)
 
-            stwWriter.Write("Title: " & title & vbNewLine)
-            stwWriter.Write("Message: " & msg & vbNewLine)
-            stwWriter.Write("StackTrace: " & stkTrace & vbNewLine)
-            stwWriter.Write("Date/Time: " & Date.Now.ToString & vbNewLine)
-            stwWriter.Write("================================================" & vbNewLine)
-            stwWriter.Close()
-            fs.Close()
+                stwWriter.Write("Title: " & title & vbNewLine)
+                stwWriter.Write("Message: " & msg & vbNewLine)
+                stwWriter.Write("StackTrace: " & stkTrace & vbNewLine)
+                stwWriter.Write("Date/Time: " & Date.Now.ToString & vbNewLine)
+                stwWriter.Write("================================================" & vbNewLine)
+                stwWriter.Close()
+            End Using
 
             If NotifyUser = True Then
                 Dim I As Integer
