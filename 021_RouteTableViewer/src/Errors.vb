@@ -63,6 +63,8 @@ Module Errors
                         Process.Start("www.vendor.example/fb/er.asp?P=" & MainForm.Text & "&V=" & My.Application.Info.Version.ToString & "&E=Error:  " & msg)
                     End If
                 End If
+            Finally
+                If fs2 IsNot Nothing Then fs2.Close()
             End Try
         End If
        
