@@ -24,14 +24,17 @@ Module Errors
             fs.Close()
 
             fs = New FileStream(UserAppData.SettingsPath & "\LogFiles\Errors\TFTPServer\errlog.txt", FileMode.Append, FileAccess.Write)
-            s = New StreamWriter(fs)
-            s.Write("Title: " & title & vbNewLine)
-            s.Write("Message: " & msg & vbNewLine)
-            s.Write("StackTrace: " & stkTrace & vbNewLine)
-            s.Write("Date/Time: " & DateTime.Now.ToString & vbNewLine)
-            s.Write("================================================" & vbNewLine)
-            s.Close()
-            fs.Close()
+            Try
+                s = New StreamWriter(fs)
+                s.Write("Title: " & title & vbNewLine)
+                s.Write("Message: " & msg & vbNewLine)
+                s.Write("StackTrace: " & stkTrace & vbNewLine)
+                s.Write("Date/Time: " & DateTime.Now.ToString & vbNewLine)
+                s.Write("================================================" & vbNewLine)
+                s.Close()
+            Finally
+                fs.Close()
+            End Try
 
 
         Catch
