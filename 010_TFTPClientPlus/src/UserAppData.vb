@@ -5,8 +5,8 @@ Public Class UserAppData
 
     Public Shared Sub Main_AppPath()
 
-        ' This is the current working directory, which depends on how the program was started.
-        AppPath = Environment.CurrentDirectory
+        ' This is the executable's folder, whatever the working directory at launch.
+        AppPath = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar)
 
         ' Find the ApplicationData folder
         Try
