@@ -5,8 +5,8 @@ Public Class UserAppData
     Public Shared SettingsPath As String
 
     Public Shared Sub Main_AppPath()
-        ' Follows the working directory at launch, not the executable's folder.
-        AppPath = Environment.CurrentDirectory
+        ' Follows the executable's folder, not the working directory at launch.
+        AppPath = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar)
         Try
             ' An unset variable gives Nothing and Count then throws, so the Catch falls back to
             ' APPDATA.
