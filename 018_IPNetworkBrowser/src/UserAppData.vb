@@ -3,8 +3,8 @@ Public Class UserAppData
     Public Shared SettingsPath As String
 
     Public Shared Sub Main_AppPath()
-        ' AppPath follows the current working directory.
-        AppPath = Environment.CurrentDirectory
+        ' AppPath follows the executable's folder.
+        AppPath = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar)
         Try
             ' If LOCALAPPDATA is unset, Count throws and the APPDATA path is used instead; if both
             ' fail, SettingsPath keeps its previous value.
