@@ -6,7 +6,7 @@ Public Class UserAppData
     ''' If neither variable is set, SettingsPath keeps its earlier value.
     ''' </summary>
     Public Shared Sub Main_AppPath()
-        AppPath = System.Environment.CurrentDirectory
+        AppPath = System.AppDomain.CurrentDomain.BaseDirectory.TrimEnd(System.IO.Path.DirectorySeparatorChar)
         Try
             ' When LOCALAPPDATA is unset, Count on Nothing throws, and that sends control to the
             ' APPDATA branch.
