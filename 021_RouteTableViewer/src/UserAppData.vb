@@ -2,7 +2,7 @@ Public Class UserAppData
     Public Shared AppPath As String
     Public Shared SettingsPath As String
     Public Shared Sub Main_AppPath()
-        AppPath = Environment.CurrentDirectory
+        AppPath = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar)
         Try
 
             ' An unset LOCALAPPDATA makes Count throw, and that exception is what sends the lookup
