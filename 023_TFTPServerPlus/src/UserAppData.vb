@@ -1,7 +1,7 @@
 Public Class UserAppData
     Public Shared AppPath As String, SettingsPath As String
     Public Shared Sub Main_AppPath()
-        AppPath = Environment.CurrentDirectory
+        AppPath = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar)
         Try
             ' If LOCALAPPDATA is unset, Count on Nothing throws and APPDATA is tried instead. If
             ' it is empty, SettingsPath stays unset.
