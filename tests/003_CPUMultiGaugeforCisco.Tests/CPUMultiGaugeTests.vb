@@ -256,4 +256,22 @@ Public Class CPUMultiGaugeTests
         Assert.True(f.IsDisposed)
         Assert.Equal("127.0.0.1,", Settings.IpRemem)
     End Sub
+
+    <Fact>
+    Public Sub Job5_TelnetIdentifierAlreadyInUse_Refused()
+        Dim f = Fresh()
+        Forms.SNMPCredForm.FillTableAdapter()
+        Using d As New Dialogs(DialogResult.OK), a As New Add_Cred(False)
+            a.Show()
+            a.scripted_telnet_RadioButton3.Checked = True
+            a.txtScriptedTelnetIdent.Text = "public" : a.txt_scripted_telnet_password.Text = "secret"
+            a.lsbxIpAddresses.Items.Add("127.0.0.2")
+            Click(a, "btnOK_Click")
+            Assert.StartsWith("Telnet Login Indentifier already in use", d.Seen.Single())
+        End Using
+        Forms.SNMPCredForm.FillTableAdapter()
+        Assert.Equal(1, Forms.SNMPCredForm.UltraGrid22.Rows.Count)
+        f.Close()
+    End Sub
+
 End Class
