@@ -274,4 +274,25 @@ Public Class CPUMultiGaugeTests
         f.Close()
     End Sub
 
+    <Fact>
+    Public Sub Job5_HostNameTiedToASetInOtherCase_NotTiedAgain()
+        Dim f = Fresh()
+        Forms.SNMPCredForm.FillTableAdapter()
+        Using a As New Add_Cred(False)
+            a.Show()
+            a.RadioButton1.Checked = True
+            a.txtCommunity.Text = "private"
+            a.lsbxIpAddresses.Items.Add("Router1")
+            Click(a, "btnOK_Click")
+        End Using
+        Forms.SNMPCredForm.FillTableAdapter()
+        Using d As New Dialogs(DialogResult.OK), ip As New IPAssociateForm()
+            ip.Show()
+            ip.optsetipadd.CheckedIndex = 2
+            ip.txtIPaddress.Text = "router1"
+            Click(ip, "btnOk_Click")
+            Assert.StartsWith("IP Address already associated", d.Seen.Single())
+        End Using
+        f.Close()
+    End Sub
 End Class
