@@ -22,8 +22,15 @@ Module SNMPModule
             ' would miss the associated row.
             Ipadd = Trim(Ipadd)
             LoggingForm.LogData("Determining is " & Ipadd.ToString & " has associated credential set")
-            ' The first row listing this address wins, whatever its type, including telnet rows.
+            ' The first row listing this address wins; a telnet row found so falls back to the default.
             Dim CredRowIndex = GetSNMPcredRowIndex(Ipadd)
+            If CredRowIndex <> -1 Then
+                Select Case CType(SNMPCredForm.UltraGrid22.Rows(CredRowIndex).Cells("Type").Value, String)
+                    Case "SNMP v1&2 (Community String)", "SNMP Version 3"
+                    Case Else
+                        CredRowIndex = -1
+                End Select
+            End If
             'If no associated credentials was found then load the default
             If CredRowIndex = -1 Then
                 LoggingForm.LogData(Ipadd.ToString & " doesn not have an associated credential set, Loading Default")
@@ -138,13 +145,12 @@ Module SNMPModule
     ''' </summary>
     Function sqlDoCommand(ByVal sqlcmd As String) As ArrayList
 
-        Dim sqlcon As New SQLiteConnection()
+        Using sqlcon As New SQLiteConnection()
         sqlcon.ConnectionString = My.Settings.ConnectionString
         sqlcon.Open()
-        Dim sqlcomm As SQLiteCommand = sqlcon.CreateCommand
+        Using sqlcomm As SQLiteCommand = sqlcon.CreateCommand
         sqlcomm.CommandText = sqlcmd
-        Dim sqlreader As SQLiteDataReader
-        sqlreader = sqlcomm.ExecuteReader
+        Using sqlreader As SQLiteDataReader = sqlcomm.ExecuteReader
 
 
         Dim Return_Table As New ArrayList
@@ -158,6 +164,9 @@ Module SNMPModule
             Return_Table.Add(tmprow)
         End While
         Return Return_Table
+        End Using
+        End Using
+        End Using
     End Function
 
     Function GetSNMPcredRowIndex(ByVal IPaddress As String) As Integer
