@@ -14,8 +14,15 @@ Module SNMPModule
             Ipadd = Trim(Ipadd)
             'Logging
             LoggingForm.LogData("Determining is " + Ipadd.ToString + " has associated credential set")
-            ' Unlike getassocCredential, this search does not skip Scripted Telnet rows.
+            ' Unlike getassocCredential, this search does not skip Scripted Telnet rows; such a row falls back to the default.
             ICred = GetSNMPcredRowIndex(Ipadd)
+            If ICred <> -1 Then
+                Select Case CStr(SNMPCredForm.UltraGrid22.Rows(ICred).Cells("Type").Value)
+                    Case "SNMP v1&2 (Community String)", "SNMP Version 3"
+                    Case Else
+                        ICred = -1
+                End Select
+            End If
 
             If ICred = -1 Then 'Address doesn't have an associated credential set, us default
                 'Logging
@@ -140,16 +147,14 @@ Module SNMPModule
     ''' rows returns an empty list.
     ''' </summary>
     Public Function sqlDoCommand(ByVal sqlcmd As String) As ArrayList
-        Dim myConnection As New Data.SQLite.SQLiteConnection
+        Using myConnection As New Data.SQLite.SQLiteConnection
         myConnection.ConnectionString = My.Settings.ConnectionString
         myConnection.Open()
-        Dim oSqlCmd As Data.SQLite.SQLiteCommand
-        oSqlCmd = myConnection.CreateCommand
+        Using oSqlCmd As Data.SQLite.SQLiteCommand = myConnection.CreateCommand
         With oSqlCmd
             .CommandText = sqlcmd
         End With
-        Dim myData As Data.SQLite.SQLiteDataReader
-        myData = oSqlCmd.ExecuteReader(Data.CommandBehavior.Default)
+        Using myData As Data.SQLite.SQLiteDataReader = oSqlCmd.ExecuteReader(Data.CommandBehavior.Default)
 
         Dim alRows As New ArrayList
         Dim i As Integer
@@ -162,6 +167,9 @@ Module SNMPModule
             alRows.Add(alCols)
         End While
         Return alRows
+        End Using
+        End Using
+        End Using
     End Function
     ''' <summary>
     ''' Returns the first row whose comma-separated AssociatedIPAdress list holds the address,
