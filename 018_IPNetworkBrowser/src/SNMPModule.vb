@@ -27,6 +27,13 @@ Module SNMPModule
             LoggingForm.LogData("Determining is " & Ipadd.ToString & " has associated credential set")
             ' A credential tied to this exact address takes precedence over the saved default.
             SelectedRow = GetSNMPcredRowIndex(Ipadd)
+            If SelectedRow <> -1 Then
+                Select Case CStr(SNMPCredForm.UltraGrid22.Rows(SelectedRow).Cells("Type").Value)
+                    Case "SNMP v1&2 (Community String)", "SNMP Version 3"
+                    Case Else
+                        SelectedRow = -1
+                End Select
+            End If
             'check for valid credentials
             If SelectedRow = -1 Then
                 LoggingForm.LogData(Ipadd.ToString & " doesn not have an associated credential set, Loading Default")
@@ -139,16 +146,15 @@ Module SNMPModule
     ''' </summary>
     Public Function sqlDoCommand(ByVal sqlcmd As String) As ArrayList
 
-        Dim db_connection1 As New SQLiteConnection
+        Using db_connection1 As New SQLiteConnection
         db_connection1.ConnectionString = My.Settings.ConnectionString
 
         db_connection1.Open()
-        Dim db_command1 As SQLiteCommand
-        db_command1 = db_connection1.CreateCommand()
+        Using db_command1 As SQLiteCommand = db_connection1.CreateCommand()
 
         db_command1.CommandText = sqlcmd
 
-        Dim db_reader1 As SQLiteDataReader = db_command1.ExecuteReader()
+        Using db_reader1 As SQLiteDataReader = db_command1.ExecuteReader()
 
         Dim QueryArrayList As New ArrayList()
         'Loop until all data has been read
@@ -165,6 +171,9 @@ Module SNMPModule
             QueryArrayList.Add(Temp)
         End While
         Return QueryArrayList
+        End Using
+        End Using
+        End Using
     End Function
 
     ''' <summary>
