@@ -15,6 +15,13 @@ Module SNMPModule
             Ipadd = Trim(Ipadd)
             LoggingForm.LogData("Determining is " & Ipadd.ToString & " has associated credential set")
             SNMPcredindex = GetSNMPcredRowIndex(Ipadd)
+            If SNMPcredindex <> -1 Then
+                Select Case CStr(SNMPCredForm.UltraGrid22.Rows(SNMPcredindex).Cells("Type").Value)
+                    Case "SNMP v1&2 (Community String)", "SNMP Version 3"
+                    Case Else
+                        SNMPcredindex = -1
+                End Select
+            End If
             If SNMPcredindex = -1 Then
                 LoggingForm.LogData(Ipadd.ToString & " doesn not have an associated credential set, Loading Default")
                 SNMPcredindex = GetDefaultSNMPCredRowIndex()
@@ -121,15 +128,13 @@ Module SNMPModule
     ''' </summary>
     Public Function sqlDoCommand(ByVal sqlcmd As String) As ArrayList
 
-        Dim dbconn As New System.Data.SQLite.SQLiteConnection
+        Using dbconn As New System.Data.SQLite.SQLiteConnection
         dbconn.ConnectionString = My.Settings.ConnectionString
         dbconn.Open()
-        Dim RawCmd As System.Data.SQLite.SQLiteCommand
-        RawCmd = dbconn.CreateCommand()
+        Using RawCmd As System.Data.SQLite.SQLiteCommand = dbconn.CreateCommand()
         RawCmd.CommandText = sqlcmd
 
-        Dim dbreader As System.Data.SQLite.SQLiteDataReader
-        dbreader = RawCmd.ExecuteReader(CommandBehavior.Default)
+        Using dbreader As System.Data.SQLite.SQLiteDataReader = RawCmd.ExecuteReader(CommandBehavior.Default)
         Dim dbDataArray As New ArrayList
         While dbreader.Read
             Dim rdata As New ArrayList
@@ -139,6 +144,9 @@ Module SNMPModule
             dbDataArray.Add(rdata)
         End While
         Return dbDataArray
+        End Using
+        End Using
+        End Using
     End Function
     ''' <summary>
     ''' AssociatedIPAdress holds comma-separated addresses. Each entry must equal the address,
