@@ -136,6 +136,18 @@ Public Class ProxyPingTests
     End Sub
 
     <Fact>
+    Public Sub Job1_ATargetNameThatDoesNotResolveEndsTheRun()
+        Hosts()
+        Dim f = Fresh()
+        AddCommunity("private", "127.0.0.1")
+        f.txtproxyIP.Text = "127.0.0.1"
+        f.txtdesthost.Text = "nosuchhost.invalid"
+        Click(f, "UltraButton1_Click")
+        Assert.Equal("Ping|False|0", f.btnPing.Text & "|" & MainForm.doping & "|" & f.UltraGrid1.Rows.Count)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub Job2_TelnetProxyPingThroughTheRoutersLogin()
         Hosts()
         Dim f = Fresh()
