@@ -148,6 +148,20 @@ Public Class ProxyPingTests
     End Sub
 
     <Fact>
+    Public Sub Job1_StopWorksAfterTheTargetWasEditedToAnInvalidAddress()
+        Dim f = Fresh()
+        MainForm.doping = True
+        f.btnPing.Text = "Stop"
+        f.txtdesthost.Text = ""
+        Using d As New Dialogs(DialogResult.OK)
+            Click(f, "UltraButton1_Click")
+            Assert.Empty(d.Seen)
+        End Using
+        Assert.Equal("Ping|False", f.btnPing.Text & "|" & MainForm.doping)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub Job2_TelnetProxyPingThroughTheRoutersLogin()
         Hosts()
         Dim f = Fresh()
