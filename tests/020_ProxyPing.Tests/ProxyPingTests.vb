@@ -162,6 +162,25 @@ Public Class ProxyPingTests
     End Sub
 
     <Fact>
+    Public Sub SetSNMPUsesTheDefaultSetForAProxyListedOnlyOnATelnetSet()
+        Dim f = Fresh()
+        AddCommunity("private", "127.0.0.9")
+        SNMPLoadSaveModule.SaveDefaultSNMP("private")
+        AddSet(Sub(a)
+                   a.scripted_telnet_RadioButton3.Checked = True
+                   a.txtScriptedTelnetIdent.Text = "router-telnet"
+                   a.txt_scripted_telnet_username.Text = "netadmin"
+                   a.txt_scripted_telnet_password.Text = "telnetpass"
+                   a.lsbxIpAddresses.Items.Add("127.0.0.1")
+               End Sub)
+        Using mgr As New Snmpmgr()
+            SNMPModule.SetSNMP(mgr, "127.0.0.1")
+            Assert.Equal("private", mgr.Community)
+        End Using
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub Job2_TelnetProxyPingThroughTheRoutersLogin()
         Hosts()
         Dim f = Fresh()
