@@ -149,6 +149,12 @@ Public Class DNSWhoIsPlusTests
     End Sub
 
     <Fact>
+    Public Sub HostCheckKeepsAWholeCountryDomain()
+        f.HostCheck("www.example.co.uk")
+        Assert.Equal("example.co.uk", MainForm.HostCheckout)
+    End Sub
+
+    <Fact>
     Public Sub TheSeparatorCannotBeChosen()
         f.cmbNetWhoIsServer.SelectedIndex = 3
         Assert.Equal(2, f.cmbNetWhoIsServer.SelectedIndex)
