@@ -214,6 +214,15 @@ Public Class DNSWhoIsPlusTests
     End Sub
 
     <Fact>
+    Public Sub CopyWithNoResultsCopiesNothing()
+        f.txtdisplayinfo.Text = ""
+        Using d As New Dialogs(DialogResult.OK)
+            Click(f, "btnCopy_Click")
+            Assert.Empty(d.Seen)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ExportWritesThePingLineAndTheResults()
         Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".txt")
         f.lblPing.Text = "ping line"
