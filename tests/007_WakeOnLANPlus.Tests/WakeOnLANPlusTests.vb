@@ -180,6 +180,19 @@ Public Class WakeOnLANPlusTests
     End Sub
 
     <Fact>
+    Public Sub WakeOfARowWithABadMacShowsNoSuccess()
+        f.txtIPadd.Text = "127.0.0.9"
+        f.txtHostName.Text = "badmac.example"
+        f.txtMAC.Text = "00:11:22"
+        CallMember(f, "AddRow")
+        Check(2)
+        Using d As New Dialogs(DialogResult.OK)
+            Click(f, "btnWake_Click")
+            Assert.Empty(d.Seen)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub WakeAllWakesEveryCompleteRowAndNamesTheHosts()
         f.txtIPadd.Text = "127.0.0.9"
         f.txtHostName.Text = "nomac.example"
