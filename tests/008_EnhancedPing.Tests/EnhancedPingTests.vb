@@ -203,6 +203,18 @@ Public Class EnhancedPingTests
     End Sub
 
     <Fact>
+    Public Sub ABadDelayThenCancelChangesNoSetting()
+        Using s As New SettingsForm()
+            s.Show()
+            s.txtpingdelay.Text = "soon"
+            s.txtpingTimeout.Text = "900"
+            Click(s, "UltraButton1_Click")
+            Click(s, "btnCancel_Click")
+        End Using
+        Assert.Equal(1000, settings.timeout)
+    End Sub
+
+    <Fact>
     Public Sub ToolsAboutFeedbackContentsAndExit()
         Using d As New Dialogs(DialogResult.OK, DialogResult.No)
             f.UltraToolbarsManager1.PerformToolClick("About")
