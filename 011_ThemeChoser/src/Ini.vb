@@ -36,6 +36,7 @@ Public Class INI
                     ' a column was removed.
                     DS.Tables(Category).Columns.Remove(Field)
                     DS.WriteXml(mXmlFile, XmlWriteMode.WriteSchema)
+                    Return True
                 End If
             End If
         Catch ex As Exception
@@ -64,6 +65,7 @@ Public Class INI
                 DS.Tables(Category).Rows(0)(Field) = Value
             End If
             DS.WriteXml(mXmlFile, XmlWriteMode.WriteSchema)
+            Return True
         Catch ex As Exception
             WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source)
         End Try
@@ -76,9 +78,9 @@ Public Class INI
             If Dir(XmlFile) = "" Then
                 DS.WriteXml(XmlFile, XmlWriteMode.WriteSchema)
             End If
-            mXmlFile = XmlFile
             ' ReadSchema restores the tables and column types saved by WriteSchema.
             DS.ReadXml(XmlFile, XmlReadMode.ReadSchema)
+            mXmlFile = XmlFile
         Catch ex As Exception
             WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source)
         End Try
