@@ -31,6 +31,7 @@ Public Class INI
                 If DS.Tables(Category).Columns.Contains(Field) Then
                     DS.Tables(Category).Columns.Remove(Field)
                     DS.WriteXml(mXmlFile, XmlWriteMode.WriteSchema)
+                    Return True
                 End If
             End If
         Catch ex As Exception
@@ -59,6 +60,7 @@ Public Class INI
             End If
             ' Every write rewrites the whole file.
             DS.WriteXml(mXmlFile, XmlWriteMode.WriteSchema)
+            Return True
         Catch ex As Exception
             WriteToErrorLog(ex)
         End Try
@@ -71,8 +73,8 @@ Public Class INI
             If Dir(XmlFile) = "" Then
                 DS.WriteXml(XmlFile, XmlWriteMode.WriteSchema)
             End If
-            mXmlFile = XmlFile
             DS.ReadXml(XmlFile, XmlReadMode.ReadSchema)
+            mXmlFile = XmlFile
         Catch ex As Exception
             WriteToErrorLog(ex)
         End Try
