@@ -32,6 +32,7 @@ Public Class INI
 
             DS.Tables(Category).Columns.Remove(Field)
             DS.WriteXml(mXmlFile, XmlWriteMode.WriteSchema)
+            Return True
 
         Catch ex As Exception
             WriteToErrorLog(ex)
@@ -56,6 +57,7 @@ Public Class INI
                 DS.Tables(Category).Rows(0).Item(Field) = Value
             End If
             DS.WriteXml(mXmlFile, XmlWriteMode.WriteSchema)
+            Return True
         Catch ex As Exception
             WriteToErrorLog(ex)
         End Try
@@ -66,8 +68,8 @@ Public Class INI
             If Dir(XmlFile) = "" Then
                 DS.WriteXml(XmlFile, XmlWriteMode.WriteSchema)
             End If
-            mXmlFile = XmlFile
             DS.ReadXml(XmlFile, XmlReadMode.ReadSchema)
+            mXmlFile = XmlFile
         Catch ex As Exception
             WriteToErrorLog(ex)
         End Try
