@@ -78,9 +78,10 @@ Public Class INI
             ' When the file is missing, an empty DataSet is written first so ReadXml has a
             ' file to open.
             If Dir(XmlFile) = "" Then DS.WriteXml(XmlFile, XmlWriteMode.WriteSchema)
-            ' The path is set before reading, so writes still target it if the read fails.
-            mXmlFile = XmlFile
+            ' The path is set only after reading, so a failed read does not let a write
+            ' replace the file.
             DS.ReadXml(XmlFile, XmlReadMode.ReadSchema)
+            mXmlFile = XmlFile
         Catch ex As Exception
             WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source)
         End Try
