@@ -194,7 +194,7 @@ Public Class IPConverterTests
 
     <Fact>
     Public Sub Ipv6CheckAtStartIsSavedOnceIPv6IsFound()
-        Dim ipv6 As Boolean = Net.NetworkInformation.NetworkInterface.GetAllNetworkInterfaces()(0).Supports(Net.NetworkInformation.NetworkInterfaceComponent.IPv6)
+        Dim ipv6 As Boolean = Net.NetworkInformation.NetworkInterface.GetAllNetworkInterfaces().Any(Function(n) n.NetworkInterfaceType <> Net.NetworkInformation.NetworkInterfaceType.Loopback AndAlso n.Supports(Net.NetworkInformation.NetworkInterfaceComponent.IPv6))
         IP_Converter.My.MySettings.Default.Ipv6Installed = 0
         Using d As New Dialogs(DialogResult.OK), g As New MainForm()
             g.Show()
