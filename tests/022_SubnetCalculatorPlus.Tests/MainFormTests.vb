@@ -272,11 +272,11 @@ Public Class MainFormTests
             Assert.StartsWith("About", d.Seen(1))
             Assert.StartsWith("Submit Feedback?", d.Seen(2))
         End Using
-        Dim nic = Net.NetworkInformation.NetworkInterface.GetAllNetworkInterfaces()(0)
+        Dim ipv6 As Boolean = Net.NetworkInformation.NetworkInterface.GetAllNetworkInterfaces().Any(Function(n) n.NetworkInterfaceType <> Net.NetworkInformation.NetworkInterfaceType.Loopback AndAlso n.Supports(Net.NetworkInformation.NetworkInterfaceComponent.IPv6))
         Using d As New Dialogs(DialogResult.OK)
             f.UltraTabControl1.Tabs(1).Selected = True
             Application.DoEvents()
-            Assert.Equal(If(nic.Supports(Net.NetworkInformation.NetworkInterfaceComponent.IPv6), 0, 1), d.Seen.Count)
+            Assert.Equal(If(ipv6, 0, 1), d.Seen.Count)
         End Using
         f.Close()
     End Sub
