@@ -270,4 +270,19 @@ Public Class IPConverterTests
         Dim config As String = IO.Directory.GetFiles(data, "user.config", IO.SearchOption.AllDirectories).Single()
         Assert.DoesNotContain("<value>1<", IO.File.ReadAllText(config))
     End Sub
+
+    <Fact>
+    Public Sub ASettingsFileHeldByAnotherToolAtStartKeepsItsSettings()
+        ' The start reads the style as mainModule does while another tool has Settings.xml open: the
+        ' default that GetSettings then writes must not replace the stored settings.
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xml")
+        Dim ini As New INI(file)
+        ini.WriteSettings("General", "AppStyle", "RedPlanet.isl", GetType(String))
+        Using New IO.FileStream(file, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None)
+            ini = New INI(file)
+        End Using
+        ini.GetSettings("General", "AppStyle", "NR4Blue.isl", GetType(String))
+        Assert.Equal("RedPlanet.isl", New INI(file).GetSettings("General", "AppStyle", "NR4Blue.isl", GetType(String)))
+        IO.File.Delete(file)
+    End Sub
 End Class
