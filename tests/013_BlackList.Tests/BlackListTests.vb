@@ -375,4 +375,15 @@ Public Class BlackListTests
         f.Close()
     End Sub
 
+    <Fact>
+    Public Sub TheStartOffersOnlyANewerPublishedVersion()
+        ' The download site (stubs/hosts/update) publishes 1.0.8.0.
+        Using d As New Dialogs(DialogResult.No)
+            mainModule.CheckVersion("1.1.0.0")
+            Assert.Empty(d.Seen)
+            mainModule.CheckVersion("1.0.7.9")
+            Assert.StartsWith("Newer Version of N.E.T. Standard Available", d.Seen.Single())
+        End Using
+    End Sub
+
 End Class
