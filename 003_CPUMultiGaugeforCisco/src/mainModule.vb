@@ -136,8 +136,6 @@ Module mainModule
                 System.IO.Directory.CreateDirectory(SPath & "\Traceroute\googleearth")
                 System.IO.Directory.CreateDirectory(SPath & "\Traceroute\googlemap")
                 System.IO.Directory.CreateDirectory(SPath & "\Traceroute\microsoftvisualearth")
-                '- Create a txt file so we don't run this routine again.
-                System.IO.File.Create(SPath & "\" & AppDataMark.ToString & ".txt").Close()
                 '-- Copy default GlobalSettings Folder To SettingsPath.
                 '- Copy Apsstyle.xml
                 System.IO.File.Copy(STAPath & "\GlobalSettings\Apsstyle.xml", SPath & "\GlobalSettings\Apsstyle.xml", True)
@@ -171,6 +169,8 @@ Module mainModule
                 System.IO.File.Copy(STAPath & "\Traceroute\microsoftvisualearth\MVE_FORMLOAD.html", SPath & "\Traceroute\microsoftvisualearth\MVE_FORMLOAD.html", True)
                 System.IO.File.Copy(STAPath & "\Traceroute\microsoftvisualearth\MVE_Start.html", SPath & "\Traceroute\microsoftvisualearth\MVE_Start.html", True)
                 System.IO.File.Copy(STAPath & "\Traceroute\microsoftvisualearth\MVEMapBase.txt", SPath & "\Traceroute\microsoftvisualearth\MVEMapBase.txt", True)
+                '- Create a txt file so we don't run this routine again.
+                System.IO.File.Create(SPath & "\" & AppDataMark.ToString & ".txt").Close()
             End If
         Catch ex As Exception
             Errors.WriteToErrorLog(ex, False)
