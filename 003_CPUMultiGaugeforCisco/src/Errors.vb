@@ -101,6 +101,7 @@ Public Class INI
             If Not DS.Tables(Category).Columns.Contains(Field) Then Exit Function
             DS.Tables(Category).Columns.Remove(Field)
             DS.WriteXml(mXmlFile, XmlWriteMode.WriteSchema)
+            Return True
         Catch ex As Exception
             WriteToErrorLog(ex)
         End Try
@@ -127,6 +128,7 @@ Public Class INI
 
             ' Every write rewrites the whole file.
             DS.WriteXml(mXmlFile, XmlWriteMode.WriteSchema)
+            Return True
         Catch ex As Exception
             WriteToErrorLog(ex)
         End Try
@@ -136,9 +138,9 @@ Public Class INI
             ' Dir returns an empty string when no file exists, so an empty file is written first
             ' for ReadXml to load.
             If Dir(XmlFile, FileAttribute.Normal) = "" Then DS.WriteXml(XmlFile, XmlWriteMode.WriteSchema)
-            mXmlFile = XmlFile
 
             DS.ReadXml(XmlFile, XmlReadMode.ReadSchema)
+            mXmlFile = XmlFile
         Catch ex As Exception
             WriteToErrorLog(ex)
         End Try
