@@ -64,6 +64,7 @@ Public Class INI
         If Not DS.Tables(Category).Columns.Contains(Field) Then Exit Function
         DS.Tables(Category).Columns.Remove(Field)
         DS.WriteXml(mXmlFile, XmlWriteMode.WriteSchema)
+        Return True
     End Function
     Function WriteSettings(ByVal Category As String, ByVal Field As String, ByVal Value As Object, ByVal xDataType As Type) As Boolean
         If Not DS.Tables.Contains(Category) Then
@@ -86,6 +87,7 @@ Public Class INI
         ' The whole DataSet is rewritten with its schema, so the column types come back when the
         ' constructor reads with ReadSchema.
         DS.WriteXml(mXmlFile, XmlWriteMode.WriteSchema)
+        Return True
     End Function
     Sub New(ByVal XmlFile As String)
         ' An empty DataSet is written first so that ReadXml below has a file to load.
