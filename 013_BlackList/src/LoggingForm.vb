@@ -105,7 +105,7 @@ Public Class LoggingForm
 
     Private Sub btncopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btncopy.Click
         Clipboard.Clear()
-        Clipboard.SetText(txtLog.Text)
+        If txtLog.Text <> "" Then Clipboard.SetText(txtLog.Text)
         MessageBox.Show("Log succesfully copied to clipboard.", "Log Coppied", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
