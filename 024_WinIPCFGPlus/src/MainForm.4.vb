@@ -68,6 +68,8 @@ Partial Public Class MainForm
             e.Graphics.DrawString(PT, fw, Brushes.Black, 300, 0)
             e.Graphics.DrawString(PE, f, Brushes.Black, 150, 100)
             e.Graphics.DrawString(PC, f, Brushes.Black, 0, 0)
+            f.Dispose()
+            fw.Dispose()
 
 
         Catch ex As Exception
@@ -116,6 +118,8 @@ Partial Public Class MainForm
             e.Graphics.DrawString(PT, fw, Brushes.Black, 300, 0)
             e.Graphics.DrawString(PE, f, Brushes.Black, 150, 100)
             e.Graphics.DrawString(PC, f, Brushes.Black, 0, 0)
+            f.Dispose()
+            fw.Dispose()
 
 
         Catch ex As Exception
@@ -185,6 +189,8 @@ Partial Public Class MainForm
             e.Graphics.DrawString(PT, fw, Brushes.Black, 300, 0)
             e.Graphics.DrawString(PE, f, Brushes.Black, 150, 100)
             e.Graphics.DrawString(PC, f, Brushes.Black, 0, 0)
+            f.Dispose()
+            fw.Dispose()
 
 
         Catch ex As Exception
