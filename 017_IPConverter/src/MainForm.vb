@@ -799,7 +799,7 @@ Public Class MainForm
                 System.IO.Directory.CreateDirectory(Application.UserAppDataPath & "\print\")
             End If
 
-            Dim fs As New FileStream(Application.UserAppDataPath & "\print\Current.txt", FileMode.OpenOrCreate, FileAccess.ReadWrite)
+            Dim fs As New FileStream(Application.UserAppDataPath & "\print\Current.txt", FileMode.Create, FileAccess.ReadWrite)
             Dim sw As New StreamWriter(fs)
 
             Dim copyText As String
@@ -841,6 +841,10 @@ Public Class MainForm
             e.Graphics.DrawString(PrintStringHeader, boldfont, Brushes.Black, 300, 0)
             e.Graphics.DrawString(PrintString, normfont, Brushes.Black, 80, 80)
             e.Graphics.DrawString(PrintStringFooter, normfont, Brushes.Black, 0, 0)
+            normfont.Dispose()
+            boldfont.Dispose()
+            PrintBorderImage.Dispose()
+            PrintHeaderImage.Dispose()
 
         Catch ex As Exception
             WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
