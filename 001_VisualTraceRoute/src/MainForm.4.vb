@@ -34,6 +34,8 @@ Partial Public Class MainForm
                 o_PrintPreviewDialog.ShowDialog()
                 o_PrintPreviewDialog.Document.Print()
             End If
+            PrintOptForm.Dispose()
+            o_PrintPreviewDialog.Dispose()
 
             Return
 
