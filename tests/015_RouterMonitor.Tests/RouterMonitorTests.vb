@@ -229,6 +229,19 @@ Public Class RouterMonitorTests
     End Sub
 
     <Fact>
+    Public Sub Job5_ValueTypedWithItsUnit_IsSavedAsItsNumber()
+        Dim f = Fresh()
+        Using WhenShown(Of MonitorSettingsForm)(Sub(d)
+                                                     d.txtMonFreq.Text = "5 sec"
+                                                     d.btnOK.PerformClick()
+                                                 End Sub)
+            Tool(f, "Settings")
+        End Using
+        Assert.Equal(5, Settings.MonFreq)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub Job6_DisabledAlertsOnlyLog()
         Dim f = Fresh()
         f.chkDesktopNote.Checked = True
