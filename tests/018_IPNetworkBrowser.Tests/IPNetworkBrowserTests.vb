@@ -185,6 +185,19 @@ Public Class IPNetworkBrowserTests
     End Sub
 
     <Fact>
+    Public Sub Job3_OpenShareWithAnUnderscoreInItsName_AsksFirst()
+        Dim f = Fresh()
+        Dim m = f.IPToLong("127.0.0.1").ToString
+        Dim folders = f.trvMain.Nodes.Add(m, "127.0.0.1").Nodes.Add(m & "Shared", "Shared").Nodes.Add(m & "SharedFolders", "Shared Folders")
+        f.trvMain.ActiveNode = folders.Nodes.Add(m & "_Team_Docs", "Team_Docs")
+        Using d As New Dialogs(DialogResult.No)
+            CallMember(f, "trvMain_MouseDoubleClick", f.trvMain, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
+            Assert.StartsWith("Navigate to Selected folder", d.Seen.Single())
+        End Using
+        Done(f)
+    End Sub
+
+    <Fact>
     Public Sub Job4_Copy_PutsTheSelectedNodesTextOnTheClipboard()
         Dim f = Fresh()
         ScanDevice(f, "127.0.1.2")
