@@ -22,6 +22,7 @@ Partial Public Class MainForm
     ''' it.
     ''' </summary>
     Public Sub GetipNetToPhysicalEntryMib(ByVal IPAddress As String)
+        Dim snmp As nsoftware.IPWorksSSNMP.Snmpmgr = Nothing
         Try
 
             Dim t As New Integer
@@ -32,7 +33,7 @@ Partial Public Class MainForm
 
             Dim foundName As Boolean = False
 
-            Dim snmp As New nsoftware.IPWorksSSNMP.Snmpmgr
+            snmp = New nsoftware.IPWorksSSNMP.Snmpmgr
             setipv(snmp)
             SNMPModule.SetSNMP(snmp, IPAddress)
             Dim nodekey As String = IPToLong(IPAddress)
@@ -203,10 +204,15 @@ Partial Public Class MainForm
             If foundName = True Then Exit Sub
         Catch ex As Exception
             Errors.WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, False)
+        Finally
+            If snmp IsNot Nothing Then
+                snmp.Dispose()
+            End If
         End Try
     End Sub
     ' GET IPv6 NETTOMEDIATABLE MIBDATA
     Public Sub Getipv6NetToMediaTableMib(ByVal IPAddress As String)
+        Dim snmp As nsoftware.IPWorksSSNMP.Snmpmgr = Nothing
         Try
             Dim t As New Integer
             Dim objnext As String = IPToLong(IPAddress).ToString + "-" + "0"
@@ -216,7 +222,7 @@ Partial Public Class MainForm
 
             Dim foundName As Boolean = False
 
-            Dim snmp As New nsoftware.IPWorksSSNMP.Snmpmgr
+            snmp = New nsoftware.IPWorksSSNMP.Snmpmgr
             setipv(snmp)
 
             System.Windows.Forms.Application.DoEvents()
@@ -367,6 +373,10 @@ Partial Public Class MainForm
             End If
         Catch ex As Exception
             Errors.WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
+        Finally
+            If snmp IsNot Nothing Then
+                snmp.Dispose()
+            End If
         End Try
     End Sub
 
@@ -375,6 +385,7 @@ Partial Public Class MainForm
     ''' IPToLong(IPAddress).
     ''' </summary>
     Public Sub GetipAdEntryMib(ByVal IPAddress As String)
+        Dim snmp As nsoftware.IPWorksSSNMP.Snmpmgr = Nothing
         Try
             Dim t As New Integer
             Dim objnext As String = IPToLong(IPAddress).ToString + "-" + "0"
@@ -384,7 +395,7 @@ Partial Public Class MainForm
 
             Dim foundName As Boolean = False
 
-            Dim snmp As New nsoftware.IPWorksSSNMP.Snmpmgr
+            snmp = New nsoftware.IPWorksSSNMP.Snmpmgr
             setipv(snmp)
 
             System.Windows.Forms.Application.DoEvents()
@@ -466,6 +477,10 @@ Partial Public Class MainForm
             If foundName = True Then Exit Sub
         Catch ex As Exception
             Errors.WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, False)
+        Finally
+            If snmp IsNot Nothing Then
+                snmp.Dispose()
+            End If
         End Try
     End Sub
 #End Region
