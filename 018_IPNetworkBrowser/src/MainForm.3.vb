@@ -20,6 +20,7 @@ Partial Public Class MainForm
     ''' </summary>
     Sub Getipv6AdEntryMib(IPAddress As String)
 
+        Dim snmp As nsoftware.IPWorksSSNMP.Snmpmgr = Nothing
         Try
 
             Dim childTreeNodeKey As String = IPToLong(IPAddress).ToString() + "-" + "0"
@@ -27,7 +28,7 @@ Partial Public Class MainForm
             Dim isPropertyCategoryAdded As Boolean = False
 
 
-            Dim snmp As New nsoftware.IPWorksSSNMP.Snmpmgr
+            snmp = New nsoftware.IPWorksSSNMP.Snmpmgr
 
             setipv(snmp)
 
@@ -211,6 +212,10 @@ Partial Public Class MainForm
 
             ' Any exception ends this walk and is logged; it is not rethrown to the caller.
             Errors.WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, False)
+        Finally
+            If snmp IsNot Nothing Then
+                snmp.Dispose()
+            End If
         End Try
     End Sub
 
@@ -220,13 +225,14 @@ Partial Public Class MainForm
     ''' </summary>
     Sub GetrptrRptrInfoMib(IPAddress As String)
 
+        Dim snmp As nsoftware.IPWorksSSNMP.Snmpmgr = Nothing
         Try
 
             Dim childTreeNodeKey As String = IPToLong(IPAddress).ToString() + "-" + "0"
             Dim propertyNodeKey As String
             Dim isPropertyCategoryAdded As Boolean = False
 
-            Dim snmp As New nsoftware.IPWorksSSNMP.Snmpmgr
+            snmp = New nsoftware.IPWorksSSNMP.Snmpmgr
             setipv(snmp)
 
             SNMPModule.SetSNMP(snmp, IPAddress)
@@ -390,6 +396,10 @@ Partial Public Class MainForm
             ' Any exception, including a missing device node, ends this walk and is logged without
             ' being rethrown.
             Errors.WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, False)
+        Finally
+            If snmp IsNot Nothing Then
+                snmp.Dispose()
+            End If
         End Try
     End Sub
 
