@@ -21,13 +21,14 @@ Partial Public Class MainForm
     ''' performscan makes it return early.
     ''' </summary>
     Public Sub GetUDPTableMib(ByVal IPAddress As String)
+        Dim snmpClient As Snmpmgr = Nothing
         Try
             Dim i As Integer
             Dim NextinTreeView3 As String
 
             Dim RS As String
             Dim t2 As Boolean = False
-            Dim snmpClient As New Snmpmgr
+            snmpClient = New Snmpmgr
             Dim x As Integer
             Dim adapternode As String
             Dim original As String
@@ -121,6 +122,10 @@ Partial Public Class MainForm
             End If
         Catch ex As Exception
             WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, False)
+        Finally
+            If snmpClient IsNot Nothing Then
+                snmpClient.Dispose()
+            End If
         End Try
     End Sub
 
@@ -131,6 +136,7 @@ Partial Public Class MainForm
     ''' skipped.
     ''' </summary>
     Public Sub GetifXEntryTableMib(ByVal IPAddress As String)
+        Dim snmpClient As Snmpmgr = Nothing
         Try
             Dim unk As String
             Dim l As Integer
@@ -140,7 +146,7 @@ Partial Public Class MainForm
             Dim original As String
             Dim NextinTreeView3 As String
             Dim TS As Boolean = False
-            Dim snmpClient As New Snmpmgr
+            snmpClient = New Snmpmgr
             setipv(snmpClient)
             SetSNMP(snmpClient, IPAddress)
             original = IPToLong(IPAddress)
@@ -297,6 +303,10 @@ Partial Public Class MainForm
 
         Catch ex As Exception
             WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, False)
+        Finally
+            If snmpClient IsNot Nothing Then
+                snmpClient.Dispose()
+            End If
         End Try
     End Sub
     ''' <summary>
@@ -304,6 +314,7 @@ Partial Public Class MainForm
     ''' child per entry.
     ''' </summary>
     Public Sub GetipxBasicSysEntryMib(ByVal IPAddress As String)
+        Dim snmpClient As Snmpmgr = Nothing
         Try
             Dim unk As String
             Dim l As Integer
@@ -318,7 +329,7 @@ Partial Public Class MainForm
 
             Dim TS As Boolean = False
 
-            Dim snmpClient As New Snmpmgr
+            snmpClient = New Snmpmgr
             setipv(snmpClient)
             Application.DoEvents()
             If performscan = False Then
@@ -444,6 +455,10 @@ Partial Public Class MainForm
             End If
         Catch ex As Exception
             WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, False)
+        Finally
+            If snmpClient IsNot Nothing Then
+                snmpClient.Dispose()
+            End If
         End Try
     End Sub
 
@@ -452,6 +467,7 @@ Partial Public Class MainForm
     ''' interface, physical address, IP address and mapping type.
     ''' </summary>
     Public Sub GetipNetToMediaTableMib(ByVal IPAddress As String)
+        Dim snmpClient As Snmpmgr = Nothing
         Try
             Dim l As Integer
             Dim ocids As String
@@ -466,7 +482,7 @@ Partial Public Class MainForm
 
             Dim TS As Boolean = False
 
-            Dim snmpClient As New Snmpmgr
+            snmpClient = New Snmpmgr
             setipv(snmpClient)
             SetSNMP(snmpClient, IPAddress)
 
@@ -590,6 +606,10 @@ Partial Public Class MainForm
             End If
         Catch ex As Exception
             WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, False)
+        Finally
+            If snmpClient IsNot Nothing Then
+                snmpClient.Dispose()
+            End If
         End Try
     End Sub
 End Class
