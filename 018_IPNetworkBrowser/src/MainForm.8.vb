@@ -173,6 +173,8 @@ Partial Public Class MainForm
             If snmpClient.ErrorStatus = 0 Then Return snmpClient.Objects(0).Value
         Catch ex As Exception
             LoggingForm.LogData(ip & " : " & ex.Message)
+        Finally
+            snmpClient.Dispose()
         End Try
         Return Nothing
     End Function
@@ -182,8 +184,9 @@ Partial Public Class MainForm
     ''' its type, MTU, speed, physical address and states.
     ''' </summary>
     Public Sub GetifTableMib(ByVal IPAddress As String)
+        Dim snmpClient As Snmpmgr = Nothing
         Try
-            Dim snmpClient As New Snmpmgr
+            snmpClient = New Snmpmgr
             setipv(snmpClient)
             SetSNMP(snmpClient, IPAddress)
             Dim original As String = IPToLong(IPAddress).ToString
@@ -215,6 +218,10 @@ Partial Public Class MainForm
             Loop
         Catch ex As Exception
             WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, False)
+        Finally
+            If snmpClient IsNot Nothing Then
+                snmpClient.Dispose()
+            End If
         End Try
     End Sub
 
