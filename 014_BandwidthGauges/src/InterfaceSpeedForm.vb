@@ -40,6 +40,7 @@ Public Class InterfaceSpeedForm
     End Sub
 
     Public Sub GetSpeeds(ByVal IPAddress As String, ByVal RowIndex As Integer, ByVal InterfaceIndex As Integer)
+        Dim SNMP As nsoftware.IPWorksSSNMP.Snmpmgr = Nothing
         Try
             SNMPCredForm.FillTableAdapter()
 
@@ -47,7 +48,7 @@ Public Class InterfaceSpeedForm
             ' for this device.
             Dim index As Integer = RowIndex
             Dim Agentfound As Boolean = False
-            Dim SNMP As New nsoftware.IPWorksSSNMP.Snmpmgr
+            SNMP = New nsoftware.IPWorksSSNMP.Snmpmgr
 
             Dim ReturnString As String = ""
             Dim Varbind_Array(22) As String
@@ -186,6 +187,10 @@ Public Class InterfaceSpeedForm
 
         Catch ex As Exception
             WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
+        Finally
+            If SNMP IsNot Nothing Then
+                SNMP.Dispose()
+            End If
         End Try
     End Sub
 
