@@ -29,6 +29,7 @@ Public Class InterfaceSelectForm
     End Sub
     'Get interface Mib in the IF-MIB Tables
     Public Sub IfMib(ByVal IPAddress As String, ByVal rowindex As Integer)
+        Dim snmpManager As Snmpmgr = Nothing
         Try
             'clears content of lsbxinterfaces
             Me.lsbxInterfaces.Items.Clear()
@@ -37,7 +38,7 @@ Public Class InterfaceSelectForm
             'sets the index in the Creadantials Table
             Dim int As Integer = rowindex
             Dim error1 As Boolean = False
-            Dim snmpManager As New Snmpmgr
+            snmpManager = New Snmpmgr
             Dim snmpmgr_Config As String = ""
             Dim arrOID(22) As String
             'gathering IP details
@@ -176,6 +177,10 @@ Public Class InterfaceSelectForm
             check(IPAddress)
         Catch ex As Exception
             Errors.WriteToErrorLog(ex, False)
+        Finally
+            If snmpManager IsNot Nothing Then
+                snmpManager.Dispose()
+            End If
         End Try
     End Sub
     'check if any items where added to the listbox
