@@ -209,6 +209,16 @@ Public Class MainFormTests
         f.Close()
     End Sub
 
+    <Fact>
+    Public Sub AreaCountEqualToTheLimitListsOnlyTheAreasOfThePrefix()
+        Dim f = Planner()
+        f.IP6_Num_subnet_bits.Text = "10"
+        Click(f, "Button1_Click")
+        Assert.Equal(1024, f.IP6_areas.Items.Count)
+        Assert.Equal("2001:0DB8:1234:FFC0:", f.IP6_areas.Items(1023))
+        f.Close()
+    End Sub
+
     Private Shared Sub StartWhoisHost()
         Dim start = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "..", "stubs", "hosts", "whois", "start.sh"))
         Process.Start(New ProcessStartInfo("bash", """" & start & """") With {.UseShellExecute = False}).WaitForExit()
