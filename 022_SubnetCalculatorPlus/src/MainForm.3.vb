@@ -429,20 +429,20 @@ Partial Public Class MainForm
                 zzIPADD.netmask = "255.255.255.0"
             End If
 
-            If ones >= 224 And ones <= 247 Then
+            If ones >= 224 And ones <= 239 Then
                 info = info & "Class D - 1110mmmm.mmmmmmmm.mmmmmmmm.mmmmmmmm" & vbNewLine
                 info = info & "Class D addresses are reserved for IP multicast addresses." & vbNewLine
                 info = info & "First four bits 1110; 28 multicast address bits" & vbNewLine
-                info = info & "Initial byte: 224 - 247" & vbNewLine
+                info = info & "Initial byte: 224 - 239" & vbNewLine
                 info = info & "Class Ds are multicast addresses" & vbNewLine
                 zzIPADD.NetworkBits = 0
             End If
 
-            If ones >= 248 And ones <= 255 Then
+            If ones >= 240 And ones <= 255 Then
                 info = info & "Class E - 1111rrrr.rrrrrrrr.rrrrrrrr.rrrrrrrr" & vbNewLine
                 info = info & "Class E is an experimental address that is reserved for future use." & vbNewLine
                 info = info & "First four bits 1111; 28 reserved address bits" & vbNewLine
-                info = info & "Initial byte: 248 - 255" & vbNewLine
+                info = info & "Initial byte: 240 - 255" & vbNewLine
                 info = info & "Reserved for experimental use" & vbNewLine
                 zzIPADD.NetworkBits = 0
             End If
@@ -511,11 +511,11 @@ Partial Public Class MainForm
                 zzIPADD.netmask = "255.255.255.0"
             End If
 
-            If ones >= 224 And ones <= 247 Then
+            If ones >= 224 And ones <= 239 Then
                 info = info & "Class D - 1110mmmm.mmmmmmmm.mmmmmmmm.mmmmmmmm" & vbNewLine
                 info = info & "Class D addresses are reserved for IP multicast addresses." & vbNewLine
                 info = info & "First four bits 1110; 28 multicast address bits" & vbNewLine
-                info = info & "Initial byte: 224 - 247" & vbNewLine
+                info = info & "Initial byte: 224 - 239" & vbNewLine
                 info = info & "Class Ds are multicast addresses" & vbNewLine
                 Me.txtClassinfov4.Text = info
                 ' Classes D and E set NetworkBits to 0 but leave zzIPADD.netmask at whatever it
@@ -523,11 +523,11 @@ Partial Public Class MainForm
                 zzIPADD.NetworkBits = 0
             End If
 
-            If ones >= 248 And ones <= 255 Then
+            If ones >= 240 And ones <= 255 Then
                 info = info & "Class E - 1111rrrr.rrrrrrrr.rrrrrrrr.rrrrrrrr" & vbNewLine
                 info = info & "Class E is an experimental address that is reserved for future use." & vbNewLine
                 info = info & "First four bits 1111; 28 reserved address bits" & vbNewLine
-                info = info & "Initial byte: 248 - 255" & vbNewLine
+                info = info & "Initial byte: 240 - 255" & vbNewLine
                 info = info & "Reserved for experimental use" & vbNewLine
                 Me.txtClassinfov4.Text = info
                 zzIPADD.NetworkBits = 0
