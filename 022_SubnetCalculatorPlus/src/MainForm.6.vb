@@ -70,6 +70,7 @@ Partial Public Class MainForm
             ' Str puts a leading space before a positive number, so the text becomes " 32", not
             ' "32". CInt and Val still read it as 32.
             If Val(tempval) > axis.EndValue Then tempval = Str(axis.EndValue)
+            If Not IsNumeric(tempval) Then tempval = CStr(Int(Val(tempval)))
 
             TemptextBox.Text = tempval
             marker.Value = tempval
