@@ -411,10 +411,9 @@ Public Class frmMain
                     Exit Sub
                 Case "Help"
                     Exit Sub
-                ' End stops the process at once without raising FormClosing, so the active-session
-                ' prompt and StopTFTPClient do not run.
+                ' Close raises FormClosing, so the active-session prompt and StopTFTPClient run.
                 Case "Exit"
-                    End
+                    Me.Close()
                 Case "About"
                     Dim form As New About
                     form.ShowDialog(Me)
