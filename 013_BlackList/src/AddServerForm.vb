@@ -153,6 +153,8 @@ Public Class AddServerForm
             Next
             results.Add(x1)
         End While
+        reader1.Close()
+        connection.Close()
         Return results
     End Function
 
@@ -180,6 +182,8 @@ Public Class AddServerForm
             Next
             results.Add(x1)
         End While
+        reader1.Close()
+        connection.Close()
         Return results
     End Function
 
