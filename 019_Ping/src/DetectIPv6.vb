@@ -4,7 +4,7 @@ Option Strict On
 Imports System.Net.NetworkInformation
 
 ''' <summary>
-''' Checks IPv6 support on every network interface and shows Ipv6_Error when none has it.
+''' Checks IPv6 support on every network interface but the loopback and shows Ipv6_Error when none has it.
 ''' Any exception is logged and the function returns False.
 ''' </summary>
 Module DetectIPv6
