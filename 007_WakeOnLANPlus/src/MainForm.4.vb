@@ -543,8 +543,8 @@ Partial Public Class MainForm
     Private Sub BasicBindingNavigatorSaveItem_Click(sender As Object, e As EventArgs)
         Me.Validate()
         Me.BasicBindingSource.EndEdit()
-        Me.NR4DataSet1.AcceptChanges()
         Me.TableAdapterManager.UpdateAll(NR4DataSet1)
+        Me.NR4DataSet1.AcceptChanges()
     End Sub
 
     Public Sub Delete_A_Row(ByVal tablename As String, ByVal Column_Name As String, ByVal Column_Value As String)
