@@ -846,9 +846,8 @@ Public Class Window1
         ' The window moves only while a press that began on the carousel is still held. MouseUp
         ' clears MoveBool.
         If (MoveBool = True) AndAlso e.LeftButton = System.Windows.Input.MouseButtonState.Pressed Then
-            ' MousePosition is in screen pixels, while Left and Top are WPF units. They coincide
-            ' only at 96 DPI.
-            newPoint = System.Windows.Forms.Control.MousePosition
+            ' The cursor is taken in WPF units, as Left and Top are.
+            newPoint = MouseInUnits()
             newPoint.X = newPoint.X - a
             newPoint.Y = newPoint.Y - b
             Me.Left = newPoint.X
@@ -862,10 +861,19 @@ Public Class Window1
     ''' that grab point under the cursor.
     ''' </summary>
     Private Sub XamCarouselListBox1_MouseDown(sender As Object, e As MouseButtonEventArgs) Handles XamCarouselListBox1.MouseDown
-        a = System.Windows.Forms.Control.MousePosition.X - Me.Left
-        b = System.Windows.Forms.Control.MousePosition.Y - Me.Top
+        a = MouseInUnits().X - Me.Left
+        b = MouseInUnits().Y - Me.Top
         MoveBool = True
     End Sub
+
+    ''' <summary>
+    ''' The cursor's screen position (MousePosition, in pixels) in WPF units, the units of Left and Top;
+    ''' the two differ on a display scaled above 96 DPI.
+    ''' </summary>
+    Private Function MouseInUnits() As System.Drawing.Point
+        Dim p As Point = PresentationSource.FromVisual(Me).CompositionTarget.TransformFromDevice.Transform(New Point(System.Windows.Forms.Control.MousePosition.X, System.Windows.Forms.Control.MousePosition.Y))
+        Return New System.Drawing.Point(CInt(p.X), CInt(p.Y))
+    End Function
 
     Private Sub XamCarouselListBox1_MouseUp(sender As Object, e As MouseButtonEventArgs) Handles XamCarouselListBox1.MouseUp
         MoveBool = False
