@@ -219,6 +219,8 @@ Public Class AddServerForm
                             sqlcmdUpdate = sqlcmdUpdate & "Delete From dnsblfile" & vbCrLf
                             sqlcmdUpdate = sqlcmdUpdate & "Where Name = @p0"
                             sqlDoCommand(sqlcmdUpdate, EditingTmpBlackList(0, 3))
+                        Else
+                            Exit Sub
                         End If
 
                     End If
@@ -338,6 +340,8 @@ Public Class AddServerForm
                             sqlcmdUpdate = sqlcmdUpdate & "Delete From dnsblfileIpv6" & vbCrLf
                             sqlcmdUpdate = sqlcmdUpdate & "Where Name = @p0"
                             sqlDoCommand(sqlcmdUpdate, EditingTmpBlackList(0, 3))
+                        Else
+                            Exit Sub
                         End If
 
                     End If
@@ -436,8 +440,8 @@ Public Class AddServerForm
                     Next
                 End If
             End If
-            ' Reached only when nothing threw. Otherwise the error is logged and the dialog stays
-            ' open.
+            ' Reached only when nothing threw and no removal was declined. Otherwise the dialog
+            ' stays open (and an error is logged).
             Me.Close()
         Catch ex As Exception
             Errors.WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)

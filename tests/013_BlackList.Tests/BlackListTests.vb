@@ -254,6 +254,10 @@ Public Class BlackListTests
                                                               a.lblserverdomain.Text = ""
                                                               a.lblserveraddress.Text = ""
                                                               a.lblservername.Text = ""
+                                                              Using New Dialogs(DialogResult.No)
+                                                                  Click(a, "btnAdd_Click")
+                                                              End Using
+                                                              Assert.Equal(2L, Sql("SELECT COUNT(*) FROM dnsblfile WHERE NAme = 'Renamed List' AND server = 'test.blacklist.test' AND URL = 'http://removal.blacklist.test/'"))
                                                               Using New Dialogs(DialogResult.Yes)
                                                                   Click(a, "btnAdd_Click")
                                                               End Using
