@@ -984,7 +984,8 @@ breakhere:
             If doneProcess = True Then
                 Dim checkstr As String = FileDir + FileName
                 Try
-                    Process.Start(checkstr)
+                    ' The received file is opened for reading in Notepad, never started itself.
+                    Process.Start("notepad.exe", """" & checkstr & """")
                 Catch ex As Exception
                 End Try
             End If
