@@ -512,15 +512,15 @@ Partial Public Class MainForm
         'The fourth group is converted from hex to decimal, increased by the increment
         'for each subnet and converted back to hex.
 
-        Dim tempsplit() As String = Split(Me.txtIPv6GlobaladdPrefix.Text, ":") 'splits the global address prefix into its groups
+        Dim tempsplit() As String = Split(Me.txtIPv6GlobaladdPrefix.Text & ":::", ":") 'splits the global address prefix into its groups; the extra colons give a shorter prefix its missing groups, empty
 
         Dim Ipv6increase As String
         Ipv6increase = ""
         Dim v As Integer
         ' This copies the first three groups with their colons, for example "A:B:C:", as the
-        ' unchanged start of every generated prefix.
+        ' unchanged start of every generated prefix. An empty group is written 0.
         For v = 0 To 2 Step 1
-            Ipv6increase += (CStr(tempsplit(v)).ToString & ":")
+            Ipv6increase += (CStr(IIf(tempsplit(v) = "", 0, tempsplit(v))).ToString & ":")
 
         Next v
 

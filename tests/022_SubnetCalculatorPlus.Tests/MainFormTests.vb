@@ -156,6 +156,20 @@ Public Class MainFormTests
         f.Close()
     End Sub
 
+    <Fact>
+    Public Sub Ipv6PrefixWithFewerGroupsTakesTheMissingOnesAsZero()
+        Dim f = Open()
+        f.txtIPv6Prefixlength.Text = "48"
+        f.txtIPv6SubnetBits.Text = "1"
+        f.txtIPv6GlobaladdPrefix.Text = "2001:db8:abcd"
+        Click(f, "btnSubnetIpv6_Click")
+        Assert.Equal({"2001:DB8:ABCD:0::/49", "2001:DB8:ABCD:8000::/49"}, Column(f.zgridIpv6, "Subnetted Address Prefix"))
+        f.txtIPv6GlobaladdPrefix.Text = "2001:db8::"
+        Click(f, "btnSubnetIpv6_Click")
+        Assert.Equal({"2001:DB8:0:0::/49", "2001:DB8:0:8000::/49"}, Column(f.zgridIpv6, "Subnetted Address Prefix"))
+        f.Close()
+    End Sub
+
     Private Shared Function Planner() As MainForm
         Dim f = Open()
         f.IP6_ISP_TEXT.Text = "48"
