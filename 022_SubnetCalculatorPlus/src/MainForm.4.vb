@@ -468,7 +468,7 @@ Partial Public Class MainForm
         Dim SubIPLong As Long
         SubIPLong = IPToLong(txtSubnetMask.Text)
 
-        If highadd > Lowadd Then
+        If highadd > Lowadd And Lowadd <> 0 Then ' 0: the start is no address (e.g. x.x.x.256 for a /32)
 
 
             Dim genrangecount As Integer = CInt(highadd - Lowadd)
@@ -549,7 +549,7 @@ Partial Public Class MainForm
 
             Return CLng(ipaddra.GetAddressBytes()(0)) << 24 Or CLng(ipaddra.GetAddressBytes()(1)) << 16 Or CLng(ipaddra.GetAddressBytes()(2)) << 8 Or ipaddra.GetAddressBytes()(3)
         Catch ex As Exception
-            Return 1
+            Return 0
         End Try
     End Function
 

@@ -137,6 +137,22 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub QuickGeneratorListsNoRangeForAHostMaskOnTheLastAddress()
+        Dim f = Open()
+        f.txtSubnetAddress.Text = "10.1.2.255"
+        f.txtSubnetMask.Text = "255.255.255.255"
+        Using d As New Dialogs(DialogResult.No)
+            Click(f, "btnSubnetGenerate_Click")
+            WaitFor(Function() d.Seen.Count > 0, 3)
+            MainForm.generatquick = False ' a run that lists nothing leaves it set
+            ' Its start, 10.1.2.256, is no address: no range from 0.0.0.1 is offered.
+            Assert.Empty(d.Seen)
+        End Using
+        Assert.Equal(0, f.UltraGrid3.Rows.Count)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub Ipv6PrefixIsSplitIntoTwoToTheBitsPrefixes()
         Dim f = Open()
         f.txtIPv6GlobaladdPrefix.Text = "2001:db8:abcd:0"
