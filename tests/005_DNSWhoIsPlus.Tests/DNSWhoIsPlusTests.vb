@@ -236,10 +236,19 @@ Public Class DNSWhoIsPlusTests
     <Fact>
     Public Sub PrintAndPreviewDrawTheResults()
         Dim current As String = IO.Path.Combine(Application.UserAppDataPath, "print", "Current.txt")
+        If IO.File.Exists(current) Then IO.File.Delete(current)
         f.txtdisplayinfo.Text = "preview text"
-        Using d As New Dialogs(DialogResult.OK)
-            f.UltraToolbarsManager1.PerformToolClick("Print Preview")
-        End Using
+        ' The preview is closed once it has drawn its page (or after 15 s).
+        Dim until As Date = Now.AddSeconds(15)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim dlg = Application.OpenForms.OfType(Of PrintPreviewDialog)().FirstOrDefault()
+                               If dlg Is Nothing OrElse (Not IO.File.Exists(current) AndAlso Now < until) Then Exit Sub
+                               t.Dispose()
+                               dlg.Close()
+                           End Sub
+        t.Start()
+        f.UltraToolbarsManager1.PerformToolClick("Print Preview")
         Assert.StartsWith("preview text", IO.File.ReadAllText(current))
         f.txtdisplayinfo.Text = "printed text"
         Using d As New Dialogs(DialogResult.OK)
