@@ -5,6 +5,8 @@ Public Class UserControl1
     ' The main form that adds this gauge (taken on its thread): the polling threads use it, as a
     ' default instance read on another thread would be a new, hidden form.
     Private ReadOnly MainForm As MainForm = My.Forms.MainForm
+    ' The polling thread that GO started last; an older one ends at its next check.
+    Dim startit As Threading.Thread
 
     Public Sub New(ByVal routerinfo As MainForm.ThreadInfo, Optional ByVal VerifySNMP_IP As Boolean = False)
         ' This call is required by the designer.
@@ -97,7 +99,7 @@ Public Class UserControl1
 
     Public Sub Start_Monitor()
         running = True
-        Dim startit As New Threading.Thread(AddressOf Contact_Router)
+        startit = New Threading.Thread(AddressOf Contact_Router)
         startit.Start()
     End Sub
 
@@ -259,7 +261,7 @@ Contact:
             ' "5000", a 5000 ms pause. A value of 0 gives "0000", so polling runs with no pause.
             System.Threading.Thread.Sleep(CInt(y.ToString & "000"))
 
-        Loop Until running = False
+        Loop Until running = False OrElse startit IsNot Threading.Thread.CurrentThread
 
     End Sub
 

@@ -145,6 +145,25 @@ Public Class CPUMultiGaugeTests
     End Sub
 
     <Fact>
+    Public Sub Job2_StopThenGoWithinOneInterval_OnlyTheNewStartPolls()
+        Dim f = Fresh()
+        Settings.CPUFreq = 2
+        Dim g = Add(f, "127.0.0.1")
+        Click(g, "PicGO_Click")
+        Assert.True(Until(Function() g.UltraGroupBox1.Text.EndsWith(" : Monitoring")), g.UltraGroupBox1.Text)
+        Click(g, "PicSTOP_Click")
+        Click(g, "PicGO_Click")
+        ' One poller shows "Monitoring" every 2 s: at most 3 times in 5 s (two pollers about 5).
+        Dim polls = 0
+        Until(Function()
+                  If g.UltraGroupBox1.Text.EndsWith(" : Monitoring") Then polls += 1 : g.UltraGroupBox1.Text = ""
+                  Return False
+              End Function, 5)
+        Assert.InRange(polls, 1, 3)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub Job3_WarnsAtOrAboveValue_UnlessDisabled()
         Dim f = Fresh()
         Settings.CPUWarnValue = 0
