@@ -76,14 +76,14 @@ Public Class UserControl1
             ' failure is reported as authentication.
             bPingReply = My.Computer.Network.Ping(masterthreadinfo.IPAdd, 3000)
             If bPingReply = False Then
-                UltraGroupBox1.HeaderAppearance.ForeColor = Color.Red
+                runOnUI(Sub() UltraGroupBox1.HeaderAppearance.ForeColor = Color.Red)
                 setUltrtext(masterthreadinfo.IPAdd & " : No Response")
                 If MessageBox.Show("An error occured while trying to verify the IP Address and SNMP Security Settings. Would you like to load the SNMP Secruity Settings now to associate and IP Address to the appropriate Security Settings, or verify default SNMP Security Settings?", "SNMP Authentication Failure for: " & masterthreadinfo.IPAdd.ToString, MessageBoxButtons.YesNo, MessageBoxIcon.Error) = Windows.Forms.DialogResult.Yes Then
                     SNMPCredForm.ShowDialog()
                     Exit Sub
                 End If
             Else
-                UltraGroupBox1.HeaderAppearance.ForeColor = Color.Red
+                runOnUI(Sub() UltraGroupBox1.HeaderAppearance.ForeColor = Color.Red)
                 setUltrtext(masterthreadinfo.IPAdd & " : SNMP Authentication Failure")
                 If MessageBox.Show("An error occured while trying to verify the IP Address and SNMP Security Settings. Would you like to load the SNMP Secruity Settings now to associate and IP Address to the appropriate Security Settings, or verify default SNMP Security Settings?", "SNMP Authentication Failure for: " & masterthreadinfo.IPAdd.ToString, MessageBoxButtons.YesNo, MessageBoxIcon.Error) = Windows.Forms.DialogResult.Yes Then
                     SNMPCredForm.ShowDialog()
@@ -126,6 +126,17 @@ Public Class UserControl1
     End Sub
 
     ''' <summary>
+    ''' The same for the header colour and the gauge markers that the worker threads set.
+    ''' </summary>
+    Public Sub runOnUI(ByVal work As Action)
+        If UltraGroupBox1.InvokeRequired Then
+            Me.Invoke(work)
+        Else
+            work()
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Clearing running lets the polling loop end after its current sleep.
     ''' </summary>
     Public Sub Kill()
@@ -155,10 +166,10 @@ Contact:
 
             bPingReply = My.Computer.Network.Ping(masterthreadinfo.IPAdd, 3000)
             If bPingReply = False Then
-                UltraGroupBox1.HeaderAppearance.ForeColor = Color.Red
+                runOnUI(Sub() UltraGroupBox1.HeaderAppearance.ForeColor = Color.Red)
                 setUltrtext(masterthreadinfo.IPAdd & " : " & masterthreadinfo.Name & " : No Response")
             Else
-                UltraGroupBox1.HeaderAppearance.ForeColor = Color.Red
+                runOnUI(Sub() UltraGroupBox1.HeaderAppearance.ForeColor = Color.Red)
                 setUltrtext(masterthreadinfo.IPAdd & " : " & masterthreadinfo.Name & " : SNMP Authentication Failure")
             End If
             resetButtons()
@@ -169,10 +180,10 @@ Contact:
             Dim bPingReply As Boolean
             bPingReply = My.Computer.Network.Ping(masterthreadinfo.IPAdd, 3000)
             If bPingReply = False Then
-                UltraGroupBox1.HeaderAppearance.ForeColor = Color.Red
+                runOnUI(Sub() UltraGroupBox1.HeaderAppearance.ForeColor = Color.Red)
                 setUltrtext(masterthreadinfo.IPAdd & " : " & masterthreadinfo.Name & " : No Response")
             Else
-                UltraGroupBox1.HeaderAppearance.ForeColor = Color.Red
+                runOnUI(Sub() UltraGroupBox1.HeaderAppearance.ForeColor = Color.Red)
                 setUltrtext(masterthreadinfo.IPAdd & " : " & masterthreadinfo.Name & " : SNMP Authentication Failure")
             End If
             resetButtons()
@@ -195,7 +206,7 @@ Contact:
             End If
             'CPU Monitor Before Thread Function
             Try
-                UltraGroupBox1.HeaderAppearance.ForeColor = Color.Green
+                runOnUI(Sub() UltraGroupBox1.HeaderAppearance.ForeColor = Color.Green)
                 setUltrtext(masterthreadinfo.IPAdd & " : " & masterthreadinfo.Name & " : Monitoring")
                 Application.DoEvents()
                 SnmpManager.Objects.Clear() ' clears objects
@@ -211,7 +222,7 @@ Contact:
             Catch ex As Exception
                 Dim bPingReply As Boolean
                 bPingReply = My.Computer.Network.Ping(masterthreadinfo.IPAdd, 3000)
-                UltraGroupBox1.HeaderAppearance.ForeColor = Color.Red
+                runOnUI(Sub() UltraGroupBox1.HeaderAppearance.ForeColor = Color.Red)
                 If bPingReply = True Then ' SNMP Authentication Failure
                     setUltrtext(masterthreadinfo.IPAdd & " : " & masterthreadinfo.Name & " : SNMP Authentication Failure")
                 ElseIf bPingReply = False Then ' No Response
@@ -237,12 +248,14 @@ Contact:
             Dim mymarker1 As Infragistics.UltraGauge.Resources.LinearGaugeMarker = mygauge.Scales(0).Markers(1)
             ' Markers(0) is the lime bar at extent 20 to 30 and shows the peak. Markers(1) is the
             ' red bar at extent 30 to 40 and shows the current load.
-            With mymarker
-                .Value = CInt(masterthreadinfo.MaxCPU.ToString)
-            End With
-            With mymarker1
-                .Value = CInt(masterthreadinfo.CurrentCPU.ToString)
-            End With
+            runOnUI(Sub()
+                        With mymarker
+                            .Value = CInt(masterthreadinfo.MaxCPU.ToString)
+                        End With
+                        With mymarker1
+                            .Value = CInt(masterthreadinfo.CurrentCPU.ToString)
+                        End With
+                    End Sub)
             Application.DoEvents()
 
             If My.Settings.chkWarn = True Then
