@@ -488,8 +488,8 @@ Public Class MainForm
 
 	Private Sub UltraOptionSet1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optsetipv.ValueChanged
 		Try
-            ' Reassigning the text below raises txtRouterAdd.ValueChanged, which swaps the input
-            ' mask for the newly chosen address type.
+            ' The mask handler is called at the end, as setting the text of an empty box raises no
+            ' txtRouterAdd.ValueChanged; it swaps the input mask for the newly chosen address type.
             txtRouterAdd.Text = ""
             If optsetipv.CheckedIndex = 0 Then
 				' Only indexes 0 and 1 are written to My.Settings.optset, so choosing Hostname is
@@ -508,6 +508,7 @@ Public Class MainForm
 			My.Settings.Save()
 
             txtRouterAdd.Text = " "
+            txtRouterAdd_ValueChanged(txtRouterAdd, EventArgs.Empty)
 		Catch ex As Exception
 			Errors.WriteToErrorLog(ex.Message, ex.StackTrace, ex.Source, True)
 		End Try

@@ -227,6 +227,10 @@ Public Class CPUMultiGaugeTests
     <Fact>
     Public Sub Job6_AddressTypeResolveToggleSettings_RememberedAddressesReAdded()
         Dim f = Fresh()
+        ' An address typed and cleared leaves the IPv4 mask on an empty box: Hostname takes it off.
+        f.txtRouterAdd.Text = "127.0.0.1" : f.txtRouterAdd.Text = ""
+        f.optsetipv.CheckedIndex = 2
+        Assert.Equal("", f.txtRouterAdd.InputMask)
         f.optsetipv.CheckedIndex = 1
         Assert.Equal(1, Settings.optset)
         Assert.Equal("", f.txtRouterAdd.InputMask)
