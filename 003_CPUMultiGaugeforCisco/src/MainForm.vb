@@ -379,9 +379,12 @@ Public Class MainForm
 						End If
 						If MessageBox.Show("Are you sure you want to remove all of the monitors?", "Remove All Monitors?", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Yes Then
 							My.Settings.resettimer = True
+							For Each c As UserControl1 In FlowLayoutPanel1.Controls.OfType(Of UserControl1)()
+								c.Kill()
+							Next
 							FlowLayoutPanel1.Controls.Clear()
-							' Setting ThreadRun False is the signal for each gauge's worker to
-							' stop. Resetting ThreadCount makes the next gauge get id 1 again.
+							' Kill above stops each gauge's worker. Resetting ThreadCount makes the
+							' next gauge get id 1 again.
 							For i = 0 To ThreadCount
 								ThreadRun(i) = False
 								IPtoId(i) = Nothing

@@ -304,6 +304,7 @@ Contact:
                 MainForm.IPtoId(i) = Nothing
             End If
         Next
+        Kill()
         MainForm.Remove_Me(Me)
     End Sub
 

@@ -203,6 +203,27 @@ Public Class CPUMultiGaugeTests
     End Sub
 
     <Fact>
+    Public Sub Job4_RemovedWhilePolling_PollsNoMore()
+        Dim f = Fresh()
+        Dim g = Add(f, "127.0.0.1")
+        Click(g, "PicGO_Click")
+        Assert.True(Until(Function() g.UltraGroupBox1.Text.EndsWith(" : Monitoring")), g.UltraGroupBox1.Text)
+        Click(g, "PicDELETE_Click")
+        Dim h = Add(f, "127.0.0.1")
+        Click(h, "PicGO_Click")
+        Assert.True(Until(Function() h.UltraGroupBox1.Text.EndsWith(" : Monitoring")), h.UltraGroupBox1.Text)
+        Using New Dialogs(DialogResult.Yes)
+            f.UltraToolbarsManager1.PerformToolClick("Delete All Monitors")
+        End Using
+        ' A pass under way may end; then neither shows a poll again.
+        Until(Function() False, 2)
+        g.UltraGroupBox1.Text = "" : h.UltraGroupBox1.Text = ""
+        Until(Function() False, 3)
+        Assert.Equal("|", g.UltraGroupBox1.Text & "|" & h.UltraGroupBox1.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub Job5_CredentialSetChosen_AndSetTiedToAddressUsedForIt()
         Dim f = Fresh()
         AddV3("127.0.0.1")
