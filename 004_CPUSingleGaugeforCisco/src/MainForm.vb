@@ -489,7 +489,7 @@ Public Class MainForm
                         Number.MinValue = 0
                     End If
                 Next
-            ElseIf optsetipv.CheckedIndex = 1 Then
+            Else
                 txtIPAddress.EditAs = Infragistics.Win.UltraWinMaskedEdit.EditAsType.HexNumber
                 ' With no mask, IPv6 input is limited only by the KeyPress filter.
                 txtIPAddress.InputMask = ""
@@ -537,7 +537,7 @@ Public Class MainForm
                     End If
                 Next
                 Exit Sub
-            ElseIf optsetipv.CheckedIndex = 1 Then
+            Else
                 txtIPAddress.EditAs = Infragistics.Win.UltraWinMaskedEdit.EditAsType.HexNumber
                 txtIPAddress.InputMask = ""
             End If

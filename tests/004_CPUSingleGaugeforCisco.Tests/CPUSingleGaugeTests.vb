@@ -191,6 +191,8 @@ Public Class CPUSingleGaugeTests
         Assert.Equal(Net.Dns.GetHostName(), f.zlblDeviceName.Text)
         f.optsetipv.CheckedIndex = 0
         Assert.Equal("nnn\.nnn\.nnn\.nnn", f.txtIPAddress.InputMask)
+        f.optsetipv.CheckedIndex = 2
+        Assert.Equal("", f.txtIPAddress.InputMask)
         f.Close()
     End Sub
 
