@@ -82,8 +82,8 @@ Public Class BandwidthGaugesTests
         Dim done As New HashSet(Of Form)
         Dim pages As New Timer With {.Interval = 100}
         AddHandler pages.Tick, Sub()
-                                   ' The interface page is visible during its Load, whose DoEvents comes before the SNMP walk fills the list: it is answered once the list is filled.
-                                   For Each page In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso Not done.Contains(x) AndAlso Not (TypeOf x Is InterfaceSelectForm AndAlso DirectCast(x, InterfaceSelectForm).lsbxInterfaces.Items.Count = 0)).ToList()
+                                   ' The interface page is visible during its Load, whose DoEvents comes before the SNMP walk (a reused page still shows its last list then): it is answered once the walk has counted the interfaces.
+                                   For Each page In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso Not done.Contains(x) AndAlso Not (TypeOf x Is InterfaceSelectForm AndAlso DirectCast(x, InterfaceSelectForm).interfacCount = 0)).ToList()
                                        done.Add(page)
                                        If seen IsNot Nothing AndAlso page IsNot f Then seen.Add(page.Name)
                                        ' Each page's button is pressed from the message loop, so this tick returns while the next page is modal.
