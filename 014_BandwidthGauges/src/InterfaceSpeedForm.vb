@@ -134,7 +134,7 @@ Public Class InterfaceSpeedForm
             Catch ex As Exception
                 ' If the first reply can't be read, the request is sent once more. If that read
                 ' also fails, both boxes show 0.
-                SNMP.SendGetNextRequest()
+                SNMP.SendGetRequest()
             End Try
             Try
                 Speed = SNMP.Objects(0).Value.ToString

@@ -200,6 +200,18 @@ Public Class BandwidthGaugesTests
     End Sub
 
     <Fact>
+    Public Sub Rule_SpeedOfAnInterfaceNotInTheTable_IsNotTheNextOnes()
+        Dim f = Start()
+        f.txtRouterAdd.Text = "127.0.0.1"
+        ' No interface has ifIndex 0; the one after it is ifIndex 1 (lo), whose speed must not be shown.
+        Using d As New Dialogs(DialogResult.OK)
+            Forms.InterfaceSpeedForm.GetSpeeds("127.0.0.1", f.RowIndex, 0)
+        End Using
+        Assert.Equal("0", Forms.InterfaceSpeedForm.txtInbound.Text)
+        Done(f)
+    End Sub
+
+    <Fact>
     Public Sub Rule_V3SetWithMD5_ReadsTheSpeeds()
         Dim f = Start()
         SNMPModule.sqlDoCommand("INSERT INTO credentials VALUES ('md5set', 'SNMP Version 3', '', 'mdadmin', 'MD5', 'DES - 56 bit', 'mdadminauth', 'mdadminpriv', null, '127.0.1.1')")
