@@ -320,6 +320,7 @@ Public Class ucBandwidthGauge
          Else
             isMonitoring = True
             btnPause.Text = "Pause"
+            First = True
             Dim t As New Thread(New ThreadStart(AddressOf Monitor))
             t.IsBackground = True
             t.Start()

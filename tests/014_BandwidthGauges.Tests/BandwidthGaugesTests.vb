@@ -212,6 +212,26 @@ Public Class BandwidthGaugesTests
     End Sub
 
     <Fact>
+    Public Sub Rule_ResumeAfterAPause_ShowsNoRateForThePause()
+        Dim f = Start()
+        Wizard(f, "127.0.0.1", "lo")
+        Dim g = Gauges(f).Single()
+        Assert.True(WaitFor(Function() g.GroupbxIN.Text.StartsWith("Inbound")))
+        StopMonitors(f)
+        Traffic()
+        Settings.Gaugefreq = 3
+        Dim w = Stopwatch.StartNew()
+        WaitFor(Function() w.ElapsedMilliseconds > 4500)
+        Dim before = g.GroupbxIN.Text
+        Click(g, "btnPause_Click")
+        w.Restart()
+        ' Within the first poll after Resume nothing is shown: the octets counted during the pause are no rate.
+        WaitFor(Function() w.ElapsedMilliseconds > 1500)
+        Assert.Equal(before, g.GroupbxIN.Text)
+        Done(f)
+    End Sub
+
+    <Fact>
     Public Sub Rule_V3SetWithMD5_ReadsTheSpeeds()
         Dim f = Start()
         SNMPModule.sqlDoCommand("INSERT INTO credentials VALUES ('md5set', 'SNMP Version 3', '', 'mdadmin', 'MD5', 'DES - 56 bit', 'mdadminauth', 'mdadminpriv', null, '127.0.1.1')")
