@@ -7,6 +7,7 @@ Public Class ucBandwidthGauge
    Private isMonitoring As Boolean = True
    Private MasterRouterinfo As MainForm.ThreadInfo
    Private First As Boolean = True
+   Private Worker As Thread ' the thread that the last Resume started
 
    ''' <summary>
    ''' Monitor runs on a worker thread, so control changes are marshalled to the UI thread through
@@ -119,7 +120,8 @@ Public Class ucBandwidthGauge
 
          Do
             ' isMonitoring is cleared from the UI thread by Pause or Remove, and is checked here,
-            ' after the request and after the sleep, so the loop stops at the next check.
+            ' after the request and after the sleep, so the loop stops at the next check. A worker
+            ' that a later Resume replaced stops after its sleep.
             If Not isMonitoring Then
                Exit Do
             End If
@@ -238,7 +240,7 @@ Public Class ucBandwidthGauge
 
             Application.DoEvents()
 
-            If Not isMonitoring Then
+            If Not isMonitoring OrElse (Worker IsNot Nothing AndAlso Worker IsNot Thread.CurrentThread) Then
                Exit Do
             End If
 
@@ -321,9 +323,9 @@ Public Class ucBandwidthGauge
             isMonitoring = True
             btnPause.Text = "Pause"
             First = True
-            Dim t As New Thread(New ThreadStart(AddressOf Monitor))
-            t.IsBackground = True
-            t.Start()
+            Worker = New Thread(New ThreadStart(AddressOf Monitor))
+            Worker.IsBackground = True
+            Worker.Start()
          End If
 
 

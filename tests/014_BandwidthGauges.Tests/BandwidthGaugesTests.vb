@@ -232,6 +232,23 @@ Public Class BandwidthGaugesTests
     End Sub
 
     <Fact>
+    Public Sub Rule_PauseAndResumeWithinOnePoll_LeaveOneMonitor()
+        Dim f = Start()
+        Wizard(f, "127.0.0.1", "lo")
+        Dim g = Gauges(f).Single()
+        Assert.True(WaitFor(Function() g.GroupbxIN.Text.StartsWith("Inbound")))
+        Click(g, "btnPause_Click")
+        Click(g, "btnPause_Click")
+        Dim passes = Function() Text.RegularExpressions.Regex.Matches(Settings.CurLog, "Done monitoring 127\.0\.0\.1\.").Count
+        Dim before = passes()
+        Dim w = Stopwatch.StartNew()
+        WaitFor(Function() w.ElapsedMilliseconds > 8000)
+        ' Polls a second apart: at most nine in eight seconds, as from a single monitor.
+        Assert.InRange(passes() - before, 1, 9)
+        Done(f)
+    End Sub
+
+    <Fact>
     Public Sub Rule_V3SetWithMD5_ReadsTheSpeeds()
         Dim f = Start()
         SNMPModule.sqlDoCommand("INSERT INTO credentials VALUES ('md5set', 'SNMP Version 3', '', 'mdadmin', 'MD5', 'DES - 56 bit', 'mdadminauth', 'mdadminpriv', null, '127.0.1.1')")
