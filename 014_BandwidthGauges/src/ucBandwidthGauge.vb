@@ -183,6 +183,10 @@ Public Class ucBandwidthGauge
                MessageBox.Show("An error occured whilte monitoring " & MasterRouterinfo.IPAdd.ToString & "'s " & MasterRouterinfo.InterfaceName.ToString & " If this continue please remove this monitor and retry.", "Error Monitoring " & MasterRouterinfo.IPAdd.ToString & " : " & MasterRouterinfo.InterfaceName.ToString, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
 
+            ' A current reading below the old one means the 32-bit counter wrapped, so 2^32 is
+            ' taken off the old reading before the difference.
+            If MasterRouterinfo.CurInbound < MasterRouterinfo.OldInbound Then MasterRouterinfo.OldInbound -= 4294967296L
+            If MasterRouterinfo.CurOutBound < MasterRouterinfo.OldOutBound Then MasterRouterinfo.OldOutBound -= 4294967296L
             ' Rate in bits per second: octet counter growth times 8, divided by the poll interval
             ' in seconds. For example, a counter rising by 1,250,000 over a 10 second interval
             ' gives 1,250,000 * 8 / 10 = 1,000,000 bps.

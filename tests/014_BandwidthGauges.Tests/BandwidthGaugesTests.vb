@@ -249,6 +249,38 @@ Public Class BandwidthGaugesTests
     End Sub
 
     <Fact>
+    Public Sub Rule_OctetCounterWrapsBetweenPolls_RateStaysPositive()
+        Dim f = Start()
+        Wizard(f, "127.0.0.1", "lo")
+        Dim g = Gauges(f).Single()
+        Assert.True(WaitFor(Function() g.GroupbxIN.Text.StartsWith("Inbound")))
+        Dim captions As New List(Of String)
+        ' Octets on lo: the first burst takes lo's 32-bit counters to 400 MB below 2^32 (taken modulo 2^32, so it is
+        ' positive wherever they stand); once the gauge has read them there, the second carries them past 2^32.
+        For Each bytes In {((1L << 33) - 400000000L - CLng(Snmp("1.3.6.1.2.1.2.2.1.10.1"))) Mod (1L << 32), 800000000L}
+            Dim burst As New Threading.Thread(Sub()
+                                                  Using u As New Net.Sockets.UdpClient()
+                                                      Dim b(59999) As Byte
+                                                      For n = 0L To bytes Step b.Length
+                                                          u.Send(b, b.Length, "127.0.0.1", 9)
+                                                      Next
+                                                  End Using
+                                              End Sub)
+            burst.Start()
+            ' The agent refreshes its counters every few seconds, and the gauge polls each second.
+            Dim ended As New Stopwatch
+            WaitFor(Function()
+                        captions.Add(g.GroupbxIN.Text & " " & g.GroupbxOut.Text)
+                        If Not burst.IsAlive Then ended.Start()
+                        Return ended.ElapsedMilliseconds > 5000
+                    End Function)
+        Next
+        Assert.Contains(captions, Function(c) c.Contains("Gbps"))
+        Assert.DoesNotContain(captions, Function(c) c.Contains(": -"))
+        Done(f)
+    End Sub
+
+    <Fact>
     Public Sub Rule_V3SetWithMD5_ReadsTheSpeeds()
         Dim f = Start()
         SNMPModule.sqlDoCommand("INSERT INTO credentials VALUES ('md5set', 'SNMP Version 3', '', 'mdadmin', 'MD5', 'DES - 56 bit', 'mdadminauth', 'mdadminpriv', null, '127.0.1.1')")
