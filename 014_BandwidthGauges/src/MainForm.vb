@@ -693,9 +693,8 @@ Public Class MainForm
     End Sub
 
     ''' <summary>
-    ''' Speeds arrive as strings and are converted to Integer when this is called. A speed above
-    ''' 2,147,483,647 (for example 10,000,000,000 on a 10 Gbit link) throws before this method runs,
-    ''' and the caller's empty Catch skips that row.
+    ''' Speeds arrive as strings and are converted to Long when this is called, so a speed above
+    ''' 2,147,483,647 (for example 10,000,000,000 on a 10 Gbit link) is saved as it is.
     ''' </summary>
     Public Sub addtoLoadSessioNDB(ByVal ipadd As String, ByVal CredRowIndex As String, ByVal InterFaceName As String, ByVal RouterName_IPAdd As String, ByVal IFspeedOut As Long, ByVal IfspeedIN As Long, ByVal GaugeIndex As Integer)
 
