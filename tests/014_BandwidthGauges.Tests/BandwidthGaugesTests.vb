@@ -73,6 +73,14 @@ Public Class BandwidthGaugesTests
         Return f.FlowLayoutPanel1.Controls.OfType(Of ucBandwidthGauge)().ToList()
     End Function
 
+    ''' <summary>A gauge on 127.0.0.1's lo through the wizard, once it shows its first rate.</summary>
+    Private Shared Function MonitoringLo(f As MainForm) As ucBandwidthGauge
+        Wizard(f, "127.0.0.1", "lo")
+        Dim g = Gauges(f).Single()
+        Assert.True(WaitFor(Function() g.GroupbxIN.Text.StartsWith("Inbound")))
+        Return g
+    End Function
+
     ''' <summary>
     ''' Start New Monitor as the user goes through it: the address, then each wizard page as it opens
     ''' (the interface, the speeds, kept or typed, the first gauge style) until Finish.
@@ -214,9 +222,7 @@ Public Class BandwidthGaugesTests
     <Fact>
     Public Sub Rule_ResumeAfterAPause_ShowsNoRateForThePause()
         Dim f = Start()
-        Wizard(f, "127.0.0.1", "lo")
-        Dim g = Gauges(f).Single()
-        Assert.True(WaitFor(Function() g.GroupbxIN.Text.StartsWith("Inbound")))
+        Dim g = MonitoringLo(f)
         StopMonitors(f)
         Traffic()
         Settings.Gaugefreq = 3
@@ -234,9 +240,7 @@ Public Class BandwidthGaugesTests
     <Fact>
     Public Sub Rule_PauseAndResumeWithinOnePoll_LeaveOneMonitor()
         Dim f = Start()
-        Wizard(f, "127.0.0.1", "lo")
-        Dim g = Gauges(f).Single()
-        Assert.True(WaitFor(Function() g.GroupbxIN.Text.StartsWith("Inbound")))
+        Dim g = MonitoringLo(f)
         Click(g, "btnPause_Click")
         Click(g, "btnPause_Click")
         Dim passes = Function() Text.RegularExpressions.Regex.Matches(Settings.CurLog, "Done monitoring 127\.0\.0\.1\.").Count
@@ -251,9 +255,7 @@ Public Class BandwidthGaugesTests
     <Fact>
     Public Sub Rule_OctetCounterWrapsBetweenPolls_RateStaysPositive()
         Dim f = Start()
-        Wizard(f, "127.0.0.1", "lo")
-        Dim g = Gauges(f).Single()
-        Assert.True(WaitFor(Function() g.GroupbxIN.Text.StartsWith("Inbound")))
+        Dim g = MonitoringLo(f)
         Dim captions As New List(Of String)
         ' Octets on lo: the first burst takes lo's 32-bit counters to 400 MB below 2^32 (taken modulo 2^32, so it is
         ' positive wherever they stand); once the gauge has read them there, the second carries them past 2^32.
